@@ -1,0 +1,39 @@
+namespace FlexCell {
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// Interop view of a cell range. Every member acts on the whole range and returns nothing.
+    /// </summary>
+    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), Guid("178C2D7F-D27C-4339-87A0-BC575C21E0C1"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+    public interface _Range {
+        
+        [DispId(1610809369)]
+        void Selected();
+
+        /// <summary>
+        /// ClearAll, ClearText and ClearFormat are separate calls, so text and formatting can be
+        /// cleared independently.
+        /// </summary>
+        [DispId(1610809370)]
+        void ClearAll();
+
+        [DispId(1610809371)]
+        void ClearText();
+        
+        [DispId(1610809372)]
+        void ClearFormat();
+        
+        [DispId(1610809373)]
+        void Merge();
+        
+        /// <summary>
+        /// DeleteByRow and DeleteByCol have no arguments; the direction is chosen by which one is
+        /// called.
+        /// </summary>
+        [DispId(1610809374)]
+        void DeleteByRow();
+        
+        [DispId(1610809375)]
+        void DeleteByCol();
+    }
+}
