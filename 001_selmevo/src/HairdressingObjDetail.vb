@@ -72,11 +72,11 @@ Public Class HairdressingObjDetail
         MainFrm.ToolEdit.Enabled = False
         MainFrm.ToolFind.Enabled = False
         MainFrm.ToolPrint.Enabled = True
-        MainFrm.Tools1.set_Link(1, MainFrm.ToolAdd.Enabled)
-        MainFrm.Tools1.set_Link(2, MainFrm.ToolEdit.Enabled)
-        MainFrm.Tools1.set_Link(3, MainFrm.ToolDel.Enabled)
-        MainFrm.Tools1.set_Link(4, MainFrm.ToolFind.Enabled)
-        MainFrm.Tools2.set_Link(4, MainFrm.ToolPrint.Enabled)
+        MainFrm.Tools1.Link(1) = MainFrm.ToolAdd.Enabled
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
+        MainFrm.Tools1.Link(4) = MainFrm.ToolFind.Enabled
+        MainFrm.Tools2.Link(4) = MainFrm.ToolPrint.Enabled
     End Sub
 
     ''' <summary>
@@ -98,11 +98,11 @@ Public Class HairdressingObjDetail
         MainFrm.ToolEdit.Enabled = False
         MainFrm.ToolFind.Enabled = False
         MainFrm.ToolPrint.Enabled = False
-        MainFrm.Tools1.set_Link(1, MainFrm.ToolAdd.Enabled)
-        MainFrm.Tools1.set_Link(2, MainFrm.ToolEdit.Enabled)
-        MainFrm.Tools1.set_Link(3, MainFrm.ToolDel.Enabled)
-        MainFrm.Tools1.set_Link(4, MainFrm.ToolFind.Enabled)
-        MainFrm.Tools2.set_Link(4, MainFrm.ToolPrint.Enabled)
+        MainFrm.Tools1.Link(1) = MainFrm.ToolAdd.Enabled
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
+        MainFrm.Tools1.Link(4) = MainFrm.ToolFind.Enabled
+        MainFrm.Tools2.Link(4) = MainFrm.ToolPrint.Enabled
     End Sub
 
     ''' <summary>
@@ -133,11 +133,11 @@ Public Class HairdressingObjDetail
         MainFrm.ToolEdit.Enabled = False
         MainFrm.ToolFind.Enabled = False
         MainFrm.ToolPrint.Enabled = True
-        MainFrm.Tools1.set_Link(1, MainFrm.ToolAdd.Enabled)
-        MainFrm.Tools1.set_Link(2, MainFrm.ToolEdit.Enabled)
-        MainFrm.Tools1.set_Link(3, MainFrm.ToolDel.Enabled)
-        MainFrm.Tools1.set_Link(4, MainFrm.ToolFind.Enabled)
-        MainFrm.Tools2.set_Link(4, MainFrm.ToolPrint.Enabled)
+        MainFrm.Tools1.Link(1) = MainFrm.ToolAdd.Enabled
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
+        MainFrm.Tools1.Link(4) = MainFrm.ToolFind.Enabled
+        MainFrm.Tools2.Link(4) = MainFrm.ToolPrint.Enabled
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -164,11 +164,11 @@ Public Class HairdressingObjDetail
             MainFrm.ToolAdd.Enabled = False
         End If
         ' The toolbar links are re-synced from the Enabled flags after they change.
-        MainFrm.Tools1.set_Link(1, MainFrm.ToolAdd.Enabled)
-        MainFrm.Tools1.set_Link(2, MainFrm.ToolEdit.Enabled)
-        MainFrm.Tools1.set_Link(3, MainFrm.ToolDel.Enabled)
-        MainFrm.Tools1.set_Link(4, MainFrm.ToolFind.Enabled)
-        MainFrm.Tools2.set_Link(4, MainFrm.ToolPrint.Enabled)
+        MainFrm.Tools1.Link(1) = MainFrm.ToolAdd.Enabled
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
+        MainFrm.Tools1.Link(4) = MainFrm.ToolFind.Enabled
+        MainFrm.Tools2.Link(4) = MainFrm.ToolPrint.Enabled
     End Sub
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
