@@ -1,0 +1,63 @@
+Public Class MaterialFind
+    Dim SQLStr As String = "1=1"
+    Dim SQLParams As New List(Of String)
+
+    ''' <summary>
+    ''' Restart from "1=1" on every search so earlier criteria are dropped; each non-blank field
+    ''' adds one LIKE substring match on its column.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        SQLStr = "1=1"
+        SQLParams.Clear()
+        If Trim(MaterialID.Text) <> "" Then
+            SQLStr = SQLStr + " And 编号 like ?"
+            SQLParams.Add("%" + Trim(MaterialID.Text) + "%")
+        End If
+        If Trim(MaterialName.Text) <> "" Then
+            SQLStr = SQLStr + " And 名称 like ?"
+            SQLParams.Add("%" + Trim(MaterialName.Text) + "%")
+        End If
+        If Trim(TradeMark.Text) <> "" Then
+            SQLStr = SQLStr + " And 品牌 like ?"
+            SQLParams.Add("%" + Trim(TradeMark.Text) + "%")
+        End If
+        If Trim(Model.Text) <> "" Then
+            SQLStr = SQLStr + " And 型号 like ?"
+            SQLParams.Add("%" + Trim(Model.Text) + "%")
+        End If
+        FillCarFind()
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Refills the material window's list, which it hands to MainFrm.ToolMenuListView when it
+    ''' loads or is activated, with the same columns and formatting as Material.FillData. Its
+    ''' refresh brings back the whole list.
+    ''' </summary>
+    Sub FillCarFind()
+        Dim SQL As String = "select 编号,名称,品牌,型号 ,进价,售价,备注 from 配件材料 Where " & SQLStr
+        Try
+            Dim adapter As New OleDb.OleDbDataAdapter(SQL, Access.Connection.Connect)
+            ' OLE DB binds "?" by position, so the values keep the order of the clauses above.
+            For Each Param As String In SQLParams
+                adapter.SelectCommand.Parameters.AddWithValue("?", Param)
+            Next
+            Dim ds As New DataSet
+            adapter.Fill(ds)
+            MainFrm.ToolMenuListView.Items.Clear()
+            For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
+                Dim item As New ListViewItem(Trim(ds.Tables(0).Rows(i).Item(0)), i)
+                For j As Integer = 1 To ds.Tables(0).Columns.Count - 1
+                    If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) Then
+                        item.SubItems.Add(CType(CDbl(ds.Tables(0).Rows(i).Item(j) & ""), String))
+                    Else
+                        item.SubItems.Add(Trim(ds.Tables(0).Rows(i).Item(j) & ""))
+                    End If
+                Next
+                MainFrm.ToolMenuListView.Items.AddRange(New ListViewItem() {item})
+            Next
+        Catch ex As Exception
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
+        End Try
+    End Sub
+End Class
