@@ -8,8 +8,7 @@ namespace FlexCell
     /// reordering, inserting or removing members in this or any interface below sends calls to the
     /// wrong native method.
     /// </summary>
-    [ComImport, Guid("67AE4513-4E90-4253-8D4F-0285B98DCC1E"), TypeLibType(((short) (0x10d0)))]
-    public interface _Image
+    public partial interface _Image
     {
         /// <summary>
         /// The file name goes over as a BSTR. Any file format or overwrite behaviour is up to the
@@ -23,8 +22,7 @@ namespace FlexCell
     /// DispIds here repeat values used on other interfaces. They only have to be unique within one
     /// interface, so copying an id between interfaces proves nothing.
     /// </summary>
-    [ComImport, Guid("87AEE140-D1B6-4702-A736-2631970E03FC"), TypeLibType(((short) (0x10d0)))]
-    public interface _Cell
+    public partial interface _Cell
     {
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6003001a)]
         void SetFocus();
@@ -36,8 +34,7 @@ namespace FlexCell
         void Refresh();
     }
 
-    [ComImport, TypeLibType(((short) (0x10d0))), Guid("2F02AF2A-956D-4DAC-AA17-29D9C64E774A")]
-    public interface _Chart
+    public partial interface _Chart
     {
         /// <summary>
         /// The four ints bound the cell rectangle the chart reads its data from, in the same
@@ -53,8 +50,7 @@ namespace FlexCell
         void SetSeriesColor([In] int Series, [In, ComAliasName("stdole.OLE_COLOR")] uint Color);
     }
 
-    [Guid("FCAA8A10-A780-41A7-A76D-A42B5976AC2F"), TypeLibType(((short) (0x10d0))), ComImport]
-    public interface _Column
+    public partial interface _Column
     {
         /// <summary>
         /// The SortConstants value goes across as its integer, so that enum's member order matters
@@ -66,8 +62,7 @@ namespace FlexCell
         void AutoFit();
     }
 
-    [TypeLibType(((short) (0x10d0))), Guid("38C2052E-4B2B-4DE3-9451-F612AC55B260"), ComImport]
-    public interface _ComboBox
+    public partial interface _ComboBox
     {
         [DispId(0x6003000b), MethodImpl(MethodImplOptions.InternalCall)]
         void AddItem([In, MarshalAs(UnmanagedType.BStr)] string Item);
@@ -97,9 +92,155 @@ namespace FlexCell
         void DropDown();
     }
 
-    [TypeLibType(((short) (0x10d0))), Guid("D3484FFA-A608-4943-A85E-E61D31CAF408"), ComImport]
-    public interface _Grid
+    public partial interface _Grid
     {
+        /// <summary>
+        /// The properties AxGrid reaches, in the order and with the DispIds AxGrid lists them. They
+        /// stand before the methods: their DispIds' low words (0x26-0x68) come before the methods'
+        /// (0xa5 on).
+        /// </summary>
+        [DispId(0x68030068)]
+        Cell ActiveCell { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x68030067)]
+        bool AllowUserReorderColumn { get; set; }
+        [DispId(0x68030066)]
+        bool AllowUserResizing { get; set; }
+        [DispId(0x68030065)]
+        bool AllowUserSort { get; set; }
+        [DispId(0x68030064)]
+        AppearanceConstants Appearance { get; set; }
+        [DispId(0x68030063)]
+        bool AutoRedraw { get; set; }
+        [DispId(0x68030062), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColor1 { get; set; }
+        [DispId(0x68030061), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColor2 { get; set; }
+        [DispId(0x68030060), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColorActiveCellSel { get; set; }
+        [DispId(0x6803005f), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColorBkg { get; set; }
+        [DispId(0x6803005e), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColorFixed { get; set; }
+        [DispId(0x6803005d), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColorFixedSel { get; set; }
+        [DispId(0x6803005c), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColorScrollBar { get; set; }
+        [DispId(0x6803005b), ComAliasName("stdole.OLE_COLOR")]
+        uint BackColorSel { get; set; }
+        [DispId(0x6803005a)]
+        bool BoldFixedCell { get; set; }
+        [DispId(0x68030059), ComAliasName("stdole.OLE_COLOR")]
+        uint BorderColor { get; set; }
+        [DispId(0x68030058)]
+        int BottomRow { get; }
+        [DispId(0x68030057)]
+        bool ButtonLocked { get; set; }
+        [DispId(0x68030056)]
+        Calendar Calendar { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x68030055), ComAliasName("stdole.OLE_COLOR")]
+        uint CellBorderColor { get; set; }
+        [DispId(0x68030054), ComAliasName("stdole.OLE_COLOR")]
+        uint CellBorderColorFixed { get; set; }
+        [DispId(0x68030053)]
+        int Cols { get; set; }
+        [DispId(0x68030052)]
+        DateFormatConstants DateFormat { get; set; }
+        [DispId(0x68030051)]
+        stdole.StdFont DefaultFont { [return: MarshalAs(UnmanagedType.Interface)] get; [param: MarshalAs(UnmanagedType.Interface)] set; }
+        [DispId(0x68030050)]
+        short DefaultRowHeight { get; set; }
+        [DispId(0x6803004f)]
+        bool DisplayClientBorder { get; set; }
+        [DispId(0x6803004e)]
+        bool DisplayErrorMessage { get; set; }
+        [DispId(0x6803004d)]
+        bool DisplayFocusRect { get; set; }
+        [DispId(0x6803004c)]
+        bool DisplayRowIndex { get; set; }
+        [DispId(0x6803004b)]
+        bool ShowResizeTips { get; set; }
+        [DispId(0x6803004a)]
+        bool Enabled { get; set; }
+        [DispId(0x68030049)]
+        MoveToConstants EnterKeyMoveTo { get; set; }
+        [DispId(0x68030048)]
+        bool ExtendLastCol { get; set; }
+        [DispId(0x68030047)]
+        string Filename { [return: MarshalAs(UnmanagedType.BStr)] get; }
+        [DispId(0x68030046)]
+        int FixedCols { get; set; }
+        [DispId(0x68030045)]
+        AppearanceConstants FixedRowColStyle { get; set; }
+        [DispId(0x68030044)]
+        int FixedRows { get; set; }
+        [DispId(0x68030043), ComAliasName("stdole.OLE_COLOR")]
+        uint ForeColorFixed { get; set; }
+        [DispId(0x68030042)]
+        int FrozenRows { get; set; }
+        [DispId(0x68030041)]
+        int FrozenCols { get; set; }
+        [DispId(0x68030040), ComAliasName("stdole.OLE_COLOR")]
+        uint GridColor { get; set; }
+        [DispId(-520)]
+        bool GridLiness { get; set; }
+        [DispId(0x6803003f)]
+        HPageBreaks HPageBreaks { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x6803003e)]
+        int hWnd { get; }
+        [DispId(0x6803003d)]
+        Images Images { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x6803003c)]
+        string LastErrorMessage { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(0x6803003b)]
+        int LeftCol { get; set; }
+        [DispId(0x6803003a)]
+        int MouseCol { get; }
+        [DispId(0x68030039)]
+        int MouseRow { get; }
+        [DispId(0x68030038)]
+        bool MultiSelect { get; set; }
+        [DispId(0x68030037)]
+        PageSetup PageSetup { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x68030036)]
+        bool ReadOnly { get; set; }
+        [DispId(0x68030035)]
+        FocusrectConstants ReadOnlyFocusRect { get; set; }
+        [DispId(0x68030034)]
+        ReportTitles ReportTitles { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        /// <summary>
+        /// The indexed RowHeight property, as get_/set_ methods like _ComboBox.get_ListItem. Its
+        /// DispId is the one AxGrid's list leaves free between ReportTitles and RightCol.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.InternalCall), SpecialName, DispId(0x68030033)]
+        int get_RowHeight([In] int Row);
+        [MethodImpl(MethodImplOptions.InternalCall), SpecialName, DispId(0x68030033)]
+        void set_RowHeight([In] int Row, [In] int Height);
+        [DispId(0x68030032)]
+        int RightCol { get; }
+        [DispId(0x68030031)]
+        int Rows { get; set; }
+        [DispId(0x68030030)]
+        ScrollBarsConstants ScrollBars { get; set; }
+        [DispId(0x6803002f)]
+        AppearanceConstants ScrollBarStyle { get; set; }
+        [DispId(0x6803002e)]
+        Selection Selection { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x6803002d)]
+        SelectionModeContrants SelectionMode { get; set; }
+        [DispId(0x6803002c), ComAliasName("stdole.OLE_COLOR")]
+        uint SelectionBorderColor { get; set; }
+        [DispId(0x6803002b)]
+        short SelLength { get; set; }
+        [DispId(0x6803002a)]
+        short SelStart { get; set; }
+        [DispId(0x68030029)]
+        int StartRowNumber { get; set; }
+        [DispId(0x68030028)]
+        int TopRow { get; set; }
+        [DispId(0x68030027)]
+        int TotalPages { get; }
+        [DispId(0x68030026)]
+        VPageBreaks VPageBreaks { [return: MarshalAs(UnmanagedType.Interface)] get; }
         /// <summary>
         /// Each accessor here returns a fresh COM wrapper. Callers holding many of them keep the
         /// native objects alive until the runtime callable wrappers are released.
@@ -204,8 +345,7 @@ namespace FlexCell
         bool SetRegisterInformation([In, MarshalAs(UnmanagedType.BStr)] string RegisteredOwner, [MarshalAs(UnmanagedType.BStr), In] string SerialNumber);
     }
 
-    [TypeLibType(((short) (0x10d0))), Guid("3B9C5609-02F4-44D1-86F0-F6C89E0621C8"), ComImport]
-    public interface _HPageBreaks
+    public partial interface _HPageBreaks
     {
         [DispId(0x60030002), MethodImpl(MethodImplOptions.InternalCall)]
         void Add([In] int Row);

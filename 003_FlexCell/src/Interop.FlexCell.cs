@@ -2,6 +2,7 @@
 
 namespace FlexCell
 {
+    using System.Reflection;
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
     using stdole;
@@ -58,6 +59,17 @@ namespace FlexCell
         Flat = 0,
         
         Fixed3D = 1,
+    }
+    
+    
+    /// <summary>
+    /// Neither a CalendarClass nor a _Calendar is declared in these files, so this GUID stands in
+    /// for the type library's one and there is no CoClass.
+    /// </summary>
+    [ComImport()]
+    [Guid("8DA4715D-C5F1-4D19-81A7-65622032BB50")]
+    public interface Calendar
+    {
     }
     
     
@@ -266,6 +278,27 @@ namespace FlexCell
     
     
     /// <summary>
+    /// No PageBreakClass is declared, so there is no CoClass here; the GUID is that of _PageBreak.
+    /// </summary>
+    [ComImport()]
+    [Guid("7F9A31B0-A16A-4F02-8234-A040FA8DC89B")]
+    public interface PageBreak : _PageBreak
+    {
+    }
+    
+    
+    /// <summary>
+    /// Neither a PageSetupClass nor a _PageSetup is declared in these files, so this GUID stands in
+    /// for the type library's one and there is no CoClass.
+    /// </summary>
+    [ComImport()]
+    [Guid("E3489EE0-2343-42DA-80D1-C803DD0223E2")]
+    public interface PageSetup
+    {
+    }
+    
+    
+    /// <summary>
     /// Numbers follow the Windows printer paper-size codes, so they are not in declaration order:
     /// EnvC5 is 28 while C3 and C4 are 29 and 30. cellPaperUser at 256 marks a custom size.
     /// </summary>
@@ -373,6 +406,49 @@ namespace FlexCell
     }
     
     
+    [ComImport()]
+    [Guid("F46680EB-3F45-4A61-ABF2-2E0EB720B5F5")]
+    [CoClass(typeof(RangeClass))]
+    public interface Range : _Range
+    {
+    }
+    
+    
+    /// <summary>
+    /// Neither a ReportTitleClass nor a _ReportTitle is declared in these files, so this GUID
+    /// stands in for the type library's one and there is no CoClass.
+    /// </summary>
+    [ComImport()]
+    [Guid("7D514FE4-9781-4C0A-91EF-456F640BCAA5")]
+    public interface ReportTitle
+    {
+    }
+    
+    
+    [ComImport()]
+    [Guid("418CE2D9-3BB0-4861-AFC9-0AF4D3C4C7C8")]
+    [CoClass(typeof(ReportTitlesClass))]
+    public interface ReportTitles : _ReportTitles
+    {
+    }
+    
+    
+    [ComImport()]
+    [Guid("1EBF2BE1-DCBA-433E-96F1-8543350C2FB3")]
+    [CoClass(typeof(SelectionClass))]
+    public interface Selection : _Selection
+    {
+    }
+    
+    
+    [ComImport()]
+    [Guid("7F1320EF-193B-48C7-8B46-590FEACCC999")]
+    [CoClass(typeof(VPageBreaksClass))]
+    public interface VPageBreaks : _VPageBreaks
+    {
+    }
+    
+    
     /// <summary>
     /// The hidden base interfaces declare no members here, so calls only reach the component
     /// through the coclass methods. Member order in a COM interface fixes its vtable slots.
@@ -381,7 +457,7 @@ namespace FlexCell
     [Guid("D1EAAB1C-AFE4-4425-844D-14A7CAB6500C")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Properties")]
-    public interface _Column
+    public partial interface _Column
     {
     }
     
@@ -417,7 +493,7 @@ namespace FlexCell
     [Guid("1E4B72A1-BC1F-4545-86DC-B4C79AAFF001")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Properties")]
-    public interface _Cell
+    public partial interface _Cell
     {
     }
     
@@ -444,7 +520,7 @@ namespace FlexCell
     [Guid("298BFB59-A198-40A0-9C47-198D3CABA5B5")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Item")]
-    public interface _Chart
+    public partial interface _Chart
     {
     }
     
@@ -453,7 +529,7 @@ namespace FlexCell
     [Guid("37DEE75F-D6C1-40C1-A205-8F240B9D2AF5")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Properties")]
-    public interface _Range
+    public partial interface _Range
     {
     }
     
@@ -462,7 +538,7 @@ namespace FlexCell
     [Guid("39F677F8-1D83-44BD-A9C1-A86679011BB7")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Value")]
-    public interface _Image
+    public partial interface _Image
     {
     }
     
@@ -471,7 +547,7 @@ namespace FlexCell
     [Guid("69640177-CE15-42B9-B4D0-C9849207C34B")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Properties")]
-    public interface _HPageBreaks
+    public partial interface _HPageBreaks
     {
     }
     
@@ -480,7 +556,7 @@ namespace FlexCell
     [Guid("6BC64FAE-E65A-4953-B527-9807DD12DCF3")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Item")]
-    public interface _ComboBox
+    public partial interface _ComboBox
     {
     }
     
@@ -489,7 +565,7 @@ namespace FlexCell
     [Guid("6BD28295-650E-485A-8BF2-57CA372E0B48")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Properties")]
-    public interface _Grid
+    public partial interface _Grid
     {
     }
     
@@ -507,7 +583,7 @@ namespace FlexCell
     [Guid("BCA3BA62-A49B-4A02-97E9-FE6189AB6F90")]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     [DefaultMember("Properties")]
-    public interface _Images
+    public partial interface _Images
     {
     }
     
@@ -638,6 +714,231 @@ namespace FlexCell
         // Interface: _Grid
         // Base interface for Grid
         #region _Grid Interface
+        [DispId(1745027176)]
+        public virtual extern Cell ActiveCell { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1745027175)]
+        public virtual extern bool AllowUserReorderColumn { get; set; }
+        
+        [DispId(1745027174)]
+        public virtual extern bool AllowUserResizing { get; set; }
+        
+        [DispId(1745027173)]
+        public virtual extern bool AllowUserSort { get; set; }
+        
+        [DispId(1745027172)]
+        public virtual extern AppearanceConstants Appearance { get; set; }
+        
+        [DispId(1745027171)]
+        public virtual extern bool AutoRedraw { get; set; }
+        
+        [DispId(1745027170)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColor1 { get; set; }
+        
+        [DispId(1745027169)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColor2 { get; set; }
+        
+        [DispId(1745027168)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColorActiveCellSel { get; set; }
+        
+        [DispId(1745027167)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColorBkg { get; set; }
+        
+        [DispId(1745027166)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColorFixed { get; set; }
+        
+        [DispId(1745027165)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColorFixedSel { get; set; }
+        
+        [DispId(1745027164)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColorScrollBar { get; set; }
+        
+        [DispId(1745027163)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColorSel { get; set; }
+        
+        [DispId(1745027162)]
+        public virtual extern bool BoldFixedCell { get; set; }
+        
+        [DispId(1745027161)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BorderColor { get; set; }
+        
+        [DispId(1745027160)]
+        public virtual extern int BottomRow { get; }
+        
+        [DispId(1745027159)]
+        public virtual extern bool ButtonLocked { get; set; }
+        
+        [DispId(1745027158)]
+        public virtual extern Calendar Calendar { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1745027157)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint CellBorderColor { get; set; }
+        
+        [DispId(1745027156)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint CellBorderColorFixed { get; set; }
+        
+        [DispId(1745027155)]
+        public virtual extern int Cols { get; set; }
+        
+        [DispId(1745027154)]
+        public virtual extern DateFormatConstants DateFormat { get; set; }
+        
+        [DispId(1745027153)]
+        public virtual extern stdole.StdFont DefaultFont { [return: MarshalAs(UnmanagedType.Interface)] get; [param: MarshalAs(UnmanagedType.Interface)] set; }
+        
+        [DispId(1745027152)]
+        public virtual extern short DefaultRowHeight { get; set; }
+        
+        [DispId(1745027151)]
+        public virtual extern bool DisplayClientBorder { get; set; }
+        
+        [DispId(1745027150)]
+        public virtual extern bool DisplayErrorMessage { get; set; }
+        
+        [DispId(1745027149)]
+        public virtual extern bool DisplayFocusRect { get; set; }
+        
+        [DispId(1745027148)]
+        public virtual extern bool DisplayRowIndex { get; set; }
+        
+        [DispId(1745027147)]
+        public virtual extern bool ShowResizeTips { get; set; }
+        
+        [DispId(1745027146)]
+        public virtual extern bool Enabled { get; set; }
+        
+        [DispId(1745027145)]
+        public virtual extern MoveToConstants EnterKeyMoveTo { get; set; }
+        
+        [DispId(1745027144)]
+        public virtual extern bool ExtendLastCol { get; set; }
+        
+        [DispId(1745027143)]
+        public virtual extern string Filename { [return: MarshalAs(UnmanagedType.BStr)] get; }
+        
+        [DispId(1745027142)]
+        public virtual extern int FixedCols { get; set; }
+        
+        [DispId(1745027141)]
+        public virtual extern AppearanceConstants FixedRowColStyle { get; set; }
+        
+        [DispId(1745027140)]
+        public virtual extern int FixedRows { get; set; }
+        
+        [DispId(1745027139)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint ForeColorFixed { get; set; }
+        
+        [DispId(1745027138)]
+        public virtual extern int FrozenRows { get; set; }
+        
+        [DispId(1745027137)]
+        public virtual extern int FrozenCols { get; set; }
+        
+        [DispId(1745027136)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint GridColor { get; set; }
+        
+        [DispId(-520)]
+        public virtual extern bool GridLiness { get; set; }
+        
+        [DispId(1745027135)]
+        public virtual extern HPageBreaks HPageBreaks { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1745027134)]
+        public virtual extern int hWnd { get; }
+        
+        [DispId(1745027133)]
+        public virtual extern Images Images { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1745027132)]
+        public virtual extern string LastErrorMessage { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+        
+        [DispId(1745027131)]
+        public virtual extern int LeftCol { get; set; }
+        
+        [DispId(1745027130)]
+        public virtual extern int MouseCol { get; }
+        
+        [DispId(1745027129)]
+        public virtual extern int MouseRow { get; }
+        
+        [DispId(1745027128)]
+        public virtual extern bool MultiSelect { get; set; }
+        
+        [DispId(1745027127)]
+        public virtual extern PageSetup PageSetup { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1745027126)]
+        public virtual extern bool ReadOnly { get; set; }
+        
+        [DispId(1745027125)]
+        public virtual extern FocusrectConstants ReadOnlyFocusRect { get; set; }
+        
+        [DispId(1745027124)]
+        public virtual extern ReportTitles ReportTitles { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        [SpecialName]
+        [DispId(1745027123)]
+        public virtual extern int get_RowHeight([In()] int Row);
+        
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        [SpecialName]
+        [DispId(1745027123)]
+        public virtual extern void set_RowHeight([In()] int Row, [In()] int Height);
+        
+        [DispId(1745027122)]
+        public virtual extern int RightCol { get; }
+        
+        [DispId(1745027121)]
+        public virtual extern int Rows { get; set; }
+        
+        [DispId(1745027120)]
+        public virtual extern ScrollBarsConstants ScrollBars { get; set; }
+        
+        [DispId(1745027119)]
+        public virtual extern AppearanceConstants ScrollBarStyle { get; set; }
+        
+        [DispId(1745027118)]
+        public virtual extern Selection Selection { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1745027117)]
+        public virtual extern SelectionModeContrants SelectionMode { get; set; }
+        
+        [DispId(1745027116)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint SelectionBorderColor { get; set; }
+        
+        [DispId(1745027115)]
+        public virtual extern short SelLength { get; set; }
+        
+        [DispId(1745027114)]
+        public virtual extern short SelStart { get; set; }
+        
+        [DispId(1745027113)]
+        public virtual extern int StartRowNumber { get; set; }
+        
+        [DispId(1745027112)]
+        public virtual extern int TopRow { get; set; }
+        
+        [DispId(1745027111)]
+        public virtual extern int TotalPages { get; }
+        
+        [DispId(1745027110)]
+        public virtual extern VPageBreaks VPageBreaks { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(1610809509)]
         [return: MarshalAs(UnmanagedType.Interface)]

@@ -5,8 +5,8 @@ namespace FlexCell {
     /// Interop view of the grid's picture list. The Guid and each DispId must match the component's
     /// type library, or calls bind to the wrong member.
     /// </summary>
-    [ComImport, Guid("7017244F-C18F-4E80-AA5B-0C6477C06EA5"), InterfaceType(ComInterfaceType.InterfaceIsDual), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
-    public interface _Images {
+    [InterfaceType(ComInterfaceType.InterfaceIsDual)]
+    public partial interface _Images {
         
         /// <summary>
         /// Loads a picture from a file and stores it under Key.

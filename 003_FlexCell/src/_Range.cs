@@ -4,8 +4,8 @@ namespace FlexCell {
     /// <summary>
     /// Interop view of a cell range. Every member acts on the whole range and returns nothing.
     /// </summary>
-    [ComImport, InterfaceType(ComInterfaceType.InterfaceIsDual), Guid("178C2D7F-D27C-4339-87A0-BC575C21E0C1"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
-    public interface _Range {
+    [InterfaceType(ComInterfaceType.InterfaceIsDual)]
+    public partial interface _Range {
         
         [DispId(1610809369)]
         void Selected();
