@@ -101,6 +101,13 @@ Module Harness
     End Function
 
     ''' <summary>
+    ''' The open window of the given kind, the newest first.
+    ''' </summary>
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().LastOrDefault()
+    End Function
+
+    ''' <summary>
     ''' Runs SQL on the test's database and hands back the first column of each row.
     ''' </summary>
     Public Function Rows(ByVal Sql As String) As List(Of String)
