@@ -71,16 +71,18 @@ Module Harness
     End Sub
 
     ''' <summary>
-    ''' A fresh copy of the empty database that the build makes from the schema, opened and put
+    ''' A fresh database made from the schema, opened and put
     ''' where the program holds its connection after a successful open.
     ''' </summary>
     Public Sub FreshDatabase()
         If Access.Connection IsNot Nothing AndAlso Access.Connection.Connect IsNot Nothing Then Access.Connection.Connect.Close()
         Dim DBFile As String = Path.Combine(Path.GetTempPath(), "selmevo-test-" & Guid.NewGuid.ToString("N") & ".mdb")
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "selmevo.mdb"), DBFile)
+        File.WriteAllBytes(DBFile, {})
         Dim Opened As Almenex.Connection = FormatterServices.GetUninitializedObject(GetType(Almenex.Connection))
         Opened.Connect = New OleDb.OleDbConnection("provider=microsoft.Jet.OLEDB.4.0;Data Source= " & DBFile)
         Opened.Connect.Open()
+        Dim Schema As New OleDb.OleDbCommand(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql")), Opened.Connect)
+        Schema.ExecuteNonQuery()
         Opened.IsOpened = True
         Access.Connection = Opened
     End Sub
