@@ -1,4 +1,6 @@
+Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' The program's start: the database folder, the toolbar and printing.
@@ -26,5 +28,59 @@ Public Class StartTests
         Finally
             File.Delete(PathFile)
         End Try
+    End Sub
+    ''' <summary>
+    ''' A start-screen tile opens its window; the side links follow the toolbar and click through it.
+    ''' </summary>
+    <Fact>
+    Public Sub TileOpensItsWindowAndTheSideLinksActOnIt()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Click(OpenForm(Of BackPicture)().PictureBox9, "OnClick", EventArgs.Empty)
+               Pump()
+               Assert.IsType(Of Employee)(Frm.ActiveMdiChild)
+               Assert.True(Frm.Tools1.Link(1))
+               Assert.False(Frm.Tools1.Link(2))
+               Dim AddLink As LinkLabel = Frm.Tools1.Controls.OfType(Of LinkLabel).First(Function(l) l.Text = "添加")
+               Click(AddLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(AddLink.Links(0)))
+               Assert.NotNull(OpenForm(Of EmployeeEdit)())
+               OpenForm(Of EmployeeEdit)().Close()
+           End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Printer lays the rows out under the title and header, going on to a new page when one is full.
+    ''' </summary>
+    <Fact>
+    Public Sub PrinterPrintsEveryRowOverAsManyPagesAsItNeeds()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Dim List As New ListView
+               List.Columns.Add("编号") : List.Columns.Add("名称")
+               For i As Integer = 1 To 120
+                   List.Items.Add(i.ToString).SubItems.Add("项目" & i)
+               Next
+               Dim Closer As New Timer With {.Interval = 300}
+               AddHandler Closer.Tick, Sub() If OpenForm(Of PrintPreviewDialog)() IsNot Nothing Then OpenForm(Of PrintPreviewDialog)().Close()
+               Closer.Start()
+               Frm.PrinterFieldsSize("100,200", 2)
+               Frm.Printer("测试", "编号      名称", List)
+               Closer.Stop()
+               Dim Counts As New List(Of Integer)
+               For Each Rows As Integer In {120, 1}
+                   While List.Items.Count > Rows
+                       List.Items.RemoveAt(0)
+                   End While
+                   Dim Pages As New PreviewPrintController
+                   Frm.PrintDocument1.PrintController = Pages
+                   Frm.PrintDocument1.Print()
+                   Counts.Add(Pages.GetPreviewPageInfo().Length)
+               Next
+               Assert.Equal({3, 1}, Counts)
+           End Sub)
+    End Sub
+
+    Private Sub Click(ByVal Target As Control, ByVal Handler As String, ByVal e As EventArgs)
+        Target.GetType.GetMethod(Handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {e})
     End Sub
 End Class
