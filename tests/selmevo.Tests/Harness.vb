@@ -93,7 +93,7 @@ Module Harness
     Public Function Main() As MainFrm
         FreshDatabase()
         For Each Child As Form In Global.selmevo.My.MyProject.Forms.MainFrm.MdiChildren
-            Child.Close()
+            If Not TypeOf Child Is BackPicture Then Child.Close()
         Next
         Global.selmevo.My.MyProject.Forms.MainFrm.Show()
         Messages.Clear()
