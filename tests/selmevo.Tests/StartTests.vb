@@ -80,6 +80,40 @@ Public Class StartTests
            End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Every menu item opens its window: the modules as child windows, the rest as dialogs.
+    ''' </summary>
+    <Fact>
+    Public Sub EachMenuItemOpensItsWindow()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Dim Expected As New Dictionary(Of ToolStripMenuItem, Type) From {
+                   {Frm.ToolStripMenuItem10, GetType(Employee)}, {Frm.配件档案ToolStripMenuItem, GetType(Material)},
+                   {Frm.ToolStripMenuItem9, GetType(HairdressingObj)}, {Frm.ToolStripMenuItem13, GetType(MemberCard)},
+                   {Frm.配件采购CToolStripMenuItem, GetType(Buy)}, {Frm.采购退货ToolStripMenuItem, GetType(BackBuy)},
+                   {Frm.ToolStripMenuItem3, GetType(Sale)}, {Frm.材料自用ToolStripMenuItem, GetType(Manoeuvre)},
+                   {Frm.ToolStripMenuItem11, GetType(HairdressingOrder)}, {Frm.库存CToolStripMenuItem, GetType(InWaMaterial)},
+                   {Frm.财务ToolStripMenuItem, GetType(CountMoney)}, {Frm.采购排行榜ToolStripMenuItem, GetType(BuySorted)},
+                   {Frm.美容项目排行榜ToolStripMenuItem, GetType(HairdressingSorted)}, {Frm.项目统计ToolStripMenuItem, GetType(HairdressingObjDetail)},
+                   {Frm.项目清单ToolStripMenuItem, GetType(HairdressingObjList)}, {Frm.数据库路径ToolStripMenuItem, GetType(SetDBPath)}}
+               Dim Seen As New List(Of Type)
+               Dim Watch As New Timer With {.Interval = 300}
+               AddHandler Watch.Tick, Sub()
+                                          For Each Opened As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                              Seen.Add(Opened.GetType)
+                                              If Opened.Modal AndAlso Not TypeOf Opened Is MainFrm Then Opened.Close()
+                                          Next
+                                      End Sub
+               Watch.Start()
+               For Each Item As KeyValuePair(Of ToolStripMenuItem, Type) In Expected
+                   Item.Key.PerformClick()
+                   Pump(350)
+               Next
+               Watch.Stop()
+               Assert.Empty(Expected.Values.Except(Seen))
+           End Sub)
+    End Sub
+
     Private Sub Click(ByVal Target As Control, ByVal Handler As String, ByVal e As EventArgs)
         Target.GetType.GetMethod(Handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {e})
     End Sub
