@@ -132,8 +132,8 @@ Friend Class BackBuy
         Try
             Dim myData As OleDb.OleDbDataReader = OrderCommand("select 单号,供应商名称,退货员,总额,已收,日期,说明 from 采购退货记录 Where 单号=?").ExecuteReader()
             If myData.Read Then
-                ' OrderID is a drop-down list, so the number is added to its items before it is shown.
-                EditRecord.OrderID.Items.Add(myData("单号") & "")
+                ' OrderID is a drop-down list, so a number that is not among its purchase orders is added before it is shown.
+                If EditRecord.OrderID.FindStringExact(myData("单号") & "") < 0 Then EditRecord.OrderID.Items.Add(myData("单号") & "")
                 EditRecord.OrderID.Text = myData("单号") & ""
                 EditRecord.ProviderName.Text = myData("供应商名称") & ""
                 EditRecord.CmbDutyMan.Text = myData("退货员") & ""
@@ -146,7 +146,7 @@ Friend Class BackBuy
             End If
             myData.Close()
 
-            Dim myDataAdapter As New OleDb.OleDbDataAdapter(OrderCommand("select 配件编号,配件名称,数量,单价,总额 from 采购退货配件材料 Where 单号=?"))
+            Dim myDataAdapter As New OleDb.OleDbDataAdapter("", Access.Connection.Connect) With {.SelectCommand = OrderCommand("select 配件编号,配件名称,数量,单价,总额 from 采购退货配件材料 Where 单号=?")}
             Dim myData1 As New DataSet()
             myDataAdapter.Fill(myData1)
             Dim myItem As ListViewItem

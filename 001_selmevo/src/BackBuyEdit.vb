@@ -97,6 +97,11 @@ Public Class BackBuyEdit
         While MatData.Read
             CmbDutyMan.Items.Add(MatData.Item("姓名"))
         End While
+        ' The purchase orders not yet returned follow the browse entry; choosing one loads it as the return.
+        Dim BuyData As OleDb.OleDbDataReader = OperatData.GetRecords("select 单号 from 采购记录 where 单号 not in (select 单号 from 采购退货记录)")
+        While BuyData.Read
+            OrderID.Items.Add(BuyData.Item("单号") & "")
+        End While
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -128,8 +133,38 @@ Public Class BackBuyEdit
         Next
     End Sub
 
+    ''' <summary>
+    ''' Fills the supplier and the lines, at their purchase price, from the chosen purchase order;
+    ''' the return price can then be changed per line.
+    ''' </summary>
     Private Sub OrderID_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OrderID.SelectedIndexChanged
-
+        If OrderID.Text = "[浏览....]" Then Exit Sub
+        Try
+            Dim Cmd As New OleDb.OleDbCommand("select 供应商名称 from 采购记录 where 单号=?", Access.Connection.Connect)
+            Cmd.Parameters.AddWithValue("?", OrderID.Text)
+            ProviderName.Text = Cmd.ExecuteScalar() & ""
+            Dim Adp As New OleDb.OleDbDataAdapter("select 配件编号,配件名称,数量,单价,总额 from 采购配件材料 where 单号=?", Access.Connection.Connect)
+            Adp.SelectCommand.Parameters.AddWithValue("?", OrderID.Text)
+            Dim Ds As New DataSet()
+            Adp.Fill(Ds)
+            ListView1.Items.Clear()
+            Dim AmountAll As Long = 0
+            For M = 0 To Ds.Tables(0).Rows.Count - 1
+                Dim myItem As New ListViewItem(Trim(Ds.Tables(0).Rows(M)(0) & ""), M)
+                For N = 1 To Ds.Tables(0).Columns.Count - 1
+                    If IsNumeric(Trim(Ds.Tables(0).Rows(M)(N) & "")) Then
+                        myItem.SubItems.Add(CStr(CDbl(Ds.Tables(0).Rows(M)(N) & "")))
+                    Else
+                        myItem.SubItems.Add(Trim(Ds.Tables(0).Rows(M)(N) & ""))
+                    End If
+                Next
+                ListView1.Items.AddRange(New ListViewItem() {myItem})
+                AmountAll = AmountAll + Val(myItem.SubItems(4).Text)
+            Next
+            AllCount.Text = AmountAll
+        Catch ex As Exception
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
+        End Try
     End Sub
 
     ''' <summary>

@@ -28,7 +28,7 @@ Public Class BuyFind
     Sub FillCarFind()
         Dim ConStr As String
         Try
-            ConStr = "select 单号,供应商编号,供应商名称,导购员 ,总额,已付,日期,状态,说明 from 采购记录 Where " & SQLStr
+            ConStr = "select 单号,供应商名称,导购员 ,总额,已付,日期,状态,说明 from 采购记录 Where " & SQLStr
             Dim adpUSER As Data.OleDb.OleDbDataAdapter = New OleDbDataAdapter(ConStr, Connection.Connect)
             For Each Param As String In SQLParams
                 ' OLE DB binds "?" by position, not name, so SQLParams must keep the same order as
