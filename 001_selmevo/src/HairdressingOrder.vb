@@ -167,6 +167,7 @@ Public Class HairdressingOrder
         Dim dr As OleDb.OleDbDataReader = OperatData.GetRecords(SearchInRecordString)
         If dr.Read Then
             Access.HairdressingOrderMessageEdit.OrderID.Text = (dr("单号") & "")
+            Access.HairdressingOrderMessageEdit.CmbMemberCard.Items.Add(dr("会员卡号") & "")
             Access.HairdressingOrderMessageEdit.CmbMemberCard.Text = (dr("会员卡号") & "")
             Access.HairdressingOrderMessageEdit.GuestName.Text = (dr("客户名称") & "")
             Access.HairdressingOrderMessageEdit.CmbDutyMan.Text = (dr("业务员") & "")

@@ -60,7 +60,6 @@ Public Class HairdressingOrderEdit
         End If
 
 
-        SaveMaterial()
 
         If IsAddRecord = True Then         '如果是添加新记录
 
@@ -70,6 +69,7 @@ Public Class HairdressingOrderEdit
                 OrderID.Focus()
                 Exit Sub
             End If
+            SaveMaterial()
 
             If OperatData.InsertRecords("insert into 美容记录 (单号,会员卡号,客户名称,业务员,总额,已收,日期,状态,说明 )  values ( '" & Replace(Trim(OrderID.Text), "'", "''") & "','" & Replace(Trim(CmbMemberCard.Text), "'", "''") & "','" & Replace(Trim(GuestName.Text), "'", "''") & "','" & Replace(Trim(CmbDutyMan.Text), "'", "''") & "'," & Val(AllCount.Text) & "," & Val(AlreadyGet.Text) & ",'" & Trim(DTHappen.Text) & "','未审','" & Replace(Trim(Explain.Text), "'", "''") & "')") Then '添加新记录
                 MainFrm.ToolMenuReFresh.PerformClick()
@@ -89,6 +89,7 @@ Public Class HairdressingOrderEdit
 
                 Exit Sub
             End If
+            SaveMaterial()
 
 
 
