@@ -7,9 +7,9 @@ Public Class HairdressingObjDetail
         Dim Sql As String
 
         ' Grouping includes 日期, so a service appears once per date and billing method, not once
-        ' overall. 总额 is summed undiscounted, as the printed header 总额(未折) says. The select order matches
+        ' overall. The discount is in tenths: 折扣 8 on 总额 100 gives 80. The select order matches
         ' the five list columns.
-        Sql = "select 项目编号,项目名称,sum(次数),sum(总额) ,计费方式 from 美容记录项目详细 Group by 项目编号,计费方式,日期,项目名称"
+        Sql = "select 项目编号,项目名称,sum(次数),sum(折扣*总额/10) ,计费方式 from 美容记录项目详细 Group by 项目编号,计费方式,日期,项目名称"
 
         Try
             Dim da As New OleDbDataAdapter(Sql, Connection.Connect)

@@ -18,11 +18,11 @@ Public Class StatisticsTests
     End Function
 
     <Fact>
-    Public Sub ItemTotalsAddUpEachServiceUndiscounted()
+    Public Sub ItemTotalsAddUpEachServiceAtItsDiscount()
         Ui(Sub()
                Seeded().项目统计ToolStripMenuItem.PerformClick()
                Pump()
-               Assert.Equal({"A01 洗发 2 60 计次", "A02 护理 3 150 计次"}, Lines(OpenForm(Of HairdressingObjDetail)().ListView1))
+               Assert.Equal({"A01 洗发 2 24 计次", "A02 护理 3 120 计次"}, Lines(OpenForm(Of HairdressingObjDetail)().ListView1))
            End Sub)
     End Sub
 
