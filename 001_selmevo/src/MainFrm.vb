@@ -147,10 +147,12 @@ Public Class MainFrm
     ''' button does.
     ''' </summary>
     Private Sub Tools1_LinkClick(ByVal Index As Integer) Handles Tools1.LinkClick
+        ' Mono's PerformClick runs a disabled button too, and saves and deletes turn edit and delete
+        ' off without their links.
         Select Case Index
             Case 1 : ToolAdd.PerformClick()
-            Case 2 : ToolEdit.PerformClick()
-            Case 3 : ToolDel.PerformClick()
+            Case 2 : If ToolEdit.Enabled Then ToolEdit.PerformClick()
+            Case 3 : If ToolDel.Enabled Then ToolDel.PerformClick()
             Case 4 : ToolFind.PerformClick()
         End Select
     End Sub

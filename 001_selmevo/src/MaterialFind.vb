@@ -26,6 +26,9 @@ Public Class MaterialFind
             SQLParams.Add("%" + Trim(Model.Text) + "%")
         End If
         FillCarFind()
+        ' The list was refilled with no row picked, so edit and delete go off as after a save.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
         Me.Close()
     End Sub
 

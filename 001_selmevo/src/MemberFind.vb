@@ -22,6 +22,9 @@ Public Class MemberFind
             SQLParams.Add("%" + Trim(CmbCardType.Text) + "%")
         End If
         FillCarFind()
+        ' The list was refilled with no row picked, so edit and delete go off as after a save.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
         Me.Close()
     End Sub
 

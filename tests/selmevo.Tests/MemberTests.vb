@@ -1,0 +1,80 @@
+''' <summary>
+''' Member cards (会员信息), opened from the main window's 会员档案.
+''' </summary>
+Public Class MemberTests
+    <Fact>
+    Public Sub AddRefusesAnEmptyOrTakenCardThenSavesAndShowsTheCard()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Seed("insert into 会员信息 (卡号,客户名称,发卡日期,身份证号) values ('C00','','','')")
+               Frm.ToolStripMenuItem13.PerformClick()
+               Pump()
+               OnModal(Of MemberEdit)(Sub(Edit)
+                                          Edit.Button2.PerformClick()
+                                          Edit.MemberCard.Text = "C00"
+                                          Edit.Button2.PerformClick()
+                                          Edit.MemberCard.Text = "C01"
+                                          Edit.CmbCardType.Text = "金卡"
+                                          Edit.GuestName.Text = "王女士"
+                                          Edit.SurplusValue.Text = "500"
+                                          Edit.Button2.PerformClick()
+                                      End Sub)
+               Frm.ToolAdd.PerformClick()
+               Pump()
+               Assert.Equal({"卡号不能为空！", "此卡号已经存在，请重新输入！", "添加会员信息成功！"}, Messages)
+               Assert.Equal({"C01|金卡|王女士|500.0|10.0"}, Rows("select 卡号 || '|' || 卡类型 || '|' || 客户名称 || '|' || 卡余额 || '|' || 折扣 from 会员信息 where 卡号 > 'C00'"))
+               Dim List As MemberCard = OpenForm(Of MemberCard)()
+               ClickRow(List.ListView1, 1)
+               Assert.Equal({"王女士", "500", "正常"}, {List.GuestName.Text, List.SurplusValue.Text, List.Appearance.Text})
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditKeepsTheIssueDateOfTheClickedCardAndDeleteRemovesIt()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Frm.ToolStripMenuItem13.PerformClick()
+               OnModal(Of MemberEdit)(Sub(Edit)
+                                          Edit.MemberCard.Text = "C01"
+                                          Edit.DTIssueCard.Value = #3/5/2005#
+                                          Edit.Button2.PerformClick()
+                                      End Sub)
+               Frm.ToolAdd.PerformClick()
+               Pump()
+               Dim List As MemberCard = OpenForm(Of MemberCard)()
+               ClickRow(List.ListView1, 0)
+               OnModal(Of MemberEdit)(Sub(Edit)
+                                          Edit.GuestName.Text = "王女士"
+                                          Edit.Button2.PerformClick()
+                                      End Sub)
+               Frm.ToolEdit.PerformClick()
+               Pump()
+               Assert.Equal({"王女士"}, Rows("select 客户名称 from 会员信息"))
+               ClickRow(List.ListView1, 0)
+               Assert.Equal(#3/5/2005#, CDate(List.DTIssueCard.Text))
+               Frm.ToolDel.PerformClick()
+               Pump()
+               Assert.Empty(Rows("select 卡号 from 会员信息"))
+               Assert.Empty(List.ListView1.Items)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MemberFindNarrowsTheListAndTurnsEditAndDeleteOff()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Seed("insert into 会员信息 (卡号,客户名称,卡类型,发卡日期,身份证号) values ('C01','王女士','金卡','',''),('C02','李女士','银卡','','')")
+               Frm.ToolStripMenuItem13.PerformClick()
+               Pump()
+               Dim List As ListView = OpenForm(Of MemberCard)().ListView1
+               ClickRow(List, 0)
+               OnModal(Of MemberFind)(Sub(Find)
+                                          Find.CmbCardType.Text = "银卡"
+                                          Find.Button2.PerformClick()
+                                      End Sub)
+               Frm.ToolFind.PerformClick()
+               Assert.Equal({"C02"}, List.Items.Cast(Of ListViewItem).Select(Function(Item) Item.Text))
+               Assert.False(Frm.ToolEdit.Enabled Or Frm.ToolDel.Enabled)
+           End Sub)
+    End Sub
+End Class
