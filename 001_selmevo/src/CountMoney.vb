@@ -148,7 +148,8 @@ Public Class CountMoney
     End Sub
 
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click
-
+        MainFrm.PrinterFieldsSize("99,96,91,106", 4)
+        MainFrm.Printer("财务统计", "项目用途          金额              类型             交易", ListView1)
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click

@@ -174,6 +174,7 @@ Public Class Manoeuvre
         If Reader.Read Then
             ManoeuvreTargetForm.OrderID.Text = Reader("单号") & ""
             ManoeuvreTargetForm.GuestName.Text = Reader("客户名称") & ""
+            ManoeuvreTargetForm.CmbDutyMan.Items.Add(Reader("业务员") & "")
             ManoeuvreTargetForm.CmbDutyMan.Text = Reader("业务员") & ""
             ManoeuvreTargetForm.AllCount.Text = Reader("总额") & ""
             ManoeuvreTargetForm.DTHappen.Text = Reader("日期") & ""
@@ -323,7 +324,7 @@ Public Class Manoeuvre
         MainFrm.Tools2.Link(4) = MainFrm.ToolPrint.Enabled
     End Sub
 
-    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click
+    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click, ToolPrint.Click
         ' Six widths for the six list columns, and the count argument matches them.
         MainFrm.PrinterFieldsSize("90,115,100,110,110,100", 6)
         ' The header text follows the list's column order and is spaced to line up with the widths
@@ -361,6 +362,7 @@ Public Class Manoeuvre
         If Reader.Read Then
             ManoeuvreTargetForm.OrderID.Text = Reader("单号") & ""
             ManoeuvreTargetForm.GuestName.Text = Reader("客户名称") & ""
+            ManoeuvreTargetForm.CmbDutyMan.Items.Add(Reader("业务员") & "")
             ManoeuvreTargetForm.CmbDutyMan.Text = Reader("业务员") & ""
             ManoeuvreTargetForm.AllCount.Text = Reader("总额") & ""
             ManoeuvreTargetForm.DTHappen.Text = Reader("日期") & ""

@@ -125,9 +125,12 @@ Public Class ManoeuvreEdit
         Me.Top = Me.Top - 50
         '加载业务员
         Dim Rs As Data.OleDb.OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
+        ' Manoeuvre sets the edited order's 业务员 before ShowDialog runs this; it is chosen again after the reload.
+        Dim DutyMan As String = CmbDutyMan.Text
         CmbDutyMan.Items.Clear()
         Do While Rs.Read
             CmbDutyMan.Items.Add(Rs("姓名"))
         Loop
+        CmbDutyMan.Text = DutyMan
     End Sub
 End Class

@@ -20,7 +20,7 @@ Public Class ManoeuvreFind
     End Sub
 
     Public Sub FillCarFind()
-        Dim SQL As String = "select 单号,客户名称,总额,日期,状态 from 调拨记录 Where " + SQLStr
+        Dim SQL As String = "select 单号,业务员,客户名称,总额,日期,状态 from 调拨记录 Where " + SQLStr
         Try
             Dim oleDAC As New OleDbDataAdapter(SQL, Access.Connection.Connect)
             Dim oleDSet As New DataSet
