@@ -74,8 +74,7 @@ Public Class MainFrm
     End Sub
 
     Private Sub 材料自用ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 材料自用ToolStripMenuItem.Click
-        ManoeuvreMessage = New Manoeuvre
-        ManoeuvreMessage.ShowDialog(Me)
+        ManoeuvreMessage = ShowChild(New Manoeuvre)
     End Sub
 
     Private Sub ToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem11.Click
@@ -87,18 +86,15 @@ Public Class MainFrm
     End Sub
 
     Private Sub 财务ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 财务ToolStripMenuItem.Click
-        Dim FormToRun As New CountMoney
-        FormToRun.ShowDialog(Me)
+        ShowChild(New CountMoney)
     End Sub
 
     Private Sub 采购排行榜ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 采购排行榜ToolStripMenuItem.Click
-        Dim FormToRun As New BuySorted
-        FormToRun.ShowDialog(Me)
+        ShowChild(New BuySorted)
     End Sub
 
     Private Sub 美容项目排行榜ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 美容项目排行榜ToolStripMenuItem.Click
-        Dim FormToRun As New HairdressingSorted
-        FormToRun.ShowDialog(Me)
+        ShowChild(New HairdressingSorted)
     End Sub
 
     Private Sub 项目统计ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 项目统计ToolStripMenuItem.Click
