@@ -31,6 +31,29 @@ Module Access
     End Function
 
     ''' <summary>
+    ''' A command on the program's connection with the values bound in order to its '?' marks.
+    ''' </summary>
+    Public Function NewCommand(ByVal Sql As String, ByVal ParamArray Values() As Object) As OleDb.OleDbCommand
+        NewCommand = New OleDb.OleDbCommand(Sql, Connection.Connect)
+        For Each Value As Object In Values
+            NewCommand.Parameters.AddWithValue("?", Value)
+        Next
+    End Function
+
+    ''' <summary>
+    ''' Runs an insert or update and returns the rows it changed. A failure shows a message and
+    ''' counts as no row, as Almenex.Operation does.
+    ''' </summary>
+    Public Function SaveRecord(ByVal Sql As String, ByVal ParamArray Values() As Object) As Integer
+        Try
+            Return NewCommand(Sql, Values).ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox("无法保存记录！", MsgBoxStyle.Information, "提示")
+            Return 0
+        End Try
+    End Function
+
+    ''' <summary>
     ''' A copy of the list for printing, with a last row 合计 that adds up each column whose
     ''' values are all numbers.
     ''' </summary>

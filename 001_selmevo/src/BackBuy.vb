@@ -35,9 +35,7 @@ Friend Class BackBuy
     ''' A statement on the shared connection with the selected return's 单号 bound to its one '?'.
     ''' </summary>
     Private Function OrderCommand(ByVal Sql As String) As OleDb.OleDbCommand
-        Dim Cmd As New OleDb.OleDbCommand(Sql, Access.Connection.Connect)
-        Cmd.Parameters.AddWithValue("?", Trim(Me.ListView1.FocusedItem.Text & ""))
-        Return Cmd
+        Return NewCommand(Sql, Trim(Me.ListView1.FocusedItem.Text & ""))
     End Function
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
@@ -146,7 +144,7 @@ Friend Class BackBuy
             End If
             myData.Close()
 
-            Dim myDataAdapter As New OleDb.OleDbDataAdapter("", Access.Connection.Connect) With {.SelectCommand = OrderCommand("select 配件编号,配件名称,数量,单价,总额 from 采购退货配件材料 Where 单号=?")}
+            Dim myDataAdapter As New OleDb.OleDbDataAdapter(OrderCommand("select 配件编号,配件名称,数量,单价,总额 from 采购退货配件材料 Where 单号=?"))
             Dim myData1 As New DataSet()
             myDataAdapter.Fill(myData1)
             Dim myItem As ListViewItem

@@ -140,11 +140,8 @@ Public Class BackBuyEdit
     Private Sub OrderID_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OrderID.SelectedIndexChanged
         If OrderID.Text = "[浏览....]" Then Exit Sub
         Try
-            Dim Cmd As New OleDb.OleDbCommand("select 供应商名称 from 采购记录 where 单号=?", Access.Connection.Connect)
-            Cmd.Parameters.AddWithValue("?", OrderID.Text)
-            ProviderName.Text = Cmd.ExecuteScalar() & ""
-            Dim Adp As New OleDb.OleDbDataAdapter("select 配件编号,配件名称,数量,单价,总额 from 采购配件材料 where 单号=?", Access.Connection.Connect)
-            Adp.SelectCommand.Parameters.AddWithValue("?", OrderID.Text)
+            ProviderName.Text = NewCommand("select 供应商名称 from 采购记录 where 单号=?", OrderID.Text).ExecuteScalar() & ""
+            Dim Adp As New OleDb.OleDbDataAdapter(NewCommand("select 配件编号,配件名称,数量,单价,总额 from 采购配件材料 where 单号=?", OrderID.Text))
             Dim Ds As New DataSet()
             Adp.Fill(Ds)
             ListView1.Items.Clear()

@@ -6,35 +6,10 @@ Public Class MaterialEdit
     ''' </summary>
     Public KeyString As String = ""
 
-    ''' <summary>
-    ''' Makes a command on the program's connection with the values bound to its '?' marks in
-    ''' order.
-    ''' </summary>
-    Private Function NewCommand(ByVal sql As String, ByVal ParamArray values() As Object) As OleDb.OleDbCommand
-        Dim cmd As New OleDb.OleDbCommand(sql, Access.Connection.Connect)
-        For Each value As Object In values
-            cmd.Parameters.AddWithValue("?", value)
-        Next
-        Return cmd
-    End Function
-
     Private Function IDExists(ByVal id As String) As Boolean
         Dim reader As OleDb.OleDbDataReader = NewCommand("select 编号 from 配件材料 where 编号=?", id).ExecuteReader()
         IDExists = reader.Read()
         reader.Close()
-    End Function
-
-    ''' <summary>
-    ''' Runs the insert or update and returns the rows it changed. A failure shows a message and
-    ''' counts as no row, as Almenex.Operation does.
-    ''' </summary>
-    Private Function SaveRecord(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
-        Try
-            Return NewCommand(sql, values).ExecuteNonQuery()
-        Catch ex As Exception
-            MsgBox("保存配件材料时出错！", MsgBoxStyle.Information, "提示")
-            Return 0
-        End Try
     End Function
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

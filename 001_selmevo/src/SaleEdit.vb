@@ -8,17 +8,6 @@ Public Class SaleEdit
     Public KeyString As String = ""
 
     ''' <summary>
-    ''' A statement on the shared connection with Values bound in order to its '?' marks.
-    ''' </summary>
-    Private Function NewCommand(ByVal Sql As String, ByVal ParamArray Values() As Object) As OleDb.OleDbCommand
-        Dim Cmd As New OleDb.OleDbCommand(Sql, Access.Connection.Connect)
-        For Each Value As Object In Values
-            Cmd.Parameters.AddWithValue("?", Value)
-        Next
-        Return Cmd
-    End Function
-
-    ''' <summary>
     ''' The checks run before anything is written, so a refused number leaves the lines of the
     ''' order that already holds it untouched.
     ''' </summary>

@@ -10,6 +10,11 @@ namespace System.Data.OleDb
             SelectCommand = new OleDbCommand(selectCommandText, selectConnection);
         }
 
+        public OleDbDataAdapter(OleDbCommand selectCommand)
+        {
+            SelectCommand = selectCommand;
+        }
+
         public new OleDbCommand SelectCommand
         {
             get => (OleDbCommand)base.SelectCommand;
