@@ -41,9 +41,21 @@ Public Class MainFrm
             End If
         Next
         Child.MdiParent = Me
+        AddHandler Child.FormClosed, Sub() BeginInvoke(New MethodInvoker(AddressOf MainFrm_MdiChildActivate))
         Child.Show()
         Return Child
     End Function
+
+    ''' <summary>
+    ''' The children hand their items to the toolbar when they are activated, but under Mono a child
+    ''' that becomes the active one, by a switch or when the child over it closes, gets no
+    ''' Activated: the main window raises it.
+    ''' </summary>
+    Private Sub MainFrm_MdiChildActivate() Handles Me.MdiChildActivate
+        If ActiveMdiChild IsNot Nothing Then
+            GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ActiveMdiChild, {EventArgs.Empty})
+        End If
+    End Sub
 
     Private Sub ToolStripMenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem10.Click
         ShowChild(New Employee)

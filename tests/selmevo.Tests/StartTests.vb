@@ -45,6 +45,15 @@ Public Class StartTests
                Click(AddLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(AddLink.Links(0)))
                Assert.NotNull(OpenForm(Of EmployeeEdit)())
                OpenForm(Of EmployeeEdit)().Close()
+               ' Another module over it, then closed: the toolbar comes back to the staff window.
+               Frm.采购排行榜ToolStripMenuItem.PerformClick()
+               Pump()
+               Assert.False(Frm.ToolAdd.Enabled)
+               OpenForm(Of BuySorted)().Close()
+               Pump()
+               Frm.ToolAdd.PerformClick()
+               Assert.NotNull(OpenForm(Of EmployeeEdit)())
+               OpenForm(Of EmployeeEdit)().Close()
            End Sub)
     End Sub
 
