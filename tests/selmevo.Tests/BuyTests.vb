@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Purchases (采购记录) and purchase returns (采购退货记录), opened from the main window.
 ''' </summary>
@@ -7,16 +5,14 @@ Public Class BuyTests
     ''' <summary>
     ''' Materials M1 at 10 and M2 at 25; order P1 of 2 M1 and 3 M2 (95), order P2 of 10 M1 (100).
     ''' </summary>
-    Private Shared Sub Seed()
-        For Each Sql As String In {"insert into 配件材料 (编号,名称,进价,售价) values ('M1','洗发水',10,15)",
-                                   "insert into 配件材料 (编号,名称,进价,售价) values ('M2','护发素',25,30)",
-                                   "insert into 采购记录 (单号,供应商名称,总额,已付,状态) values ('P1','甲商行',95,50,'未审')",
-                                   "insert into 采购配件材料 values ('P1','M1','洗发水',2,10,20)",
-                                   "insert into 采购配件材料 values ('P1','M2','护发素',3,25,75)",
-                                   "insert into 采购记录 (单号,供应商名称,总额,已付,状态) values ('P2','乙商行',100,0,'未审')",
-                                   "insert into 采购配件材料 values ('P2','M1','洗发水',10,10,100)"}
-            Call New OleDb.OleDbCommand(Sql, Access.Connection.Connect).ExecuteNonQuery()
-        Next
+    Private Shared Sub SeedPurchases()
+        Seed("insert into 配件材料 (编号,名称,进价,售价) values ('M1','洗发水',10,15)", _
+             "insert into 配件材料 (编号,名称,进价,售价) values ('M2','护发素',25,30)", _
+             "insert into 采购记录 (单号,供应商名称,总额,已付,状态) values ('P1','甲商行',95,50,'未审')", _
+             "insert into 采购配件材料 values ('P1','M1','洗发水',2,10,20)", _
+             "insert into 采购配件材料 values ('P1','M2','护发素',3,25,75)", _
+             "insert into 采购记录 (单号,供应商名称,总额,已付,状态) values ('P2','乙商行',100,0,'未审')", _
+             "insert into 采购配件材料 values ('P2','M1','洗发水',10,10,100)")
     End Sub
 
     Private Shared ReadOnly Property Frm As MainFrm
@@ -30,43 +26,11 @@ Public Class BuyTests
     ''' </summary>
     Private Shared Function Open(Of T As Form)(ByVal Item As Func(Of MainFrm, ToolStripMenuItem)) As T
         Main()
-        Seed()
+        SeedPurchases()
         Item(Frm).PerformClick()
         Pump()
         Return OpenForm(Of T)()
     End Function
-
-    ''' <summary>
-    ''' Clicks the row with the given text, as the mouse does: focus, selection and MouseUp.
-    ''' </summary>
-    Private Shared Sub Click(ByVal List As ListView, ByVal Text As String)
-        Dim Item As ListViewItem = List.Items.Cast(Of ListViewItem).First(Function(I) I.Text = Text)
-        Item.Selected = True
-        Item.Focused = True
-        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(List, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
-    End Sub
-
-    ''' <summary>
-    ''' Acts on the modal window of kind T once it has opened and loaded, then lets the click that opened it return.
-    ''' </summary>
-    Private Shared Sub WhenOpen(Of T As Form)(ByVal Act As Action(Of T))
-        Dim Waiter As New System.Windows.Forms.Timer With {.Interval = 500}
-        AddHandler Waiter.Tick, Sub()
-                                    Dim Opened As T = OpenForm(Of T)()
-                                    If Opened Is Nothing OrElse Not Opened.Visible Then Exit Sub
-                                    Waiter.Stop()
-                                    Act(Opened)
-                                End Sub
-        Waiter.Start()
-    End Sub
-
-    Private Shared Sub PickMaterial(ByVal Code As String, ByVal Count As Integer)
-        WhenOpen(Of BuyMaterialListForSelect)(Sub(Sel)
-                                                  Click(Sel.ListView1, Code)
-                                                  Sel.MaterialNum.Text = Count
-                                                  Sel.ButSelect.PerformClick()
-                                              End Sub)
-    End Sub
 
     <Fact>
     Public Sub AddPicksTwoMaterialsAndListsTheOrder()
@@ -76,16 +40,16 @@ Public Class BuyTests
                Dim Edit As BuyEdit = Access.BuyTargetForm
                Edit.OrderID.Text = "P9"
                Edit.ProviderName.Text = "丙商行"
-               PickMaterial("M1", 4)
+               Pick(Of BuyMaterialListForSelect)(0, 4)
                Edit.Browse.PerformClick()
-               PickMaterial("M2", 2)
+               Pick(Of BuyMaterialListForSelect)(1, 2)
                Edit.Browse.PerformClick()
                Assert.Equal("90", Edit.AllCount.Text)
                Edit.Button2.PerformClick()
                Pump()
                Assert.Equal({"90"}, Rows("select 总额 from 采购记录 where 单号='P9'"))
                Assert.Equal({"M1 4 40", "M2 2 50"}, Rows("select printf('%s %g %g',配件编号,数量,总额) from 采购配件材料 where 单号='P9' order by 配件编号"))
-               Assert.Equal("丙商行 90", List.ListView1.Items(2).SubItems(1).Text & " " & List.ListView1.Items(2).SubItems(3).Text)
+               Assert.Equal("丙商行 90", Texts(List.ListView1, 1, 3)(2))
            End Sub)
     End Sub
 
@@ -93,10 +57,10 @@ Public Class BuyTests
     Public Sub EditDropsALineAndSavesTheNewTotal()
         Ui(Sub()
                Dim List As Buy = Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
-               Click(List.ListView1, "P1")
+               ClickRow(List.ListView1, 0)
                Frm.ToolEdit.PerformClick()
                Dim Edit As BuyEdit = Access.BuyTargetForm
-               Click(Edit.ListView1, "M1")
+               ClickRow(Edit.ListView1, 0)
                Edit.删除DToolStripMenuItem.PerformClick()
                Assert.Equal("75", Edit.AllCount.Text)
                Edit.Button2.PerformClick()
@@ -111,7 +75,7 @@ Public Class BuyTests
     Public Sub DeleteRemovesTheOrderAndItsLines()
         Ui(Sub()
                Dim List As Buy = Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
-               Click(List.ListView1, "P1")
+               ClickRow(List.ListView1, 0)
                Frm.ToolDel.PerformClick()
                Pump()
                Assert.Equal({"P2"}, Rows("select 单号 from 采购记录"))
@@ -124,11 +88,11 @@ Public Class BuyTests
     Public Sub AuditedOrderIsRefusedOnEdit()
         Ui(Sub()
                Dim List As Buy = Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
-               Click(List.ListView1, "P1")
+               ClickRow(List.ListView1, 0)
                List.审核CToolStripMenuItem.PerformClick()
                Pump()
                Assert.Equal("已审", List.ListView1.Items(0).SubItems(6).Text)
-               Click(List.ListView1, "P1")
+               ClickRow(List.ListView1, 0)
                Frm.ToolEdit.PerformClick()
                Access.BuyTargetForm.AlreadyGet.Text = "95"
                Access.BuyTargetForm.ListView1.Items.Clear()
@@ -144,7 +108,7 @@ Public Class BuyTests
         Ui(Sub()
                Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
                Frm.ToolAdd.PerformClick()
-               PickMaterial("M1", 1)
+               Pick(Of BuyMaterialListForSelect)(0, 1)
                Access.BuyTargetForm.Browse.PerformClick()
                Access.BuyTargetForm.Button2.PerformClick()
                Assert.Contains("单号不能为空！", Messages)
@@ -164,22 +128,15 @@ Public Class BuyTests
                                     End Sub)
                Frm.ToolFind.PerformClick()
                Assert.Equal(1, List.ListView1.Items.Count)
-               Assert.Equal("P2 乙商行 100", List.ListView1.Items(0).Text & " " & List.ListView1.Items(0).SubItems(1).Text & " " & List.ListView1.Items(0).SubItems(3).Text)
+               Assert.Equal("P2 乙商行 100", Texts(List.ListView1, 0, 1, 3)(0))
            End Sub)
     End Sub
 
     <Fact>
     Public Sub SortedRanksMaterialsByAmount()
         Ui(Sub()
-               Dim Ranked As New List(Of String)
-               WhenOpen(Of BuySorted)(Sub(Sorted)
-                                          For Each Item As ListViewItem In Sorted.ListView1.Items
-                                              Ranked.Add(Item.Text & " " & Item.SubItems(2).Text & " " & Item.SubItems(3).Text)
-                                          Next
-                                          Sorted.Close()
-                                      End Sub)
-               Open(Of BuySorted)(Function(M) M.采购排行榜ToolStripMenuItem)
-               Assert.Equal({"M1 12 120", "M2 3 75"}, Ranked)
+               Dim Sorted As BuySorted = Open(Of BuySorted)(Function(M) M.采购排行榜ToolStripMenuItem)
+               Assert.Equal({"M1 12 120", "M2 3 75"}, Texts(Sorted.ListView1, 0, 2, 3))
            End Sub)
     End Sub
 
@@ -195,7 +152,7 @@ Public Class BuyTests
                Pump()
                Assert.Equal({"95"}, Rows("select 总额 from 采购退货记录 where 单号='P1'"))
                Assert.Equal({"M1 2 20", "M2 3 75"}, Rows("select printf('%s %g %g',配件编号,数量,总额) from 采购退货配件材料 order by 配件编号"))
-               Assert.Equal("P1 甲商行 95", List.ListView1.Items(0).Text & " " & List.ListView1.Items(0).SubItems(1).Text & " " & List.ListView1.Items(0).SubItems(3).Text)
+               Assert.Equal("P1 甲商行 95", Texts(List.ListView1, 0, 1, 3)(0))
            End Sub)
     End Sub
 
@@ -203,11 +160,11 @@ Public Class BuyTests
     Public Sub ReturnEditKeepsItsLines()
         Ui(Sub()
                Dim List As BackBuy = Open(Of BackBuy)(Function(M) M.采购退货ToolStripMenuItem)
-               Call New OleDb.OleDbCommand("insert into 采购退货记录 (单号,供应商名称,总额,已收,状态) values ('P2','乙商行',30,0,'未审')", Access.Connection.Connect).ExecuteNonQuery()
-               Call New OleDb.OleDbCommand("insert into 采购退货配件材料 values ('P2','M1','洗发水',10,3,30)", Access.Connection.Connect).ExecuteNonQuery()
+               Seed("insert into 采购退货记录 (单号,供应商名称,总额,已收,状态) values ('P2','乙商行',30,0,'未审')",
+                    "insert into 采购退货配件材料 values ('P2','M1','洗发水',10,3,30)")
                List.刷新RToolStripMenuItem.PerformClick()
                Pump()
-               Click(List.ListView1, "P2")
+               ClickRow(List.ListView1, 0)
                Frm.ToolEdit.PerformClick()
                Dim Edit As BackBuyEdit = OpenForm(Of BackBuyEdit)()
                Assert.Equal("30 1", Edit.AllCount.Text & " " & Edit.ListView1.Items.Count)
@@ -224,11 +181,10 @@ Public Class BuyTests
     Public Sub ReturnDeleteRemovesItAndItsLines()
         Ui(Sub()
                Dim List As BackBuy = Open(Of BackBuy)(Function(M) M.采购退货ToolStripMenuItem)
-               Call New OleDb.OleDbCommand("insert into 采购退货记录 (单号,状态) values ('P2','未审')", Access.Connection.Connect).ExecuteNonQuery()
-               Call New OleDb.OleDbCommand("insert into 采购退货配件材料 (单号) values ('P2')", Access.Connection.Connect).ExecuteNonQuery()
+               Seed("insert into 采购退货记录 (单号,状态) values ('P2','未审')", "insert into 采购退货配件材料 (单号) values ('P2')")
                List.刷新RToolStripMenuItem.PerformClick()
                Pump()
-               Click(List.ListView1, "P2")
+               ClickRow(List.ListView1, 0)
                Frm.ToolDel.PerformClick()
                Pump()
                Assert.Empty(Rows("select 单号 from 采购退货记录"))

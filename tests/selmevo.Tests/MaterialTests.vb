@@ -61,12 +61,12 @@ Public Class MaterialTests
                Pump()
                Dim List As ListView = OpenForm(Of Material)().ListView1
                ClickRow(List, 0)
-               OnModal(Of MaterialFind)(Sub(Find)
-                                            Find.MaterialName.Text = "面"
-                                            Find.Button2.PerformClick()
-                                        End Sub)
+               WhenOpen(Of MaterialFind)(Sub(Find)
+                                             Find.MaterialName.Text = "面"
+                                             Find.Button2.PerformClick()
+                                         End Sub)
                Frm.ToolFind.PerformClick()
-               Assert.Equal({"M02"}, List.Items.Cast(Of ListViewItem).Select(Function(Item) Item.Text))
+               Assert.Equal({"M02"}, Texts(List, 0))
                Assert.False(Frm.ToolEdit.Enabled Or Frm.ToolDel.Enabled)
            End Sub)
     End Sub

@@ -9,16 +9,16 @@ Public Class MemberTests
                Seed("insert into 会员信息 (卡号,客户名称,发卡日期,身份证号) values ('C00','','','')")
                Frm.ToolStripMenuItem13.PerformClick()
                Pump()
-               OnModal(Of MemberEdit)(Sub(Edit)
-                                          Edit.Button2.PerformClick()
-                                          Edit.MemberCard.Text = "C00"
-                                          Edit.Button2.PerformClick()
-                                          Edit.MemberCard.Text = "C01"
-                                          Edit.CmbCardType.Text = "金卡"
-                                          Edit.GuestName.Text = "王女士"
-                                          Edit.SurplusValue.Text = "500"
-                                          Edit.Button2.PerformClick()
-                                      End Sub)
+               WhenOpen(Of MemberEdit)(Sub(Edit)
+                                           Edit.Button2.PerformClick()
+                                           Edit.MemberCard.Text = "C00"
+                                           Edit.Button2.PerformClick()
+                                           Edit.MemberCard.Text = "C01"
+                                           Edit.CmbCardType.Text = "金卡"
+                                           Edit.GuestName.Text = "王女士"
+                                           Edit.SurplusValue.Text = "500"
+                                           Edit.Button2.PerformClick()
+                                       End Sub)
                Frm.ToolAdd.PerformClick()
                Pump()
                Assert.Equal({"卡号不能为空！", "此卡号已经存在，请重新输入！", "添加会员信息成功！"}, Messages)
@@ -34,19 +34,19 @@ Public Class MemberTests
         Ui(Sub()
                Dim Frm As MainFrm = Main()
                Frm.ToolStripMenuItem13.PerformClick()
-               OnModal(Of MemberEdit)(Sub(Edit)
-                                          Edit.MemberCard.Text = "C01"
-                                          Edit.DTIssueCard.Value = #3/5/2005#
-                                          Edit.Button2.PerformClick()
-                                      End Sub)
+               WhenOpen(Of MemberEdit)(Sub(Edit)
+                                           Edit.MemberCard.Text = "C01"
+                                           Edit.DTIssueCard.Value = #3/5/2005#
+                                           Edit.Button2.PerformClick()
+                                       End Sub)
                Frm.ToolAdd.PerformClick()
                Pump()
                Dim List As MemberCard = OpenForm(Of MemberCard)()
                ClickRow(List.ListView1, 0)
-               OnModal(Of MemberEdit)(Sub(Edit)
-                                          Edit.GuestName.Text = "王女士"
-                                          Edit.Button2.PerformClick()
-                                      End Sub)
+               WhenOpen(Of MemberEdit)(Sub(Edit)
+                                           Edit.GuestName.Text = "王女士"
+                                           Edit.Button2.PerformClick()
+                                       End Sub)
                Frm.ToolEdit.PerformClick()
                Pump()
                Assert.Equal({"王女士"}, Rows("select 客户名称 from 会员信息"))
@@ -68,12 +68,12 @@ Public Class MemberTests
                Pump()
                Dim List As ListView = OpenForm(Of MemberCard)().ListView1
                ClickRow(List, 0)
-               OnModal(Of MemberFind)(Sub(Find)
-                                          Find.CmbCardType.Text = "银卡"
-                                          Find.Button2.PerformClick()
-                                      End Sub)
+               WhenOpen(Of MemberFind)(Sub(Find)
+                                           Find.CmbCardType.Text = "银卡"
+                                           Find.Button2.PerformClick()
+                                       End Sub)
                Frm.ToolFind.PerformClick()
-               Assert.Equal({"C02"}, List.Items.Cast(Of ListViewItem).Select(Function(Item) Item.Text))
+               Assert.Equal({"C02"}, Texts(List, 0))
                Assert.False(Frm.ToolEdit.Enabled Or Frm.ToolDel.Enabled)
            End Sub)
     End Sub

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Service orders (美容记录 with their items in 美容记录项目), opened from the main window.
 ''' </summary>
@@ -10,12 +8,12 @@ Public Class OrderTests
     ''' </summary>
     Public Shared Function Seeded(Optional ByVal Orders As Boolean = False) As MainFrm
         Dim Frm As MainFrm = Main()
-        Rows("insert into 员工档案 (姓名) values ('李四')")
-        Rows("insert into 美容项目 (项目编号,项目名称,标准价,计费方式) values ('A01','洗发',30,'计次'), ('A02','护理',50,'赠送')")
-        Rows("insert into 会员信息 (卡号,客户名称,折扣) values ('M01','张三',8), ('M02','王五',10)")
+        Seed("insert into 员工档案 (姓名) values ('李四')")
+        Seed("insert into 美容项目 (项目编号,项目名称,标准价,计费方式) values ('A01','洗发',30,'计次'), ('A02','护理',50,'赠送')")
+        Seed("insert into 会员信息 (卡号,客户名称,折扣) values ('M01','张三',8), ('M02','王五',10)")
         If Orders Then
-            Rows("insert into 美容记录 values ('D001','M01','张三','李四',48,0,'12/31/2005','未审',''), ('D002','','王五','李四',30,0,'12/31/2005','未审','')")
-            Rows("insert into 美容记录项目 values ('D001','A01','洗发',2,30,8,60,'计次'), ('D001','A02','护理',1,50,8,50,'赠送'), ('D002','A01','洗发',1,30,0,30,'计次')")
+            Seed("insert into 美容记录 values ('D001','M01','张三','李四',48,0,'12/31/2005','未审',''), ('D002','','王五','李四',30,0,'12/31/2005','未审','')")
+            Seed("insert into 美容记录项目 values ('D001','A01','洗发',2,30,8,60,'计次'), ('D001','A02','护理',1,50,8,50,'赠送'), ('D002','A01','洗发',1,30,0,30,'计次')")
         End If
         Return Frm
     End Function
@@ -25,33 +23,6 @@ Public Class OrderTests
         Pump()
         Return OpenForm(Of HairdressingOrder)()
     End Function
-
-    Private Shared Function Listed(ByVal List As ListView) As String()
-        Return List.Items.Cast(Of ListViewItem).Select(Function(Row) Row.Text).ToArray()
-    End Function
-
-    ''' <summary>
-    ''' Selects a row of a list and lets go of the mouse on it, as a user's click does.
-    ''' </summary>
-    Public Shared Sub Pick(ByVal List As ListView, ByVal Index As Integer)
-        List.Items(Index).Selected = True
-        List.Items(Index).Focused = True
-        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(List, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
-    End Sub
-
-    ''' <summary>
-    ''' Once a (modal) window of the kind is open and its Timer1 has filled it, acts on it.
-    ''' </summary>
-    Public Shared Sub WhenOpen(Of T As Form)(ByVal Act As Action(Of T))
-        Dim Waiter As New Timer With {.Interval = 50}
-        AddHandler Waiter.Tick, Sub()
-                                    Dim Dlg As T = OpenForm(Of T)()
-                                    If Dlg Is Nothing OrElse Not Dlg.Visible OrElse GetType(T).GetProperty("Timer1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dlg).Enabled Then Exit Sub
-                                    Waiter.Stop()
-                                    Act(Dlg)
-                                End Sub
-        Waiter.Start()
-    End Sub
 
     ''' <summary>
     ''' Adds an order through the toolbar: member card row Card (none when -1) picked with
@@ -64,7 +35,7 @@ Public Class OrderTests
         Edit.CmbDutyMan.Text = "李四"
         If Card >= 0 Then
             WhenOpen(Of MemberCardSelect)(Sub(Dlg)
-                                              Pick(Dlg.ListView1, Card)
+                                              ClickRow(Dlg.ListView1, Card)
                                               Dlg.ButSelect.PerformClick()
                                           End Sub)
             Edit.CmbMemberCard.SelectedIndex = 1
@@ -73,7 +44,7 @@ Public Class OrderTests
             Dim Row As Integer = Items(i), Count As Integer = Items(i + 1)
             WhenOpen(Of HairdressingObjSelect)(Sub(Dlg)
                                                    Dlg.MaterialNum.Text = Count
-                                                   Pick(Dlg.ListView1, Row)
+                                                   ClickRow(Dlg.ListView1, Row)
                                                    Dlg.ButSelect.PerformClick()
                                                End Sub)
             Edit.Browse.PerformClick()
@@ -91,7 +62,7 @@ Public Class OrderTests
                Assert.Equal("48", AddOrder(Frm, "D001", 0, 0, 2, 1, 1).AllCount.Text)
                Assert.Equal({"M01 张三 48.0"}, Rows("select 会员卡号 || ' ' || 客户名称 || ' ' || 总额 from 美容记录"))
                Assert.Equal({"A01 2.0 60.0 8.0", "A02 1.0 50.0 8.0"}, Rows("select 项目编号 || ' ' || 次数 || ' ' || 总额 || ' ' || 折扣 from 美容记录项目 where 单号='D001' order by 项目编号"))
-               Assert.Equal({"D001"}, Listed(Order.ListView1))
+               Assert.Equal({"D001"}, Texts(Order.ListView1, 0))
            End Sub)
     End Sub
 
@@ -99,10 +70,10 @@ Public Class OrderTests
     Public Sub EditKeepsTheMemberAndItsDiscountAndRewritesTheItems()
         Ui(Sub()
                Dim Frm As MainFrm = Seeded(True)
-               Pick(OpenOrders(Frm).ListView1, 0)
+               ClickRow(OpenOrders(Frm).ListView1, 0)
                Frm.ToolEdit.PerformClick()
                Dim Edit As HairdressingOrderEdit = OpenForm(Of HairdressingOrderEdit)()
-               Pick(Edit.ListView1, 1)
+               ClickRow(Edit.ListView1, 1)
                Edit.删除DToolStripMenuItem.PerformClick()
                Edit.Explain.Text = "改"
                Edit.Button2.PerformClick()
@@ -118,11 +89,11 @@ Public Class OrderTests
         Ui(Sub()
                Dim Frm As MainFrm = Seeded(True)
                Dim Order As HairdressingOrder = OpenOrders(Frm)
-               Pick(Order.ListView1, 0)
+               ClickRow(Order.ListView1, 0)
                Frm.ToolDel.PerformClick()
                Pump()
                Assert.Equal({"D002"}, Rows("select 单号 from 美容记录 union select 单号 from 美容记录项目"))
-               Assert.Equal({"D002"}, Listed(Order.ListView1))
+               Assert.Equal({"D002"}, Texts(Order.ListView1, 0))
            End Sub)
     End Sub
 
@@ -131,14 +102,14 @@ Public Class OrderTests
         Ui(Sub()
                Dim Frm As MainFrm = Seeded(True)
                Dim Order As HairdressingOrder = OpenOrders(Frm)
-               Assert.Equal({"D001", "D002"}, Listed(Order.ListView1))
-               Pick(Order.ListView1, 0)
+               Assert.Equal({"D001", "D002"}, Texts(Order.ListView1, 0))
+               ClickRow(Order.ListView1, 0)
                Order.审核CToolStripMenuItem.PerformClick()
                Pump()
-               Assert.Equal({"D002"}, Listed(Order.ListView1))
+               Assert.Equal({"D002"}, Texts(Order.ListView1, 0))
                Order.显示全部AToolStripMenuItem.PerformClick()
-               Assert.Equal({"D001", "D002"}, Listed(Order.ListView1))
-               Pick(Order.ListView1, 0)
+               Assert.Equal({"D001", "D002"}, Texts(Order.ListView1, 0))
+               ClickRow(Order.ListView1, 0)
                Frm.ToolEdit.PerformClick()
                Dim Edit As HairdressingOrderEdit = OpenForm(Of HairdressingOrderEdit)()
                Edit.Explain.Text = "改"
@@ -160,7 +131,7 @@ Public Class OrderTests
                                                       Dlg.Close()
                                                   End Sub)
                Frm.ToolFind.PerformClick()
-               Assert.Equal({"D001"}, Listed(Order.ListView1))
+               Assert.Equal({"D001"}, Texts(Order.ListView1, 0))
            End Sub)
     End Sub
 
@@ -191,7 +162,7 @@ Public Class OrderTests
         Ui(Sub()
                Dim Frm As MainFrm = Seeded()
                For i As Integer = 1 To 10
-                   Rows("insert into 美容记录 (单号,状态) values ('T" & i & "','未审')")
+                   Seed("insert into 美容记录 (单号,状态) values ('T" & i & "','未审')")
                Next
                OpenOrders(Frm)
                AddOrder(Frm, "D011", -1, 0, 1)

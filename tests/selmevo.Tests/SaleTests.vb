@@ -1,64 +1,27 @@
 ''' <summary>
-''' What the order and stock tests share: seeding, clicks, and steps run while a modal window is open.
+''' What the order and stock tests share: the materials, an order with its lines, and the material picker.
 ''' </summary>
 Module OrderSteps
-    Public Failure As Exception
-
-    Public Sub Exec(ByVal ParamArray Sqls() As String)
-        For Each Sql As String In Sqls
-            Call New OleDb.OleDbCommand(Sql, Access.Connection.Connect).ExecuteNonQuery()
-        Next
-    End Sub
-
     ''' <summary>M1 bought at 10, sold at 15; M2 at 20 and 30.</summary>
     Public Sub SeedMaterials()
-        Exec("insert into 配件材料 (编号,名称,进价,售价) values ('M1','洗发水',10,15)", _
+        Seed("insert into 配件材料 (编号,名称,进价,售价) values ('M1','洗发水',10,15)", _
              "insert into 配件材料 (编号,名称,进价,售价) values ('M2','护发素',20,30)")
     End Sub
 
     ''' <summary>An order in Table (销售记录 or 调拨记录), total 120, with lines M1 x2 and M2 x3.</summary>
     Public Sub SeedOrder(ByVal Table As String, ByVal ID As String, ByVal Name As String)
-        Exec("insert into " & Table & " (单号,业务员,客户名称,总额,状态) values ('" & ID & "','" & Name & "','" & Name & "',120,'未审')", _
+        Seed("insert into " & Table & " (单号,业务员,客户名称,总额,状态) values ('" & ID & "','" & Name & "','" & Name & "',120,'未审')", _
              "insert into " & Table & "材料 (单号,材料编号,数量,金额) values ('" & ID & "','M1',2,30)", _
              "insert into " & Table & "材料 (单号,材料编号,数量,金额) values ('" & ID & "','M2',3,90)")
     End Sub
 
-    ''' <summary>Runs Body once the modal window opened next is up; a failure is kept and closes the modal windows.</summary>
-    Public Sub Later(ByVal Body As Action)
-        Dim T As New System.Windows.Forms.Timer With {.Interval = 300}
-        AddHandler T.Tick, Sub()
-            T.Dispose()
-            Try
-                Body()
-            Catch ex As Exception
-                Failure = ex
-                For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                    F.Close()
-                Next
-            End Try
-        End Sub
-        T.Start()
-    End Sub
-
-    Public Sub Check()
-        Dim Seen As Exception = Failure
-        Failure = Nothing
-        If Seen IsNot Nothing Then Throw New Exception(Seen.Message, Seen)
-    End Sub
-
-    ''' <summary>Row Index selected and the list's MouseUp raised, as a click leaves it.</summary>
-    Public Sub SelectRow(ByVal List As ListView, ByVal Index As Integer)
-        Pump()
-        List.Items(Index).Selected = True
-        List.Items(Index).Focused = True
-        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(List, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
-    End Sub
-
-    ''' <summary>In an open material picker: row Index, the quantity, then 选择.</summary>
-    Public Sub Pick(ByVal Picker As Form, ByVal Index As Integer, ByVal Quantity As Integer)
-        SelectRow(Picker.Controls.Find("ListView1", True)(0), Index)
-        Picker.Controls.Find("MaterialNum", True)(0).Text = Quantity
-        CType(Picker.Controls.Find("ButSelect", True)(0), Button).PerformClick()
+    ''' <summary>In the material picker T opened next: row Index, the quantity, then 选择.</summary>
+    Public Sub Pick(Of T As Form)(ByVal Index As Integer, ByVal Quantity As Integer)
+        WhenOpen(Of T)(Sub(Picker)
+            ClickRow(Picker.Controls.Find("ListView1", True)(0), Index)
+            Picker.Controls.Find("MaterialNum", True)(0).Text = Quantity
+            CType(Picker.Controls.Find("ButSelect", True)(0), Button).PerformClick()
+        End Sub)
     End Sub
 End Module
 
@@ -77,16 +40,14 @@ Public Class SaleTests
             Dim Edit As SaleEdit = OpenForm(Of SaleEdit)()
             Edit.OrderID.Text = "S1"
             Edit.AlreadyGet.Text = "100"
-            Later(Sub() Pick(OpenForm(Of BuyMaterialListForSelect)(), 0, 2))
+            Pick(Of BuyMaterialListForSelect)(0, 2)
             Edit.Browse.PerformClick()
-            Later(Sub() Pick(OpenForm(Of BuyMaterialListForSelect)(), 1, 3))
+            Pick(Of BuyMaterialListForSelect)(1, 3)
             Edit.Browse.PerformClick()
-            Check()
             Edit.Button2.PerformClick()
             Pump()
             Assert.Equal({"M1 2.0 15.0 30.0", "M2 3.0 30.0 90.0"}, Rows("select 材料编号||' '||数量||' '||单价||' '||金额 from 销售记录材料 where 单号='S1' order by 材料编号"))
-            Dim Row As ListViewItem = OpenForm(Of Sale)().ListView1.Items(0)
-            Assert.Equal({"S1", "120", "100", "未审"}, {Row.Text, Row.SubItems(4).Text, Row.SubItems(5).Text, Row.SubItems(7).Text})
+            Assert.Equal({"S1 120 100 未审"}, Texts(OpenForm(Of Sale)().ListView1, 0, 4, 5, 7))
         End Sub)
     End Sub
 
@@ -96,7 +57,7 @@ Public Class SaleTests
             Dim Frm As MainFrm = Main()
             SeedOrder("销售记录", "S1", "王五")
             Frm.ToolStripMenuItem3.PerformClick()
-            SelectRow(OpenForm(Of Sale)().ListView1, 0)
+            ClickRow(OpenForm(Of Sale)().ListView1, 0)
             Frm.ToolEdit.PerformClick()
             Dim Edit As SaleEdit = OpenForm(Of SaleEdit)()
             Edit.OrderID.Text = "S2"
@@ -116,7 +77,7 @@ Public Class SaleTests
             SeedOrder("销售记录", "S1", "王五")
             SeedOrder("销售记录", "S9", "王五")
             Frm.ToolStripMenuItem3.PerformClick()
-            SelectRow(OpenForm(Of Sale)().ListView1, 0)
+            ClickRow(OpenForm(Of Sale)().ListView1, 0)
             Frm.ToolDel.PerformClick()
             Pump()
             Assert.Equal({"S9", "S9", "S9"}, Rows("select 单号 from 销售记录材料 union all select 单号 from 销售记录"))
@@ -131,9 +92,9 @@ Public Class SaleTests
             SeedOrder("销售记录", "S1", "王五")
             Frm.ToolStripMenuItem3.PerformClick()
             Dim List As Sale = OpenForm(Of Sale)()
-            SelectRow(List.ListView1, 0)
+            ClickRow(List.ListView1, 0)
             List.审核CToolStripMenuItem.PerformClick()
-            SelectRow(List.ListView1, 0)
+            ClickRow(List.ListView1, 0)
             Assert.Equal("已审", List.ListView1.Items(0).SubItems(7).Text)
             Frm.ToolEdit.PerformClick()
             Dim Edit As SaleEdit = OpenForm(Of SaleEdit)()
@@ -167,122 +128,110 @@ Public Class SaleTests
             SeedOrder("销售记录", "S2", "赵六")
             Frm.ToolStripMenuItem3.PerformClick()
             Pump()
-            Later(Sub()
-                Dim Find As SaleFind = OpenForm(Of SaleFind)()
+            WhenOpen(Of SaleFind)(Sub(Find)
                 Find.CmbDutyMan.Text = "赵"
                 Find.Button2.PerformClick()
                 Find.Close()
             End Sub)
             Frm.ToolFind.PerformClick()
-            Check()
-            Dim Row As ListViewItem = OpenForm(Of Sale)().ListView1.Items.Cast(Of ListViewItem).Single()
-            Assert.Equal({"S2", "赵六"}, {Row.Text, Row.SubItems(3).Text})
+            Assert.Equal({"S2 赵六"}, Texts(OpenForm(Of Sale)().ListView1, 0, 3))
         End Sub)
     End Sub
 End Class
 
 ''' <summary>
-''' Self-use (调拨记录 with 调拨记录材料), a dialog over the main window.
+''' Self-use (调拨记录 with 调拨记录材料), a child of the main window.
 ''' </summary>
 Public Class ManoeuvreTests
-    ''' <summary>A fresh database, Seed, then the dialog from the main window with Body run on it while it is modal.</summary>
-    Private Shared Sub InManoeuvre(ByVal Seed As Action, ByVal Body As Action(Of Manoeuvre))
-        Ui(Sub()
-            Dim Frm As MainFrm = Main()
-            Seed()
-            Later(Sub()
-                Dim List As Manoeuvre = OpenForm(Of Manoeuvre)()
-                Pump()
-                Body(List)
-                List.Close()
-            End Sub)
-            Frm.材料自用ToolStripMenuItem.PerformClick()
-            Check()
-        End Sub)
-    End Sub
+    ''' <summary>A fresh database, Seed, then the window from the main window's menu.</summary>
+    Private Shared Function Opened(ByVal Seed As Action) As Manoeuvre
+        Dim Frm As MainFrm = Main()
+        Seed()
+        Frm.材料自用ToolStripMenuItem.PerformClick()
+        Pump()
+        Return OpenForm(Of Manoeuvre)()
+    End Function
 
     <Fact>
     Public Sub AddThroughManoeuvreEditSavesTheOrderAndItsMaterials()
-        Dim Shown As String = ""
-        InManoeuvre(AddressOf SeedMaterials, Sub(List)
-            Later(Sub()
-                Dim Edit As ManoeuvreEdit = OpenForm(Of ManoeuvreEdit)()
+        Ui(Sub()
+            Dim List As Manoeuvre = Opened(AddressOf SeedMaterials)
+            WhenOpen(Of ManoeuvreEdit)(Sub(Edit)
                 Edit.OrderID.Text = "U1"
-                Later(Sub() Pick(OpenForm(Of ManoeuvreMaterialSelect)(), 0, 2))
+                Pick(Of ManoeuvreMaterialSelect)(0, 2)
                 Edit.Browse.PerformClick()
-                Later(Sub() Pick(OpenForm(Of ManoeuvreMaterialSelect)(), 1, 1))
+                Pick(Of ManoeuvreMaterialSelect)(1, 1)
                 Edit.Browse.PerformClick()
                 Edit.Button2.PerformClick()
             End Sub)
             List.ToolAdd.PerformClick()
-            Pump()
-            Shown = List.ListView1.Items(0).Text & " " & List.ListView1.Items(0).SubItems(3).Text
+            Assert.Equal({"U1 40"}, Texts(List.ListView1, 0, 3))
+            Assert.Equal({"M1 2.0 20.0", "M2 1.0 20.0"}, Rows("select 材料编号||' '||数量||' '||金额 from 调拨记录材料 where 单号='U1' order by 材料编号"))
         End Sub)
-        Assert.Equal("U1 40", Shown)
-        Assert.Equal({"M1 2.0 20.0", "M2 1.0 20.0"}, Rows("select 材料编号||' '||数量||' '||金额 from 调拨记录材料 where 单号='U1' order by 材料编号"))
     End Sub
 
     <Fact>
     Public Sub EditKeepsTheDutyManAndTheLines()
-        InManoeuvre(Sub()
-            SeedOrder("调拨记录", "U1", "王五")
-            Exec("insert into 员工档案 (姓名) values ('王五')")
-        End Sub, Sub(List)
-            SelectRow(List.ListView1, 0)
-            Later(Sub()
-                OpenForm(Of ManoeuvreEdit)().GuestName.Text = "张三"
-                OpenForm(Of ManoeuvreEdit)().Button2.PerformClick()
+        Ui(Sub()
+            Dim List As Manoeuvre = Opened(Sub()
+                SeedOrder("调拨记录", "U1", "王五")
+                Seed("insert into 员工档案 (姓名) values ('王五')")
+            End Sub)
+            ClickRow(List.ListView1, 0)
+            WhenOpen(Of ManoeuvreEdit)(Sub(Edit)
+                Edit.GuestName.Text = "张三"
+                Edit.Button2.PerformClick()
             End Sub)
             List.ToolEdit.PerformClick()
+            Assert.Equal({"张三 王五"}, Rows("select 客户名称||' '||业务员 from 调拨记录"))
+            Assert.Equal({"M1", "M2"}, Rows("select 材料编号 from 调拨记录材料 where 单号='U1'"))
         End Sub)
-        Assert.Equal({"张三 王五"}, Rows("select 客户名称||' '||业务员 from 调拨记录"))
-        Assert.Equal({"M1", "M2"}, Rows("select 材料编号 from 调拨记录材料 where 单号='U1'"))
     End Sub
 
     <Fact>
     Public Sub DeleteRemovesTheOrderAndItsLines()
-        InManoeuvre(Sub()
-            SeedOrder("调拨记录", "U1", "王五")
-            SeedOrder("调拨记录", "U9", "王五")
-        End Sub, Sub(List)
-            SelectRow(List.ListView1, 0)
+        Ui(Sub()
+            Dim List As Manoeuvre = Opened(Sub()
+                SeedOrder("调拨记录", "U1", "王五")
+                SeedOrder("调拨记录", "U9", "王五")
+            End Sub)
+            ClickRow(List.ListView1, 0)
             List.ToolDel.PerformClick()
+            Assert.Equal({"U9", "U9", "U9"}, Rows("select 单号 from 调拨记录材料 union all select 单号 from 调拨记录"))
         End Sub)
-        Assert.Equal({"U9", "U9", "U9"}, Rows("select 单号 from 调拨记录材料 union all select 单号 from 调拨记录"))
     End Sub
 
     <Fact>
     Public Sub AnAuditedOrderIsRefusedOnEdit()
-        InManoeuvre(Sub() SeedOrder("调拨记录", "U1", "王五"), Sub(List)
-            SelectRow(List.ListView1, 0)
+        Ui(Sub()
+            Dim List As Manoeuvre = Opened(Sub() SeedOrder("调拨记录", "U1", "王五"))
+            ClickRow(List.ListView1, 0)
             List.审核CToolStripMenuItem.PerformClick()
-            SelectRow(List.ListView1, 0)
-            Later(Sub()
-                OpenForm(Of ManoeuvreEdit)().GuestName.Text = "张三"
-                OpenForm(Of ManoeuvreEdit)().Button2.PerformClick()
+            ClickRow(List.ListView1, 0)
+            WhenOpen(Of ManoeuvreEdit)(Sub(Edit)
+                Edit.GuestName.Text = "张三"
+                Edit.Button2.PerformClick()
             End Sub)
             List.ToolEdit.PerformClick()
+            Assert.Contains("该记录已审核，无法修改！", Messages)
+            Assert.Equal({"王五 已审"}, Rows("select 客户名称||' '||状态 from 调拨记录"))
         End Sub)
-        Assert.Contains("该记录已审核，无法修改！", Messages)
-        Assert.Equal({"王五 已审"}, Rows("select 客户名称||' '||状态 from 调拨记录"))
     End Sub
 
     <Fact>
     Public Sub FindNarrowsTheListInItsColumns()
-        Dim Shown As String = ""
-        InManoeuvre(Sub()
-            SeedOrder("调拨记录", "U1", "王五")
-            SeedOrder("调拨记录", "U2", "赵六")
-        End Sub, Sub(List)
-            Later(Sub()
-                Dim Find As ManoeuvreFind = OpenForm(Of ManoeuvreFind)()
+        Ui(Sub()
+            Dim List As Manoeuvre = Opened(Sub()
+                SeedOrder("调拨记录", "U1", "王五")
+                SeedOrder("调拨记录", "U2", "赵六")
+            End Sub)
+            WhenOpen(Of ManoeuvreFind)(Sub(Find)
                 Find.CmbGetMaterialMan.Text = "赵"
                 Find.Button2.PerformClick()
                 Find.Close()
             End Sub)
             List.ToolFind.PerformClick()
-            Shown = String.Join(" ", List.ListView1.Items.Cast(Of ListViewItem).Select(Function(R) R.Text & " " & R.SubItems(3).Text))
+            Assert.Equal({"U2 120"}, Texts(List.ListView1, 0, 3))
         End Sub)
-        Assert.Equal("U2 120", Shown)
     End Sub
 End Class

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Staff records (员工档案), opened from the main window.
 ''' </summary>
@@ -50,7 +48,7 @@ Public Class StaffTests
                ' The side link 删除 stays on after the delete; with no row it must do nothing.
                Messages.Clear()
                Dim DelLink As LinkLabel = Frm.Tools1.Controls.OfType(Of LinkLabel).First(Function(Lnk) Lnk.Tag = 3)
-               GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(DelLink, {New LinkLabelLinkClickedEventArgs(DelLink.Links(0))})
+               Raise(DelLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(DelLink.Links(0)))
                Assert.Empty(Messages)
                Seed("insert into 员工档案 (姓名) values ('王五')")
                List.刷新RToolStripMenuItem.PerformClick()
@@ -59,36 +57,3 @@ Public Class StaffTests
            End Sub)
     End Sub
 End Class
-
-''' <summary>
-''' What the module tests share: setup rows, a click on a list row, and acting in a modal window.
-''' </summary>
-Module ListClicks
-    Public Sub Seed(ByVal Sql As String)
-        Call New OleDb.OleDbCommand(Sql, Access.Connection.Connect).ExecuteNonQuery()
-    End Sub
-
-    ''' <summary>
-    ''' Selects and focuses the row, then raises the list's Click and a left MouseUp, as a click does.
-    ''' </summary>
-    Public Sub ClickRow(ByVal List As ListView, ByVal Index As Integer)
-        List.Items(Index).Selected = True
-        List.Items(Index).Focused = True
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(List, {EventArgs.Empty})
-        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(List, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
-    End Sub
-
-    ''' <summary>
-    ''' Runs Act on the window of kind T once it shows, for windows opened with ShowDialog.
-    ''' </summary>
-    Public Sub OnModal(Of T As Form)(ByVal Act As Action(Of T))
-        Dim Tick As New Timer With {.Interval = 50}
-        AddHandler Tick.Tick, Sub()
-                                  Dim Frm As T = OpenForm(Of T)()
-                                  If Frm Is Nothing OrElse Not Frm.Visible Then Exit Sub
-                                  Tick.Stop()
-                                  Act(Frm)
-                              End Sub
-        Tick.Start()
-    End Sub
-End Module

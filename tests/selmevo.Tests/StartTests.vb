@@ -1,6 +1,5 @@
 Imports System.Drawing.Printing
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' The program's start: the database folder, the toolbar and printing.
@@ -36,13 +35,13 @@ Public Class StartTests
     Public Sub TileOpensItsWindowAndTheSideLinksActOnIt()
         Ui(Sub()
                Dim Frm As MainFrm = Main()
-               Click(OpenForm(Of BackPicture)().PictureBox9, "OnClick", EventArgs.Empty)
+               Raise(OpenForm(Of BackPicture)().PictureBox9, "OnClick", EventArgs.Empty)
                Pump()
                Assert.IsType(Of Employee)(Frm.ActiveMdiChild)
                Assert.True(Frm.Tools1.Link(1))
                Assert.False(Frm.Tools1.Link(2))
                Dim AddLink As LinkLabel = Frm.Tools1.Controls.OfType(Of LinkLabel).First(Function(l) l.Text = "添加")
-               Click(AddLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(AddLink.Links(0)))
+               Raise(AddLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(AddLink.Links(0)))
                Assert.NotNull(OpenForm(Of EmployeeEdit)())
                OpenForm(Of EmployeeEdit)().Close()
            End Sub)
@@ -112,9 +111,5 @@ Public Class StartTests
                Watch.Stop()
                Assert.Empty(Expected.Values.Except(Seen))
            End Sub)
-    End Sub
-
-    Private Sub Click(ByVal Target As Control, ByVal Handler As String, ByVal e As EventArgs)
-        Target.GetType.GetMethod(Handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {e})
     End Sub
 End Class

@@ -8,21 +8,16 @@ Public Class StatisticsTests
     ''' </summary>
     Private Shared Function Seeded() As MainFrm
         Dim Frm As MainFrm = OrderTests.Seeded()
-        Rows("insert into 美容记录 values ('D001','M01','张三','李四',144,0,'12/31/2005','未审',''), ('D002','','王五','李四',30,0,'12/31/2005','未审','')")
-        Rows("insert into 美容记录项目 values ('D001','A01','洗发',1,30,8,30,'计次'), ('D001','A02','护理',3,50,8,150,'计次'), ('D002','A01','洗发',1,30,0,30,'计次')")
+        Seed("insert into 美容记录 values ('D001','M01','张三','李四',144,0,'12/31/2005','未审',''), ('D002','','王五','李四',30,0,'12/31/2005','未审','')")
+        Seed("insert into 美容记录项目 values ('D001','A01','洗发',1,30,8,30,'计次'), ('D001','A02','护理',3,50,8,150,'计次'), ('D002','A01','洗发',1,30,0,30,'计次')")
         Return Frm
-    End Function
-
-    Private Shared Function Lines(ByVal List As ListView) As String()
-        Return List.Items.Cast(Of ListViewItem).Select(Function(Row) String.Join(" ", Row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(Cell) Cell.Text))).ToArray()
     End Function
 
     <Fact>
     Public Sub ItemTotalsAddUpEachServiceAtItsDiscount()
         Ui(Sub()
                Seeded().项目统计ToolStripMenuItem.PerformClick()
-               Pump()
-               Assert.Equal({"A01 洗发 2 24 计次", "A02 护理 3 120 计次"}, Lines(OpenForm(Of HairdressingObjDetail)().ListView1))
+               Assert.Equal({"A01 洗发 2 24 计次", "A02 护理 3 120 计次"}, Texts(OpenForm(Of HairdressingObjDetail)().ListView1))
            End Sub)
     End Sub
 
@@ -30,23 +25,16 @@ Public Class StatisticsTests
     Public Sub ItemListShowsEveryLineWithItsDate()
         Ui(Sub()
                Seeded().项目清单ToolStripMenuItem.PerformClick()
-               Pump()
                Assert.Equal({"A01 洗发 1 30 8 30 计次 12/31/2005", "A02 护理 3 50 8 150 计次 12/31/2005", "A01 洗发 1 30 0 30 计次 12/31/2005"},
-                            Lines(OpenForm(Of HairdressingObjList)().ListView1))
+                            Texts(OpenForm(Of HairdressingObjList)().ListView1))
            End Sub)
     End Sub
 
     <Fact>
     Public Sub RankingPutsTheLargestTotalFirst()
-        Dim Ranked As String() = Nothing
         Ui(Sub()
-               Dim Frm As MainFrm = Seeded()
-               OrderTests.WhenOpen(Of HairdressingSorted)(Sub(Dlg)
-                                                              Ranked = Lines(Dlg.ListView1)
-                                                              Dlg.Close()
-                                                          End Sub)
-               Frm.美容项目排行榜ToolStripMenuItem.PerformClick()
+               Seeded().美容项目排行榜ToolStripMenuItem.PerformClick()
+               Assert.Equal({"A02 护理 3 150", "A01 洗发 2 60"}, Texts(OpenForm(Of HairdressingSorted)().ListView1))
            End Sub)
-        Assert.Equal({"A02 护理 3 150", "A01 洗发 2 60"}, Ranked)
     End Sub
 End Class
