@@ -145,7 +145,7 @@ Public Class BackBuyEdit
             Dim Ds As New DataSet()
             Adp.Fill(Ds)
             ListView1.Items.Clear()
-            Dim AmountAll As Long = 0
+            Dim AmountAll As Double = 0
             For M = 0 To Ds.Tables(0).Rows.Count - 1
                 Dim myItem As New ListViewItem(Trim(Ds.Tables(0).Rows(M)(0) & ""), M)
                 For N = 1 To Ds.Tables(0).Columns.Count - 1
@@ -180,8 +180,7 @@ Public Class BackBuyEdit
             ListView1.FocusedItem.SubItems(4).Text = Val(退货价ToolStripMenuItem.Text) * ListView1.FocusedItem.SubItems(2).Text
             退货价ToolStripMenuItem.Text = "修改退货单价回车确认"
             Me.ContextMenuStrip1.Hide()
-            ' Because the sum is held as a Long, each addition is rounded to a whole number.
-            Dim AmountAll As Long = 0
+            Dim AmountAll As Double = 0
             Dim i As Integer = 0
             For i = 0 To ListView1.Items.Count - 1
                 AmountAll = AmountAll + Val(ListView1.Items(i).SubItems(4).Text)

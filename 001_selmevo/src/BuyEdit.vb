@@ -26,9 +26,6 @@ Public Class BuyEdit
             Me.OrderID.Focus()
             Exit Sub
         End If
-        ' Material lines are written before the duplicate check and before the order row, so they
-        ' are already rewritten when either of those stops the save.
-        Call SaveMaterial()
         If IsAddRecord = True Then
             ' Appending "" makes the lookup compare as text even when it returns Nothing.
             If OperatData.GetUniqueValue("select 单号 from 采购记录 where 单号='" & SqlText(Trim(Me.OrderID.Text)) & "'") & "" = Trim(Me.OrderID.Text) Then
@@ -36,6 +33,8 @@ Public Class BuyEdit
                 Me.OrderID.Focus()
                 Exit Sub
             End If
+            ' Material lines are written only once the checks pass, so a refused save leaves them.
+            Call SaveMaterial()
 
             ' New orders always start as 未审. Val turns non-numeric total or paid text into 0.
             If OperatData.InsertRecords("insert into 采购记录 (单号,供应商名称,导购员,总额,已付,日期,状态,说明 )  values ( '" & SqlText(Trim(OrderID.Text)) & "','" & SqlText(Trim(ProviderName.Text)) & "','" & SqlText(Trim(CmbDutyMan.Text)) & "'," & Val(Me.AllCount.Text) & "," & Val(Me.AlreadyGet.Text) & ",'" & SqlText(Trim(Me.DTHappen.Text)) & "','未审','" & SqlText(Trim(Me.Explain.Text)) & "')") = True Then
@@ -54,6 +53,7 @@ Public Class BuyEdit
                 Me.OrderID.Focus()
                 Exit Sub
             End If
+            Call SaveMaterial()
             ' Matches on KeyString, the number the order was opened with, so 单号 itself can be
             ' edited. Saving counts as done only when at least one row is updated.
             If OperatData.UpdateRecords("Update  采购记录 Set 单号='" & SqlText(Trim(Me.OrderID.Text)) & "',供应商名称='" & SqlText(Trim(Me.ProviderName.Text)) & "',导购员='" & SqlText(Trim(Me.CmbDutyMan.Text)) & "',总额=" & Val(Me.AllCount.Text) & ",已付=" & Val(Me.AlreadyGet.Text) & ",日期='" & SqlText(Trim(Me.DTHappen.Text)) & "',说明='" & SqlText(Trim(Me.Explain.Text)) & "' Where 单号='" & SqlText(KeyString) & "'") > 0 Then
@@ -84,7 +84,7 @@ Public Class BuyEdit
         ' list and total unchanged.
         Try
             Me.ListView1.FocusedItem.Remove()
-            Dim i As Long = 0
+            Dim i As Double = 0
             Dim index As Integer = 0
             For index = 0 To Me.ListView1.Items.Count - 1
                 i += Val(Me.ListView1.Items(index).SubItems(4).Text)
@@ -141,9 +141,25 @@ Public Class BuyEdit
         Me.单价PToolStripMenuItem.Text = ""
     End Sub
 
+    ''' <summary>
+    ''' Puts the typed value into column Column (2 quantity, 3 unit price) of the focused line, then
+    ''' recomputes that line's amount and the order's total, as BackBuyEdit does for a return price.
+    ''' </summary>
+    Private Sub SetLineValue(ByVal Column As Integer, ByVal Value As Double)
+        If Me.ListView1.FocusedItem Is Nothing Then Exit Sub
+        Me.ListView1.FocusedItem.SubItems(Column).Text = Value
+        Me.ListView1.FocusedItem.SubItems(4).Text = Val(Me.ListView1.FocusedItem.SubItems(2).Text) * Val(Me.ListView1.FocusedItem.SubItems(3).Text)
+        Dim AmountAll As Double = 0
+        Dim index As Integer = 0
+        For index = 0 To Me.ListView1.Items.Count - 1
+            AmountAll += Val(Me.ListView1.Items(index).SubItems(4).Text)
+        Next
+        Me.AllCount.Text = AmountAll
+    End Sub
+
     Private Sub 数量NToolStripMenuItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 数量NToolStripMenuItem.KeyDown
         If e.KeyCode = Keys.Return Then
-            MsgBox(Val(Me.数量NToolStripMenuItem.Text).ToString)
+            SetLineValue(2, Val(Me.数量NToolStripMenuItem.Text))
             ContextMenuStrip1.Hide()
             Me.数量NToolStripMenuItem.Text = "修改数量按回车确认"
         End If
@@ -152,7 +168,7 @@ Public Class BuyEdit
 
     Private Sub 单价PToolStripMenuItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 单价PToolStripMenuItem.KeyDown
         If e.KeyCode = Keys.Return Then
-            MsgBox(Val(Me.单价PToolStripMenuItem.Text).ToString)
+            SetLineValue(3, Val(Me.单价PToolStripMenuItem.Text))
             ContextMenuStrip1.Hide()
             Me.单价PToolStripMenuItem.Text = "修改单价按回车确认"
         End If

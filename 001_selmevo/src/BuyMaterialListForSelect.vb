@@ -46,7 +46,7 @@ Public Class BuyMaterialListForSelect
 
     ''' <summary>
     ''' Adds one line per selected material: code, name, quantity, price, quantity times price. The
-    ''' total then sums every line of the target list in a Long, as ManoeuvreMaterialSelect does.
+    ''' total then sums every line of the target list, as ManoeuvreMaterialSelect does.
     ''' </summary>
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click
         Dim TargetList As ListView
@@ -67,7 +67,7 @@ Public Class BuyMaterialListForSelect
             item.SubItems.Add(Trim(Str(Val(MaterialNum.Text & "") * Val(ListView1.SelectedItems(K).SubItems.Item(4).Text & ""))))
             TargetList.Items.AddRange(New ListViewItem() {item})
         Next K
-        Dim listx As Long = 0
+        Dim listx As Double = 0
         For K = 0 To TargetList.Items.Count - 1
             listx = listx + Val(TargetList.Items(K).SubItems(4).Text)
         Next K

@@ -72,7 +72,7 @@ Public Class HairdressingObjSelect
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click
         Dim Text As String
         Dim LvIt As ListViewItem
-        Dim allcount As Long
+        Dim allcount As Double
         Dim i As Integer
         For i = 0 To Me.ListView1.SelectedItems.Count - 1
             Text = ListView1.SelectedItems(i).SubItems(0).Text

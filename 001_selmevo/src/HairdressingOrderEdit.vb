@@ -134,7 +134,7 @@ Public Class HairdressingOrderEdit
         Try
             ListView1.FocusedItem.Remove()
 
-            Dim Temp As Long = 0
+            Dim Temp As Double = 0
             Dim I As Integer = 0
 
             For I = 0 To ListView1.Items.Count - 1
@@ -215,7 +215,7 @@ Public Class HairdressingOrderEdit
             CmbMemberCard.Text = "[临时客户]"
         End If
 
-        Dim Temp As Long = 0
+        Dim Temp As Double = 0
         Dim I As Integer = 0
 
         For I = 0 To ListView1.Items.Count - 1

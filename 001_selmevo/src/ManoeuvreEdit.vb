@@ -21,7 +21,6 @@ Public Class ManoeuvreEdit
             OrderID.Focus()
             Exit Sub
         End If
-        SaveMaterial()
         If IsAddRecord Then
             ' Appending "" makes a missing result compare as empty text.
             If OperatData.GetUniqueValue("select 单号 from 调拨记录 where 单号='" & SqlText(Trim(OrderID.Text)) & "'") & "" = Trim(OrderID.Text) Then
@@ -29,6 +28,8 @@ Public Class ManoeuvreEdit
                 OrderID.Focus()
                 Exit Sub
             End If
+            ' The lines are written only once the checks pass, so a refused save leaves them.
+            SaveMaterial()
             ' New slips always start as unapproved ("未审").
             If OperatData.InsertRecords("insert into 调拨记录 (单号,客户名称,业务员,总额,日期,状态,说明) " & _
             " values ( '" & SqlText(Trim(OrderID.Text)) & "','" & SqlText(Trim(GuestName.Text)) & "','" & _
@@ -49,6 +50,7 @@ Public Class ManoeuvreEdit
                 OrderID.Focus()
                 Exit Sub
             End If
+            SaveMaterial()
             ' The Where clause uses the old number KeyString, so a renamed slip updates its own
             ' row in place.
             If OperatData.UpdateRecords("Update  调拨记录 Set 单号='" & SqlText(Trim(OrderID.Text)) & "',客户名称='" & _
@@ -70,7 +72,7 @@ Public Class ManoeuvreEdit
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
         ListView1.FocusedItem.Remove()
-        Dim SumCount As Long = 0
+        Dim SumCount As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
             SumCount = SumCount + Val(ListView1.Items(i).SubItems(4).Text)

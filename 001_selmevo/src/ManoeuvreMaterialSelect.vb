@@ -71,9 +71,7 @@ Public Class ManoeuvreMaterialSelect
             item.SubItems.Add(Trim(Str(Val(MaterialNum.Text & "") * Val(ListView1.SelectedItems(K).SubItems.Item(4).Text & ""))))
             Access.ManoeuvreTargetForm.ListView1.Items.AddRange(New ListViewItem() {item})
         Next K
-        ' A Long holds the total, so each running sum is rounded to a whole number; e.g. 37.5
-        ' becomes 38.
-        Dim listx As Long
+        Dim listx As Double
         listx = 0
         ' Sums every row in the target list, including rows added earlier, not just this
         ' selection.

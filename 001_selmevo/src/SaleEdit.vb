@@ -108,7 +108,7 @@ Public Class SaleEdit
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
         ListView1.FocusedItem.Remove()
-        Dim SumCount As Long = 0
+        Dim SumCount As Double = 0
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
             SumCount = SumCount + Val(ListView1.Items(i).SubItems(4).Text)

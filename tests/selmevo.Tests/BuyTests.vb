@@ -104,7 +104,7 @@ Public Class BuyTests
     End Sub
 
     <Fact>
-    Public Sub EmptyOrderNumberIsRefused()
+    Public Sub EmptyOrTakenOrderNumberIsRefused()
         Ui(Sub()
                Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
                Frm.ToolAdd.PerformClick()
@@ -112,8 +112,50 @@ Public Class BuyTests
                Access.BuyTargetForm.Browse.PerformClick()
                Access.BuyTargetForm.Button2.PerformClick()
                Assert.Contains("单号不能为空！", Messages)
-               Assert.Equal({"P1", "P2"}, Rows("select distinct 单号 from 采购配件材料 order by 单号"))
+               Access.BuyTargetForm.OrderID.Text = "P1"
+               Access.BuyTargetForm.Button2.PerformClick()
+               Assert.Contains("此单号已经存在，请重新输入！", Messages)
+               Assert.Equal({"P1", "P1", "P2"}, Rows("select 单号 from 采购配件材料 order by 单号"))
                Assert.Equal(2, Rows("select 单号 from 采购记录").Count)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FractionalLineAmountsAddUpInTheTotal()
+        Ui(Sub()
+               Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
+               Seed("update 配件材料 set 进价=12.5 where 编号='M1'", "update 配件材料 set 进价=3.2 where 编号='M2'")
+               Frm.ToolAdd.PerformClick()
+               Dim Edit As BuyEdit = Access.BuyTargetForm
+               Edit.OrderID.Text = "P9"
+               Pick(Of BuyMaterialListForSelect)(0, 1)
+               Edit.Browse.PerformClick()
+               Pick(Of BuyMaterialListForSelect)(1, 3)
+               Edit.Browse.PerformClick()
+               Assert.Equal("22.1", Edit.AllCount.Text)
+               Edit.Button2.PerformClick()
+               Assert.Equal({"22.1"}, Rows("select 总额 from 采购记录 where 单号='P9'"))
+           End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The line's context menu takes a new quantity on Enter.
+    ''' </summary>
+    <Fact>
+    Public Sub LineQuantityChangesItsAmountAndTheTotal()
+        Ui(Sub()
+               Dim List As Buy = Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
+               ClickRow(List.ListView1, 0)
+               Frm.ToolEdit.PerformClick()
+               Dim Edit As BuyEdit = Access.BuyTargetForm
+               ClickRow(Edit.ListView1, 0)
+               Edit.数量NToolStripMenuItem.Text = "5"
+               Raise(Edit.数量NToolStripMenuItem.TextBox, "OnKeyDown", New KeyEventArgs(Keys.Return))
+               Assert.Equal("M1 洗发水 5 10 50 125", Texts(Edit.ListView1)(0) & " " & Edit.AllCount.Text)
+               Edit.Button2.PerformClick()
+               Pump()
+               Assert.Equal({"125"}, Rows("select 总额 from 采购记录 where 单号='P1'"))
+               Assert.Equal({"M1 5 50", "M2 3 75"}, Rows("select printf('%s %g %g',配件编号,数量,总额) from 采购配件材料 where 单号='P1' order by 配件编号"))
            End Sub)
     End Sub
 

@@ -170,21 +170,29 @@ Public Class ManoeuvreTests
         End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A rename to a taken number is refused and moves no line; the save under its own number goes.
+    ''' </summary>
     <Fact>
     Public Sub EditKeepsTheDutyManAndTheLines()
         Ui(Sub()
             Dim List As Manoeuvre = Opened(Sub()
                 SeedOrder("调拨记录", "U1", "王五")
+                SeedOrder("调拨记录", "U2", "赵六")
                 Seed("insert into 员工档案 (姓名) values ('王五')")
             End Sub)
             ClickRow(List.ListView1, 0)
             WhenOpen(Of ManoeuvreEdit)(Sub(Edit)
+                Edit.OrderID.Text = "U2"
+                Edit.Button2.PerformClick()
+                Edit.OrderID.Text = "U1"
                 Edit.GuestName.Text = "张三"
                 Edit.Button2.PerformClick()
             End Sub)
             List.ToolEdit.PerformClick()
-            Assert.Equal({"张三 王五"}, Rows("select 客户名称||' '||业务员 from 调拨记录"))
-            Assert.Equal({"M1", "M2"}, Rows("select 材料编号 from 调拨记录材料 where 单号='U1'"))
+            Assert.Contains("此单号已经存在，请重新输入！", Messages)
+            Assert.Equal({"张三 王五"}, Rows("select 客户名称||' '||业务员 from 调拨记录 where 单号='U1'"))
+            Assert.Equal({"U1 M1", "U1 M2", "U2 M1", "U2 M2"}, Rows("select 单号||' '||材料编号 from 调拨记录材料 order by 单号,材料编号"))
         End Sub)
     End Sub
 
