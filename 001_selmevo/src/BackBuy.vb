@@ -104,12 +104,13 @@ Friend Class BackBuy
     End Sub
 
     ''' <summary>
-    ''' Edit and delete act on FocusedItem, so they are offered only while a row is selected; the
-    ''' context-menu indexes follow the designer order (1 edit, 2 delete).
+    ''' Edit, delete and audit act on FocusedItem, so they are offered only while a row is selected;
+    ''' the context-menu indexes follow the designer order (1 edit, 2 delete, 8 audit).
     ''' </summary>
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
         ContextMenuStrip1.Items(1).Enabled = Me.ListView1.SelectedItems.Count > 0
         ContextMenuStrip1.Items(2).Enabled = Me.ListView1.SelectedItems.Count > 0
+        ContextMenuStrip1.Items(8).Enabled = Me.ListView1.SelectedItems.Count > 0
         MainFrm.ToolDel.Enabled = Me.ListView1.SelectedItems.Count > 0
         MainFrm.ToolEdit.Enabled = Me.ListView1.SelectedItems.Count > 0
         MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
@@ -186,6 +187,22 @@ Friend Class BackBuy
         Catch ex As Exception
             MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Auditing sets 状态 to 已审, after which the edit and delete refuse the return, as in Buy.
+    ''' </summary>
+    Private Sub 审核CToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 审核CToolStripMenuItem.Click
+        If Trim(OrderCommand("Select 状态 From 采购退货记录 Where 单号=?").ExecuteScalar() & "") = "已审" Then
+            MsgBox("该记录已审核！", MsgBoxStyle.Information, "提示")
+        ElseIf MsgBox("审核后的信息将无法修改，您是否审核该记录并确认无误！", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "提示") = MsgBoxResult.Yes Then
+            If OrderCommand("Update 采购退货记录 Set 状态='已审' Where 单号=?").ExecuteNonQuery() > 0 Then
+                MainFrm.ToolMenuReFresh.PerformClick()
+                MsgBox("审核信息成功！", MsgBoxStyle.Information, "提示")
+                MainFrm.ToolDel.Enabled = False
+                MainFrm.ToolEdit.Enabled = False
+            End If
+        End If
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click

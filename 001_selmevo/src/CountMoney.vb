@@ -147,7 +147,7 @@ Public Class CountMoney
         Timer1.Enabled = False
     End Sub
 
-    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click
+    Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click, ToolPrint.Click
         MainFrm.PrinterFieldsSize("99,96,91,106", 4)
         MainFrm.Printer("财务统计", "项目用途          金额              类型             交易", ListView1)
     End Sub

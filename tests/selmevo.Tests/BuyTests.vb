@@ -219,6 +219,34 @@ Public Class BuyTests
            End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A return is audited once; then its audit, delete and edit are refused.
+    ''' </summary>
+    <Fact>
+    Public Sub AuditedReturnIsRefusedOnEditAndDelete()
+        Ui(Sub()
+               Dim List As BackBuy = Open(Of BackBuy)(Function(M) M.采购退货ToolStripMenuItem)
+               Seed("insert into 采购退货记录 (单号,供应商名称,总额,已收,状态) values ('P2','乙商行',30,0,'未审')",
+                    "insert into 采购退货配件材料 values ('P2','M1','洗发水',10,3,30)")
+               List.刷新RToolStripMenuItem.PerformClick()
+               Pump()
+               ClickRow(List.ListView1, 0)
+               List.审核CToolStripMenuItem.PerformClick()
+               Pump()
+               Assert.Equal("已审", List.ListView1.Items(0).SubItems(6).Text)
+               ClickRow(List.ListView1, 0)
+               List.审核CToolStripMenuItem.PerformClick()
+               Frm.ToolDel.PerformClick()
+               Frm.ToolEdit.PerformClick()
+               Dim Edit As BackBuyEdit = OpenForm(Of BackBuyEdit)()
+               Edit.AlreadyGet.Text = "30"
+               Edit.Button2.PerformClick()
+               Assert.Equal({"该记录已审核！", "该记录已审核，无法删除！", "该记录已审核，无法修改！"}, Messages.Where(Function(M) M.StartsWith("该记录已审核")))
+               Assert.Equal({"0 已审"}, Rows("select printf('%g %s',已收,状态) from 采购退货记录"))
+               Assert.Equal({"P2"}, Rows("select 单号 from 采购退货配件材料"))
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub ReturnDeleteRemovesItAndItsLines()
         Ui(Sub()

@@ -30,6 +30,33 @@ Public Class StatisticsTests
            End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Each ranking prints its rows and their 合计 row: the purchases from the main toolbar, the
+    ''' services from the window's own button.
+    ''' </summary>
+    <Fact>
+    Public Sub RankingsPrintTheirRowsWithATotal()
+        Ui(Sub()
+               Dim Frm As MainFrm = Seeded()
+               Seed("insert into 采购配件材料 values ('P1','M1','洗发水',2,10,20), ('P2','M1','洗发水',1,10,10), ('P1','M2','护发素',3,25,75)")
+               Dim Printed As New List(Of String)
+               Dim Keep As Action(Of PrintPreviewDialog) = Sub(Preview)
+                                                               Printed.Add(Frm.PrintDocument1.DocumentName)
+                                                               Printed.AddRange(Texts(GetType(MainFrm).GetField("PrintList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Frm)))
+                                                               Preview.Close()
+                                                           End Sub
+               Frm.采购排行榜ToolStripMenuItem.PerformClick()
+               Pump()
+               WhenOpen(Keep)
+               Frm.ToolPrint.PerformClick()
+               Frm.美容项目排行榜ToolStripMenuItem.PerformClick()
+               Pump()
+               WhenOpen(Keep)
+               OpenForm(Of HairdressingSorted)().ToolPrint.PerformClick()
+               Assert.Equal({"采购排行榜", "M2 护发素 3 75", "M1 洗发水 3 30", "合计  6 105", "美容项目排行榜", "A02 护理 3 150", "A01 洗发 2 60", "合计  5 210"}, Printed)
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub RankingPutsTheLargestTotalFirst()
         Ui(Sub()
