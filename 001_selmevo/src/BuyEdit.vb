@@ -127,7 +127,7 @@ Public Class BuyEdit
     End Sub
 
     ''' <summary>
-    ''' Clears the prompt text so the value is typed into an empty box. KeyDown puts the prompt back
+    ''' Clears the prompt text so the value is typed into an empty box. KeyUp puts the prompt back
     ''' after Enter.
     ''' </summary>
     Private Sub 数量NToolStripMenuItem_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 数量NToolStripMenuItem.GotFocus
@@ -144,6 +144,7 @@ Public Class BuyEdit
     ''' <summary>
     ''' Puts the typed value into column Column (2 quantity, 3 unit price) of the focused line, then
     ''' recomputes that line's amount and the order's total, as BackBuyEdit does for a return price.
+    ''' The boxes act on Enter's key-up: in a sub-menu under Mono, Enter's key-down only closes it.
     ''' </summary>
     Private Sub SetLineValue(ByVal Column As Integer, ByVal Value As Double)
         If Me.ListView1.FocusedItem Is Nothing Then Exit Sub
@@ -157,7 +158,7 @@ Public Class BuyEdit
         Me.AllCount.Text = AmountAll
     End Sub
 
-    Private Sub 数量NToolStripMenuItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 数量NToolStripMenuItem.KeyDown
+    Private Sub 数量NToolStripMenuItem_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 数量NToolStripMenuItem.KeyUp
         If e.KeyCode = Keys.Return Then
             SetLineValue(2, Val(Me.数量NToolStripMenuItem.Text))
             ContextMenuStrip1.Hide()
@@ -166,7 +167,7 @@ Public Class BuyEdit
 
     End Sub
 
-    Private Sub 单价PToolStripMenuItem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 单价PToolStripMenuItem.KeyDown
+    Private Sub 单价PToolStripMenuItem_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 单价PToolStripMenuItem.KeyUp
         If e.KeyCode = Keys.Return Then
             SetLineValue(3, Val(Me.单价PToolStripMenuItem.Text))
             ContextMenuStrip1.Hide()

@@ -150,7 +150,7 @@ Public Class BuyTests
                Dim Edit As BuyEdit = Access.BuyTargetForm
                ClickRow(Edit.ListView1, 0)
                Edit.数量NToolStripMenuItem.Text = "5"
-               Raise(Edit.数量NToolStripMenuItem.TextBox, "OnKeyDown", New KeyEventArgs(Keys.Return))
+               Raise(Edit.数量NToolStripMenuItem.TextBox, "OnKeyUp", New KeyEventArgs(Keys.Return))
                Assert.Equal("M1 洗发水 5 10 50 125", Texts(Edit.ListView1)(0) & " " & Edit.AllCount.Text)
                Edit.Button2.PerformClick()
                Pump()
