@@ -65,7 +65,7 @@ Public Class BuySorted
     ''' </summary>
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click, ToolPrint.Click
         MainFrm.PrinterFieldsSize("93,110,90,120", 4)
-        MainFrm.Printer("采购排行榜", "编号             名称                  数量                总额", GetListViewAll(ListView1))
+        MainFrm.Printer("采购排行榜", "编号                        名称                              数量                       总额", GetListViewAll(ListView1))
     End Sub
     ''' <summary>
     ''' This runs on every activation, so the main window's toolbar commands point at this form

@@ -59,7 +59,7 @@ Public Class HairdressingSorted
     ''' </summary>
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click, ToolPrint.Click
         MainFrm.PrinterFieldsSize("93,110,90,120", 4)
-        MainFrm.Printer("美容项目排行榜", "编号             名称                  服务次数            总额(未折)", GetListViewAll(ListView1))
+        MainFrm.Printer("美容项目排行榜", "编号                        名称                              服务次数              总额(未折)", GetListViewAll(ListView1))
     End Sub
 
     ''' <summary>
