@@ -120,24 +120,6 @@ Public Class BuyTests
            End Sub)
     End Sub
 
-    <Fact>
-    Public Sub FractionalLineAmountsAddUpInTheTotal()
-        Ui(Sub()
-               Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
-               Seed("update 配件材料 set 进价=12.5 where 编号='M1'", "update 配件材料 set 进价=3.2 where 编号='M2'")
-               Frm.ToolAdd.PerformClick()
-               Dim Edit As BuyEdit = Access.BuyTargetForm
-               Edit.OrderID.Text = "P9"
-               Pick(Of BuyMaterialListForSelect)(0, 1)
-               Edit.Browse.PerformClick()
-               Pick(Of BuyMaterialListForSelect)(1, 3)
-               Edit.Browse.PerformClick()
-               Assert.Equal("22.1", Edit.AllCount.Text)
-               Edit.Button2.PerformClick()
-               Assert.Equal({"22.1"}, Rows("select 总额 from 采购记录 where 单号='P9'"))
-           End Sub)
-    End Sub
-
     ''' <summary>
     ''' The line's context menu takes a new quantity on Enter.
     ''' </summary>

@@ -51,6 +51,33 @@ Public Class SaleTests
         End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The total keeps its fractions, as the picker adds lines and as one is deleted.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletingALineLeavesAFractionalTotal()
+        Ui(Sub()
+            Dim Frm As MainFrm = Main()
+            SeedMaterials()
+            Seed("update 配件材料 set 售价=12.5 where 编号='M1'", "update 配件材料 set 售价=5 where 编号='M2'")
+            Frm.ToolStripMenuItem3.PerformClick()
+            Pump()
+            Frm.ToolAdd.PerformClick()
+            Dim Edit As SaleEdit = OpenForm(Of SaleEdit)()
+            Edit.OrderID.Text = "S1"
+            Pick(Of BuyMaterialListForSelect)(0, 5)
+            Edit.Browse.PerformClick()
+            Pick(Of BuyMaterialListForSelect)(1, 1)
+            Edit.Browse.PerformClick()
+            Assert.Equal("67.5", Edit.AllCount.Text)
+            ClickRow(Edit.ListView1, 1)
+            Edit.删除DToolStripMenuItem.PerformClick()
+            Assert.Equal("62.5", Edit.AllCount.Text)
+            Edit.Button2.PerformClick()
+            Assert.Equal({"62.5"}, Rows("select 总额 from 销售记录 where 单号='S1'"))
+        End Sub)
+    End Sub
+
     <Fact>
     Public Sub EditKeepsTheLinesUnderTheChangedNumber()
         Ui(Sub()
