@@ -84,15 +84,22 @@ Public Class BuyEdit
         ' list and total unchanged.
         Try
             Me.ListView1.FocusedItem.Remove()
-            Dim i As Double = 0
-            Dim index As Integer = 0
-            For index = 0 To Me.ListView1.Items.Count - 1
-                i += Val(Me.ListView1.Items(index).SubItems(4).Text)
-            Next
-            Me.AllCount.Text = i
+            CountAll()
 
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The order's total: the sum of the lines' amounts in column 4.
+    ''' </summary>
+    Private Sub CountAll()
+        Dim i As Double = 0
+        Dim index As Integer = 0
+        For index = 0 To Me.ListView1.Items.Count - 1
+            i += Val(Me.ListView1.Items(index).SubItems(4).Text)
+        Next
+        Me.AllCount.Text = i
     End Sub
 
     Private Sub 添加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加AToolStripMenuItem.Click
@@ -150,12 +157,7 @@ Public Class BuyEdit
         If Me.ListView1.FocusedItem Is Nothing Then Exit Sub
         Me.ListView1.FocusedItem.SubItems(Column).Text = Value
         Me.ListView1.FocusedItem.SubItems(4).Text = Val(Me.ListView1.FocusedItem.SubItems(2).Text) * Val(Me.ListView1.FocusedItem.SubItems(3).Text)
-        Dim AmountAll As Double = 0
-        Dim index As Integer = 0
-        For index = 0 To Me.ListView1.Items.Count - 1
-            AmountAll += Val(Me.ListView1.Items(index).SubItems(4).Text)
-        Next
-        Me.AllCount.Text = AmountAll
+        CountAll()
     End Sub
 
     Private Sub 数量NToolStripMenuItem_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles 数量NToolStripMenuItem.KeyUp
