@@ -39,8 +39,8 @@ Friend Class BackBuy
     End Function
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>
@@ -179,6 +179,8 @@ Friend Class BackBuy
                 If OrderCommand("delete * from 采购退货记录 where 单号=?").ExecuteNonQuery() > 0 Then
                     MainFrm.ToolDel.Enabled = False
                     MainFrm.ToolEdit.Enabled = False
+                    MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                    MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                     Timer1.Enabled = True
                 Else
                     MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")
@@ -205,8 +207,15 @@ Friend Class BackBuy
         End If
     End Sub
 
+    ''' <summary>
+    ''' The reload clears the selection, so edit and delete go off until a row is clicked again.
+    ''' </summary>
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
         Timer1.Enabled = True
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
     ''' <summary>

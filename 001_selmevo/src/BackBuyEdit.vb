@@ -97,11 +97,13 @@ Public Class BackBuyEdit
         While MatData.Read
             CmbDutyMan.Items.Add(MatData.Item("姓名"))
         End While
+        MatData.Close()
         ' The purchase orders not yet returned follow the browse entry; choosing one loads it as the return.
         Dim BuyData As OleDb.OleDbDataReader = OperatData.GetRecords("select 单号 from 采购记录 where 单号 not in (select 单号 from 采购退货记录)")
         While BuyData.Read
             OrderID.Items.Add(BuyData.Item("单号") & "")
         End While
+        BuyData.Close()
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp

@@ -38,11 +38,12 @@ Public Class Buy
 
     ''' <summary>
     ''' Timer1 starts enabled, so the first load runs just after the form opens. It switches itself
-    ''' off after one load. Refresh, delete and approve re-enable it to reload the list once.
+    ''' off before each load, so a failed load's message box can't let it tick again. Refresh,
+    ''' delete and approve re-enable it to reload the list once.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>
@@ -120,8 +121,15 @@ Public Class Buy
         Access.BuyTargetForm.Show()
     End Sub
 
+    ''' <summary>
+    ''' The reload clears the selection, so edit and delete go off until a row is clicked again.
+    ''' </summary>
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
         Timer1.Enabled = True
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
     ''' <summary>
@@ -141,6 +149,8 @@ Public Class Buy
                 If OperatData.DeleteRecords(StrSql) > 0 Then
                     MainFrm.ToolDel.Enabled = False
                     MainFrm.ToolEdit.Enabled = False
+                    MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                    MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                     Timer1.Enabled = True
                 Else
                     MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")
@@ -177,9 +187,11 @@ Public Class Buy
             Access.BuyTargetForm.IsAddRecord = False
             Access.BuyTargetForm.KeyString = myData("单号") & ""  '主键
         End If
+        myData.Close()
 
-        ' The detail lines use the same number formatting as FillData.
-        StrSqlDetail = "select 配件编号,配件名称,数量,单价,总额 from 采购配件材料 Where 单号='" & Replace(myData("单号") & "", "'", "''") & "'"
+        ' The detail lines use the same number formatting as FillData. An order gone from the
+        ' table leaves KeyString empty, so no lines are loaded.
+        StrSqlDetail = "select 配件编号,配件名称,数量,单价,总额 from 采购配件材料 Where 单号='" & Replace(Access.BuyTargetForm.KeyString, "'", "''") & "'"
 
         Try
             Dim myDataAdapter As New OleDbDataAdapter(StrSqlDetail, Access.Connection.Connect)
@@ -228,6 +240,7 @@ Public Class Buy
             Me.DTHappen.Text = Myda("日期") & ""
             Me.Explain.Text = Myda("说明") & ""
         End If
+        Myda.Close()
     End Sub
 
     ''' <summary>

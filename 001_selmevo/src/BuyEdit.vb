@@ -72,6 +72,7 @@ Public Class BuyEdit
         Do While Rd.Read
             Me.CmbDutyMan.Items.Add(Rd("姓名"))
         Loop
+        Rd.Close()
     End Sub
 
     Private Sub Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse.Click

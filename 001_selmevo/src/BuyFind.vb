@@ -70,6 +70,7 @@ Public Class BuyFind
             While (EMPDATA.Read)
                 CmbBuyMan.Items.Add(EMPDATA("姓名"))
             End While
+            EMPDATA.Close()
             OrderID.Focus()
         Catch ex As Exception
 

@@ -73,6 +73,9 @@ Public Class CountMoney
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        ' The timer runs once per request. It is enabled at design time so the first tick fills
+        ' the list after the form opens, and it switches itself off here.
+        Timer1.Enabled = False
         ' Four rows in a fixed order: purchase, sales, transfer, beauty. The code below addresses
         ' them by index 0 to 3.
         ListView1.Items.Clear()
@@ -142,9 +145,6 @@ Public Class CountMoney
                                  & ListView1.Items.Item(i).SubItems(2).Text & "'," _
                                  & ListView1.Items.Item(i).SubItems(3).Text & ")")
         Next
-        ' The timer runs once per request. It is enabled at design time so the first tick fills
-        ' the list after the form opens, and it switches itself off here.
-        Timer1.Enabled = False
     End Sub
 
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click, ToolPrint.Click

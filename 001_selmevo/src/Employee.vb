@@ -30,11 +30,11 @@ Public Class Employee
 
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         ' Timer1 starts enabled, so the first tick after the form opens loads the list. Turning it
         ' off here makes each load one-shot; left on, the list would reload every tick and lose
         ' the selection.
         Timer1.Enabled = False  '取消定时功能(重要)
+        FillData()
     End Sub
 
     ''' <summary>

@@ -42,8 +42,8 @@ Public Class HairdressingObj
     ''' gives one reload.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Call FillData()
         Timer1.Enabled = False
+        Call FillData()
     End Sub
     ''' <summary>
     ''' This runs on every activation so the main window's toolbar points at this form's menu items

@@ -45,12 +45,12 @@ Public Class HairdressingObjDetail
 
     ''' <summary>
     ''' The timer works as a one-shot deferred refresh: enabling it causes one FillData on the next
-    ''' tick, after which it switches itself off. It starts enabled, so the first fill happens
+    ''' tick, before which it switches itself off. It starts enabled, so the first fill happens
     ''' shortly after the form opens.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     ''' <summary>

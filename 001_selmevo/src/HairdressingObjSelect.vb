@@ -54,11 +54,11 @@ Public Class HairdressingObjSelect
     End Sub
 
     ''' <summary>
-    ''' Loads the list once after the form shows, then stops the timer.
+    ''' Stops the timer, then loads the list once after the form shows.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Me.Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp

@@ -48,8 +48,8 @@ Public Class HairdressingOrder
     ''' updates on the next tick, not at once.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
     ''' <summary>
     ''' Re-registers on every activation because MainFrm's toolbar is shared by several forms and

@@ -14,6 +14,8 @@ Public Class HairdressingOrderFind
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
+        ' Runs once: the timer stops, then the salesperson list is loaded on the first tick.
+        Timer1.Enabled = False
         Dim dr As OleDb.OleDbDataReader
 
         dr = OperatData.GetRecords("select 姓名 from 员工档案 ")
@@ -22,8 +24,6 @@ Public Class HairdressingOrderFind
         Do While dr.Read
             CmbDutyMan.Items.Add(dr("姓名"))
         Loop
-        ' Runs once: the salesperson list is loaded on the first tick, then the timer stops.
-        Timer1.Enabled = False
 
     End Sub
 

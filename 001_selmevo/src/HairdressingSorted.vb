@@ -40,12 +40,12 @@ Public Class HairdressingSorted
     End Sub
 
     ''' <summary>
-    ''' Timer1 starts enabled, so the first tick loads the list once after the form opens. It then
+    ''' Timer1 starts enabled, so the first tick loads the list once after the form opens. It first
     ''' turns itself off, so the list is not reloaded over and over.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Call FillData()
         Timer1.Enabled = False
+        Call FillData()
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click

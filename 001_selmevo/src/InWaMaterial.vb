@@ -103,6 +103,7 @@ Public Class InWaMaterial
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Timer1.Enabled = False
         FillData()
         Dim i As Integer
         For i = 0 To ListView1.Items.Count - 1
@@ -110,7 +111,6 @@ Public Class InWaMaterial
             ListView1.Items.Item(i).SubItems(5).Text = Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 销售记录材料 where 材料编号='" & Replace(ListView1.Items(i).SubItems.Item(0).Text, "'", "''") & "' group by 材料编号")) + Val(OperatData.GetUniqueValue("select sum(数量) ,材料编号 from 调拨记录材料 where 材料编号='" & Replace(ListView1.Items(i).SubItems.Item(0).Text, "'", "''") & "' group by 材料编号"))
             ListView1.Items.Item(i).SubItems(6).Text = Val(ListView1.Items.Item(i).SubItems(4).Text) - Val(ListView1.Items.Item(i).SubItems(5).Text)
         Next
-        Timer1.Enabled = False
     End Sub
 
     Private Sub Material_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize

@@ -118,12 +118,12 @@ Public Class Material
     End Sub
 
     ''' <summary>
-    ''' Timer1 starts enabled, so the first tick loads the list once and then stops. Delete and
+    ''' Timer1 starts enabled, so the first tick stops it and loads the list once. Delete and
     ''' refresh re-enable it to trigger a single reload.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Me.FillData()
         Timer1.Enabled = False
+        Me.FillData()
     End Sub
     ''' <summary>
     ''' The last column takes the remaining width minus 20. With widths 104+112+90+90+90+90 = 576

@@ -47,12 +47,12 @@ Public Class MemberCard
 
     ''' <summary>
     ''' Timer1 is a one-shot deferred reload. It starts enabled, so the list loads on the first tick
-    ''' after the form opens. Delete and refresh re-enable it, and it switches itself off after each
+    ''' after the form opens. Delete and refresh re-enable it, and it switches itself off before each
     ''' fill.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False
+        FillData()
     End Sub
 
     Private Sub MemberCard_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

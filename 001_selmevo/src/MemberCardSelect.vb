@@ -48,8 +48,8 @@ Public Class MemberCardSelect
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Runs on the first tick after the form appears; disabling the timer stops further
         ' reloads.
-        FillData() '向数据表中填充数据
         Timer1.Enabled = False
+        FillData() '向数据表中填充数据
     End Sub
     '将选中的会员卡信息添加到订单编辑窗体中相应的空间中去
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click

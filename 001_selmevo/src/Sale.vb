@@ -48,12 +48,12 @@ Public Class Sale
 #End Region
 
     ''' <summary>
-    ''' Timer1 starts enabled and turns itself off after one fill, so it works as a one-shot reload.
+    ''' Timer1 starts enabled and turns itself off before each fill, so it works as a one-shot reload.
     ''' Refresh, delete and approve set Enabled again to reload the list.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        FillData()
         Timer1.Enabled = False   '停止计时器
+        FillData()
     End Sub
 
     ''' <summary>

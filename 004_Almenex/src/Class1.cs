@@ -51,9 +51,14 @@ namespace Almenex
                 Reader = cmd.ExecuteReader();
                 if (Reader.Read())
                 {
-                    string value = Conversions.ToString(Reader.GetValue(0));
-                    Reader.Close();
-                    return value;
+                    try
+                    {
+                        return Conversions.ToString(Reader.GetValue(0));
+                    }
+                    finally
+                    {
+                        Reader.Close();
+                    }
                 }        
                 Reader.Close();
             }
@@ -202,7 +207,10 @@ namespace Almenex
         public void Close()
         {
             // 关闭连接
-            Connect.Close();
+            if (Connect != null)
+            {
+                Connect.Close();
+            }
         }
 
         public Connection(string PathAndName)

@@ -6,7 +6,7 @@ namespace Almenex.Tests
     public class ConnectionTests
     {
         [Fact]
-        public void A_connection_made_today_is_refused_after_its_message()
+        public void A_connection_made_today_is_refused_after_its_message_and_closes_as_it_is()
         {
             string file = TestDatabase.Create();
             Connection connection = null;
@@ -16,6 +16,7 @@ namespace Almenex.Tests
             Assert.Equal("李明", caption);
             Assert.False(connection.IsOpened);
             Assert.Null(connection.Connect);
+            connection.Close();
             File.Delete(file);
         }
     }

@@ -71,6 +71,24 @@ Public Class BuyTests
            End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A refresh turns edit and delete off; an order deleted since the list loaded opens empty.
+    ''' </summary>
+    <Fact>
+    Public Sub RefreshAndAVanishedOrderLeaveNoStaleEdit()
+        Ui(Sub()
+               Dim List As Buy = Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
+               ClickRow(List.ListView1, 0)
+               List.刷新RToolStripMenuItem.PerformClick()
+               Pump()
+               Assert.Equal("False False False False", String.Join(" ", Frm.ToolEdit.Enabled, Frm.ToolDel.Enabled, Frm.Tools1.Link(2), Frm.Tools1.Link(3)))
+               ClickRow(List.ListView1, 0)
+               Seed("delete from 采购配件材料 where 单号='P1'", "delete from 采购记录 where 单号='P1'")
+               Frm.ToolEdit.PerformClick()
+               Assert.Equal("True 0", Access.BuyTargetForm.IsAddRecord & " " & Access.BuyTargetForm.ListView1.Items.Count)
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub DeleteRemovesTheOrderAndItsLines()
         Ui(Sub()
