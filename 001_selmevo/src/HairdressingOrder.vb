@@ -29,7 +29,9 @@ Public Class HairdressingOrder
                 Dim listVi As New ListViewItem(Trim(ds.Tables(0).Rows(row).Item(0)), row)
                 For col As Integer = 1 To ds.Tables(0).Columns.Count - 1
                     '创建余下的单元格
-                    If IsNumeric(Trim(ds.Tables(0).Rows(row).Item(col) & "")) Then
+                    ' Only 总额 and 已收 (columns 4 and 5) go through CDbl; a card, name or remark of
+                    ' digits keeps its leading zeros.
+                    If col >= 4 And col <= 5 And IsNumeric(Trim(ds.Tables(0).Rows(row).Item(col) & "")) Then
                         listVi.SubItems.Add(CDbl(ds.Tables(0).Rows(row).Item(col) & ""))
                     Else
                         listVi.SubItems.Add(Trim(ds.Tables(0).Rows(row).Item(col) & ""))
@@ -157,7 +159,8 @@ Public Class HairdressingOrder
     End Sub
 
     ''' <summary>
-    ''' Opens a fresh edit window and fills it from the database, not from the grid row.
+    ''' Opens a fresh edit window and fills it from the database, not from the grid row. An order
+    ''' deleted since the list was loaded leaves it empty, as for a new order.
     ''' </summary>
     Private Sub 修改EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修改EToolStripMenuItem.Click
         Access.HairdressingOrderMessageEdit.Dispose()
@@ -180,8 +183,9 @@ Public Class HairdressingOrder
             Access.HairdressingOrderMessageEdit.IsAddRecord = False
             Access.HairdressingOrderMessageEdit.KeyString = (dr("单号") & "")
         End If
+        dr.Close()
         '填充
-        Dim SearchString As String = "select 项目编号,项目名称,次数,单价,总额 ,计费方式 from 美容记录项目 Where 单号='" & Replace(dr("单号") & "", "'", "''") & "'"
+        Dim SearchString As String = "select 项目编号,项目名称,次数,单价,总额 ,计费方式 from 美容记录项目 Where 单号='" & Replace(Access.HairdressingOrderMessageEdit.KeyString, "'", "''") & "'"
         Try
             Dim da As New OleDb.OleDbDataAdapter(SearchString, Access.Connection.Connect)
             Dim ds As New DataSet
@@ -193,7 +197,9 @@ Public Class HairdressingOrder
                 Dim listVi As New ListViewItem(Trim(ds.Tables(0).Rows(row).Item(0)), row)
                 For col As Integer = 1 To ds.Tables(0).Columns.Count - 1
                     '创建余下的单元格
-                    If IsNumeric(Trim(ds.Tables(0).Rows(row).Item(col) & "")) Then
+                    ' Only 次数, 单价 and 总额 (columns 2 to 4) go through CDbl; a service name of
+                    ' digits keeps its leading zeros when the lines are saved again.
+                    If col >= 2 And col <= 4 And IsNumeric(Trim(ds.Tables(0).Rows(row).Item(col) & "")) Then
                         listVi.SubItems.Add(CDbl(ds.Tables(0).Rows(row).Item(col) & ""))
                     Else
                         listVi.SubItems.Add(Trim(ds.Tables(0).Rows(row).Item(col) & ""))
@@ -212,6 +218,7 @@ Public Class HairdressingOrder
     ''' Details come from a fresh query on the focused row's 单号, not from the grid cells.
     ''' </summary>
     Private Sub ListView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.Click
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim SearchInRecordString As String = "select 单号,会员卡号,客户名称 ,业务员,总额,已收,日期,状态,说明 from 美容记录 Where 单号='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim dr As OleDb.OleDbDataReader = OperatData.GetRecords(SearchInRecordString)
         If dr.Read Then
@@ -224,6 +231,7 @@ Public Class HairdressingOrder
             Me.DTHappen.Text = (dr("日期") & "")
             Me.Explain.Text = (dr("说明") & "")
         End If
+        dr.Close()
     End Sub
     ''' <summary>
     ''' Indexes follow the AddRange order in the designer: 1 edit, 2 delete, 4 detail, 8 approve,
@@ -349,7 +357,9 @@ Public Class HairdressingOrder
                 Dim listVi As New ListViewItem(Trim(ds.Tables(0).Rows(row).Item(0)), row)
                 For col As Integer = 1 To ds.Tables(0).Columns.Count - 1
                     '创建余下的单元格
-                    If IsNumeric(Trim(ds.Tables(0).Rows(row).Item(col) & "")) Then
+                    ' Only 总额 and 已收 (columns 4 and 5) go through CDbl; a card, name or remark of
+                    ' digits keeps its leading zeros.
+                    If col >= 4 And col <= 5 And IsNumeric(Trim(ds.Tables(0).Rows(row).Item(col) & "")) Then
                         listVi.SubItems.Add(CDbl(ds.Tables(0).Rows(row).Item(col) & ""))
                     Else
                         listVi.SubItems.Add(Trim(ds.Tables(0).Rows(row).Item(col) & ""))

@@ -117,7 +117,7 @@ Partial Class HairdressingOrderEdit
         '
         Me.DTHappen.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.DTHappen.Location = New System.Drawing.Point(292, 75)
-        Me.DTHappen.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
+        Me.DTHappen.MaxDate = System.Windows.Forms.DateTimePicker.MaximumDateTime
         Me.DTHappen.Name = "DTHappen"
         Me.DTHappen.Size = New System.Drawing.Size(100, 21)
         Me.DTHappen.TabIndex = 15

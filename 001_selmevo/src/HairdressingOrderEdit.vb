@@ -119,6 +119,7 @@ Public Class HairdressingOrderEdit
             CmbDutyMan.Items.Add(TempRead("姓名"))
 
         End While
+        TempRead.Close()
 
 
         Regedit()

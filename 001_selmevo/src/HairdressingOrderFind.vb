@@ -22,6 +22,7 @@ Public Class HairdressingOrderFind
         Do While dr.Read
             CmbDutyMan.Items.Add(dr("姓名"))
         Loop
+        dr.Close()
         ' Runs once: the salesperson list is loaded on the first tick, then the timer stops.
         Timer1.Enabled = False
 
@@ -89,8 +90,9 @@ Public Class HairdressingOrderFind
 
                 For IDCompany = 1 To mdatSet.Tables(0).Columns.Count - 1
                     ' Appending "" turns a DBNull field into an empty string, so Trim, IsNumeric
-                    ' and CDbl never see a null.
-                    If IsNumeric(Trim(mdatSet.Tables(0).Rows(LoopA).Item(IDCompany) & "")) Then
+                    ' and CDbl never see a null. Only 总额 and 已收 (columns 4 and 5) go through
+                    ' CDbl; a card, name or remark of digits keeps its leading zeros.
+                    If IDCompany >= 4 And IDCompany <= 5 And IsNumeric(Trim(mdatSet.Tables(0).Rows(LoopA).Item(IDCompany) & "")) Then
                         ListItem.SubItems.Add(CDbl(mdatSet.Tables(0).Rows(LoopA).Item(IDCompany) & ""))
                     Else
                         ListItem.SubItems.Add(Trim(mdatSet.Tables(0).Rows(LoopA).Item(IDCompany) & ""))
@@ -103,7 +105,7 @@ Public Class HairdressingOrderFind
 
             SQLStr = ""
         Catch ex As Exception
-
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
 
     End Sub

@@ -170,4 +170,71 @@ Public Class OrderTests
                Assert.Equal({"10"}, Rows("select count(*) from 美容记录"))
            End Sub)
     End Sub
+
+    ''' <summary>
+    ''' An order dated after 2020 is saved with its date and opens in the editor with it.
+    ''' </summary>
+    <Fact>
+    Public Sub AnOrderDatedAfter2020IsSavedAndEditedWithItsDate()
+        Ui(Sub()
+               Dim Frm As MainFrm = Seeded()
+               Dim Order As HairdressingOrder = OpenOrders(Frm)
+               Frm.ToolAdd.PerformClick()
+               Dim Edit As HairdressingOrderEdit = OpenForm(Of HairdressingOrderEdit)()
+               Edit.OrderID.Text = "D003"
+               Edit.CmbDutyMan.Text = "李四"
+               Edit.DTHappen.Value = New Date(2026, 3, 1)
+               Dim Shown As String = Edit.DTHappen.Text
+               Edit.Button2.PerformClick()
+               Pump()
+               Assert.Equal({Shown}, Rows("select 日期 from 美容记录 where 单号='D003'"))
+               ClickRow(Order.ListView1, 0)
+               Frm.ToolEdit.PerformClick()
+               Assert.Equal(New Date(2026, 3, 1), OpenForm(Of HairdressingOrderEdit)().DTHappen.Value.Date)
+           End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The list's handlers ask for a row that is there: editing an order deleted since the list
+    ''' was loaded opens an empty editor, and a key in the list once it is empty does nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub EditOfAVanishedOrderAndAKeyInTheEmptyListFailNothing()
+        Ui(Sub()
+               Dim Frm As MainFrm = Seeded(True)
+               Dim Order As HairdressingOrder = OpenOrders(Frm)
+               ClickRow(Order.ListView1, 0)
+               Seed("delete from 美容记录项目", "delete from 美容记录")
+               Frm.ToolEdit.PerformClick()
+               Dim Edit As HairdressingOrderEdit = OpenForm(Of HairdressingOrderEdit)()
+               Assert.Equal("", Edit.OrderID.Text)
+               Assert.Empty(Edit.ListView1.Items)
+               Order.刷新RToolStripMenuItem.PerformClick()
+               Assert.Empty(Texts(Order.ListView1))
+               Raise(Order.ListView1, "OnKeyUp", New KeyEventArgs(Keys.Down))
+               Assert.Equal("D001", Order.OrderID.Text)
+           End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A search that fails, here on a database whose order table can't be read, says so and
+    ''' leaves the list as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub AFailedSearchIsReported()
+        Ui(Sub()
+               Dim Frm As MainFrm = Seeded(True)
+               Dim Order As HairdressingOrder = OpenOrders(Frm)
+               Assert.Equal({"D001", "D002"}, Texts(Order.ListView1, 0))
+               WhenOpen(Of HairdressingOrderFind)(Sub(Dlg)
+                                                      Seed("alter table 美容记录 rename to 美容记录旧")
+                                                      Dlg.GuestName.Text = "张"
+                                                      Dlg.Button2.PerformClick()
+                                                      Dlg.Close()
+                                                  End Sub)
+               Frm.ToolFind.PerformClick()
+               Assert.Equal({"无法打开数据库！"}, Messages)
+               Assert.Equal({"D001", "D002"}, Texts(Order.ListView1, 0))
+           End Sub)
+    End Sub
 End Class
