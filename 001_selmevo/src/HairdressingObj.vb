@@ -22,9 +22,10 @@ Public Class HairdressingObj
                 Dim strid As String = Trim(CStr(MyDs.Tables(0).Rows(kk).Item(0)))
                 Dim detailid = New ListViewItem(strid, kk)
                 For k1 = 1 To MyDs.Tables(0).Columns.Count - 1
-                    ' Appending "" turns DBNull into an empty string. Numeric values are rewritten
-                    ' through CDbl, so "35.50" shows as "35.5".
-                    If IsNumeric(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & ""))) Then
+                    ' Appending "" turns DBNull into an empty string. The prices (columns 3 and 4)
+                    ' are rewritten through CDbl, so "35.50" shows as "35.5"; text of digits
+                    ' keeps its leading zeros.
+                    If k1 >= 3 And k1 <= 4 And IsNumeric(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & ""))) Then
                         detailid.SubItems.Add(CStr(CDbl(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
                     Else
                         detailid.SubItems.Add(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
@@ -149,6 +150,7 @@ Public Class HairdressingObj
             CmbMaintainPeriod.Text = OleRst("保养周期") & ""
             Explain.Text = OleRst("备注") & ""
         End If
+        OleRst.Close()
     End Sub
 
     Private Sub ListView1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyUp
@@ -223,6 +225,7 @@ Public Class HairdressingObj
             A.IsAddRecord = False
             A.KeyString = OleRst("项目编号") & ""
         End If
+        OleRst.Close()
     End Sub
 
     Private Sub 添加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加AToolStripMenuItem.Click

@@ -6,10 +6,10 @@ Public Class HairdressingObjDetail
     Public Sub FillData()
         Dim Sql As String
 
-        ' Grouping includes 日期, so a service appears once per date and billing method, not once
-        ' overall. The discount is in tenths: 折扣 8 on 总额 100 gives 80. The select order matches
-        ' the five list columns.
-        Sql = "select 项目编号,项目名称,sum(次数),sum(折扣*总额/10) ,计费方式 from 美容记录项目详细 Group by 项目编号,计费方式,日期,项目名称"
+        ' A service appears once per billing method, its orders of every date added up. The
+        ' discount is in tenths: 折扣 8 on 总额 100 gives 80. The select order matches the five list
+        ' columns.
+        Sql = "select 项目编号,项目名称,sum(次数),sum(折扣*总额/10) ,计费方式 from 美容记录项目详细 Group by 项目编号,计费方式,项目名称"
 
         Try
             Dim da As New OleDbDataAdapter(Sql, Connection.Connect)
@@ -27,8 +27,9 @@ Public Class HairdressingObjDetail
                 Dim j As Integer
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string, which is not numeric, so
-                    ' null cells are added as blank text instead of reaching CDbl.
-                    If IsNumeric(Trim(ds.Tables(0).Rows(idx).Item(j) & "")) = True Then
+                    ' null cells are added as blank text instead of reaching CDbl. Only the sums
+                    ' (columns 2 and 3) go through CDbl; a name of digits keeps its leading zeros.
+                    If j >= 2 And j <= 3 And IsNumeric(Trim(ds.Tables(0).Rows(idx).Item(j) & "")) = True Then
                         item.SubItems.Add(CDbl(ds.Tables(0).Rows(idx).Item(j) & ""))
                     Else
                         item.SubItems.Add(Trim(ds.Tables(0).Rows(idx).Item(j) & ""))
@@ -155,13 +156,13 @@ Public Class HairdressingObjDetail
             End If
         End If
         If ListView1.SelectedItems.Count > 0 Then
-            MainFrm.ToolDel.Enabled = False
-            MainFrm.ToolEdit.Enabled = False
-            MainFrm.ToolAdd.Enabled = False
+            MainFrm.ToolDel.Enabled = True
+            MainFrm.ToolEdit.Enabled = True
+            MainFrm.ToolAdd.Enabled = True
         Else
             MainFrm.ToolDel.Enabled = False
             MainFrm.ToolEdit.Enabled = False
-            MainFrm.ToolAdd.Enabled = False
+            MainFrm.ToolAdd.Enabled = True
         End If
         ' The toolbar links are re-synced from the Enabled flags after they change.
         MainFrm.Tools1.Link(1) = MainFrm.ToolAdd.Enabled
@@ -215,6 +216,7 @@ Public Class HairdressingObjDetail
             ' even if ObjID is changed.
             OpenEdit.KeyString = objread("项目编号") & ""
         End If
+        objread.Close()
     End Sub
 
     Private Sub 添加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加AToolStripMenuItem.Click

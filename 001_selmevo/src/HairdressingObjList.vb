@@ -28,9 +28,10 @@ Public Class HairdressingObjList
                 item = New ListViewItem(strPubName, i)
                 '向第二.三.N列添加内容
                 For j = 1 To ds.Tables(0).Columns.Count - 1
-                    ' Appending "" turns DBNull into an empty string. Numeric text is passed
-                    ' through CDbl, so "35.50" shows as "35.5".
-                    If IsNumeric(Trim(CStr(ds.Tables(0).Rows(i).Item(j) & ""))) Then
+                    ' Appending "" turns DBNull into an empty string. The numbers (columns 2 to 5)
+                    ' are passed through CDbl, so "35.50" shows as "35.5"; text of digits keeps
+                    ' its leading zeros.
+                    If j >= 2 And j <= 5 And IsNumeric(Trim(CStr(ds.Tables(0).Rows(i).Item(j) & ""))) Then
                         item.SubItems.Add(CStr(CDbl(ds.Tables(0).Rows(i).Item(j) & "")))
                     Else
                         item.SubItems.Add(Trim(CStr(ds.Tables(0).Rows(i).Item(j) & "")))
@@ -166,13 +167,13 @@ Public Class HairdressingObjList
             End If
         End If
         If ListView1.SelectedItems.Count > 0 Then
-            MainFrm.ToolDel.Enabled = False
-            MainFrm.ToolEdit.Enabled = False
-            MainFrm.ToolAdd.Enabled = False
+            MainFrm.ToolDel.Enabled = True
+            MainFrm.ToolEdit.Enabled = True
+            MainFrm.ToolAdd.Enabled = True
         Else
             MainFrm.ToolDel.Enabled = False
             MainFrm.ToolEdit.Enabled = False
-            MainFrm.ToolAdd.Enabled = False
+            MainFrm.ToolAdd.Enabled = True
         End If
         MainFrm.Tools1.Link(1) = MainFrm.ToolAdd.Enabled
         MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
@@ -184,10 +185,13 @@ Public Class HairdressingObjList
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
         Dim ID As String
         If MsgBox("确认要删除这条记录吗？", vbQuestion + vbYesNo, "删除") = vbYes Then
-            ' Uses the focused item's first column, the 项目编号. Single quotes are doubled to keep
-            ' the SQL literal intact.
+            ' Deletes the shown line of 美容记录项目, found by its service (the first column), count,
+            ' price, discount, total, charge type and its order's date; lines alike in all of these
+            ' go together. The service itself (美容项目) stays.
             ID = Trim(ListView1.FocusedItem.Text + "")
-            If OperatData.DeleteRecords("delete * from 美容项目 where 项目编号='" + Replace(ID, "'", "''") + "'") > 0 Then
+            If SaveRecord("delete * from 美容记录项目 where 项目编号=? and 次数=? and 单价=? and 折扣=? and 总额=? and 计费方式=? and 单号 in (select 单号 from 美容记录 where 日期=?)", _
+                          ID, Val(ListView1.FocusedItem.SubItems(2).Text), Val(ListView1.FocusedItem.SubItems(3).Text), Val(ListView1.FocusedItem.SubItems(4).Text), _
+                          Val(ListView1.FocusedItem.SubItems(5).Text), ListView1.FocusedItem.SubItems(6).Text, ListView1.FocusedItem.SubItems(7).Text) > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
                 ' Reloads through the timer rather than calling FillData directly.
@@ -227,6 +231,7 @@ Public Class HairdressingObjList
             ObjForm.IsAddRecord = False
             ObjForm.KeyString = dr.Item("项目编号") & ""
         End If
+        dr.Close()
 
     End Sub
 
