@@ -21,8 +21,9 @@ Public Class HairdressingObjSelect
                 str = Trim(ds.Tables(0).Rows(i).Item(0))
                 lv = New ListViewItem(str, i)
                 For j = 1 To ds.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) Then
-                        ' Numeric cells are shown in plain form, e.g. "50.00" becomes "50".
+                    If j = 2 And IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) Then
+                        ' The price is shown in plain form, e.g. "50.00" becomes "50"; a name or
+                        ' remark of digits keeps its leading zeros.
                         lv.SubItems.Add(CStr(CDbl(ds.Tables(0).Rows(i).Item(j) & "")))
                     Else
                         lv.SubItems.Add(Trim(ds.Tables(0).Rows(i).Item(j) & ""))
@@ -39,9 +40,10 @@ Public Class HairdressingObjSelect
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         If Me.ListView1.SelectedItems.Count > 0 And Me.ButSelect.Enabled = True Then
         ElseIf Me.ListView1.SelectedItems.Count > 0 And Me.ButSelect.Enabled = False Then
-        ElseIf Me.ListView1.SelectedItems.Count <= 0 And Me.ButSelect.Enabled = True Then
-        Else
             Me.ButSelect.Enabled = True
+        ElseIf Me.ListView1.SelectedItems.Count <= 0 And Me.ButSelect.Enabled = True Then
+            Me.ButSelect.Enabled = False
+        Else
             Exit Sub
         End If
     End Sub
@@ -76,7 +78,7 @@ Public Class HairdressingObjSelect
         Dim i As Integer
         For i = 0 To Me.ListView1.SelectedItems.Count - 1
             Text = ListView1.SelectedItems(i).SubItems(0).Text
-            LvIt = New ListViewItem(Text, ListView1.FocusedItem.Index)
+            LvIt = New ListViewItem(Text, ListView1.SelectedItems(i).Index)
             ' Target columns are code, name, count, unit price, subtotal, charge type; the total
             ' below reads subtotal at 4 and charge type at 5.
             LvIt.SubItems.Add(Trim(ListView1.SelectedItems(i).SubItems(1).Text & ""))

@@ -21,9 +21,9 @@ Public Class MemberCardSelect
                 Dim Lbi As New ListViewItem(SStr, i)
                 For j As Integer = 1 To Ds.Tables(0).Columns.Count - 1
                     '尝试将字符串转化成Double型数据
-                    If IsNumeric(Trim(CStr(Ds.Tables(0).Rows(i).Item(j) & ""))) Then
-                        ' Numeric text is reparsed as Double, so a discount stored as "0.80" is
-                        ' shown as "0.8".
+                    If j = 2 And IsNumeric(Trim(CStr(Ds.Tables(0).Rows(i).Item(j) & ""))) Then
+                        ' Only the discount (column 2) is reparsed as Double, so "0.80" is shown as
+                        ' "0.8"; a name or remark of digits keeps its leading zeros.
                         Lbi.SubItems.Add(CStr(CDbl(Ds.Tables(0).Rows(i).Item(j) & "")))
                     Else
                         Lbi.SubItems.Add(Trim(CStr(Ds.Tables(0).Rows(i).Item(j) & "")))
@@ -58,10 +58,10 @@ Public Class MemberCardSelect
         Access.HairdressingOrderMessageEdit.CmbMemberCard.Items.Add("[临时客户]")
         Access.HairdressingOrderMessageEdit.CmbMemberCard.Items.Add("[浏览....]")
         ' The card number follows the two fixed entries, so it sits at index 2.
-        Access.HairdressingOrderMessageEdit.CmbMemberCard.Items.Add(ListView1.FocusedItem.SubItems(0).Text & "")
-        Access.HairdressingOrderMessageEdit.CmbMemberCard.Text = ListView1.FocusedItem.SubItems(0).Text & ""
+        Access.HairdressingOrderMessageEdit.CmbMemberCard.Items.Add(ListView1.SelectedItems(0).SubItems(0).Text & "")
+        Access.HairdressingOrderMessageEdit.CmbMemberCard.Text = ListView1.SelectedItems(0).SubItems(0).Text & ""
         '设置会员卡持有者的名称
-        Access.HairdressingOrderMessageEdit.GuestName.Text = ListView1.FocusedItem.SubItems(1).Text & ""
+        Access.HairdressingOrderMessageEdit.GuestName.Text = ListView1.SelectedItems(0).SubItems(1).Text & ""
         Me.Close() '关闭窗体
     End Sub
 
@@ -77,11 +77,10 @@ Public Class MemberCardSelect
         If ListView1.SelectedItems.Count > 0 And ButSelect.Enabled Then
 
         ElseIf ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = False Then
-
-        ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled Then
-
-        Else
             ButSelect.Enabled = True
+        ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled Then
+            ButSelect.Enabled = False
+        Else
         End If
     End Sub
 End Class
