@@ -185,13 +185,10 @@ Public Class HairdressingObjList
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
         Dim ID As String
         If MsgBox("确认要删除这条记录吗？", vbQuestion + vbYesNo, "删除") = vbYes Then
-            ' Deletes the shown line of 美容记录项目, found by its service (the first column), count,
-            ' price, discount, total, charge type and its order's date; lines alike in all of these
-            ' go together. The service itself (美容项目) stays.
+            ' Uses the focused item's first column, the 项目编号. Single quotes are doubled to keep
+            ' the SQL literal intact.
             ID = Trim(ListView1.FocusedItem.Text + "")
-            If SaveRecord("delete * from 美容记录项目 where 项目编号=? and 次数=? and 单价=? and 折扣=? and 总额=? and 计费方式=? and 单号 in (select 单号 from 美容记录 where 日期=?)", _
-                          ID, Val(ListView1.FocusedItem.SubItems(2).Text), Val(ListView1.FocusedItem.SubItems(3).Text), Val(ListView1.FocusedItem.SubItems(4).Text), _
-                          Val(ListView1.FocusedItem.SubItems(5).Text), ListView1.FocusedItem.SubItems(6).Text, ListView1.FocusedItem.SubItems(7).Text) > 0 Then
+            If OperatData.DeleteRecords("delete * from 美容项目 where 项目编号='" + Replace(ID, "'", "''") + "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
                 ' Reloads through the timer rather than calling FillData directly.

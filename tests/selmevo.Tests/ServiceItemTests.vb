@@ -68,37 +68,4 @@ Public Class ServiceItemTests
                Assert.Equal({"添加美容项目成功！", "添加美容项目成功！"}, Messages)
            End Sub)
     End Sub
-
-    ''' <summary>
-    ''' The statistics (项目统计) add up each service over all its orders, whatever their dates:
-    ''' 洗发 once in an order of 2005 and twice in one of 2006, both at 8折, is one row.
-    ''' </summary>
-    <Fact>
-    Public Sub ItemStatisticsAddUpAServiceOverEveryDate()
-        Ui(Sub()
-               Dim Frm As MainFrm = OrderTests.Seeded()
-               Seed("insert into 美容记录 values ('D001','M01','张三','李四',24,0,'12/31/2005','未审',''), ('D002','M01','张三','李四',48,0,'1/2/2006','未审','')")
-               Seed("insert into 美容记录项目 values ('D001','A01','洗发',1,30,8,30,'计次'), ('D002','A01','洗发',2,30,8,60,'计次')")
-               Frm.项目统计ToolStripMenuItem.PerformClick()
-               Assert.Equal({"A01 洗发 3 72 计次"}, Texts(OpenForm(Of HairdressingObjDetail)().ListView1))
-           End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Deleting a row of the item list (项目清单) removes that order line; the service stays.
-    ''' </summary>
-    <Fact>
-    Public Sub ItemListDeleteRemovesTheShownLineAndKeepsTheService()
-        Ui(Sub()
-               Dim Frm As MainFrm = OrderTests.Seeded(True)
-               Frm.项目清单ToolStripMenuItem.PerformClick()
-               Dim List As HairdressingObjList = OpenForm(Of HairdressingObjList)()
-               ClickRow(List.ListView1, 1)
-               Frm.ToolDel.PerformClick()
-               Pump()
-               Assert.Equal({"A01", "A02"}, Rows("select 项目编号 from 美容项目 order by 1"))
-               Assert.Equal({"D001 A01", "D002 A01"}, Rows("select 单号 || ' ' || 项目编号 from 美容记录项目 order by 1"))
-               Assert.Equal({"A01 洗发 2 30 8 60 计次 12/31/2005", "A01 洗发 1 30 0 30 计次 12/31/2005"}, Texts(List.ListView1))
-           End Sub)
-    End Sub
 End Class

@@ -3,12 +3,12 @@
 ''' </summary>
 Public Class StatisticsTests
     ''' <summary>
-    ''' Two orders on one day, D001 of member M01 (8折) and D002 without a card: 洗发 once in each
+    ''' Two orders on two days, D001 of member M01 (8折) and D002 without a card: 洗发 once in each
     ''' (30), and 护理 three times in D001 (150).
     ''' </summary>
     Private Shared Function Seeded() As MainFrm
         Dim Frm As MainFrm = OrderTests.Seeded()
-        Seed("insert into 美容记录 values ('D001','M01','张三','李四',144,0,'12/31/2005','未审',''), ('D002','','王五','李四',30,0,'12/31/2005','未审','')")
+        Seed("insert into 美容记录 values ('D001','M01','张三','李四',144,0,'12/31/2005','未审',''), ('D002','','王五','李四',30,0,'1/2/2006','未审','')")
         Seed("insert into 美容记录项目 values ('D001','A01','洗发',1,30,8,30,'计次'), ('D001','A02','护理',3,50,8,150,'计次'), ('D002','A01','洗发',1,30,0,30,'计次')")
         Return Frm
     End Function
@@ -25,7 +25,7 @@ Public Class StatisticsTests
     Public Sub ItemListShowsEveryLineWithItsDate()
         Ui(Sub()
                Seeded().项目清单ToolStripMenuItem.PerformClick()
-               Assert.Equal({"A01 洗发 1 30 8 30 计次 12/31/2005", "A02 护理 3 50 8 150 计次 12/31/2005", "A01 洗发 1 30 0 30 计次 12/31/2005"},
+               Assert.Equal({"A01 洗发 1 30 8 30 计次 12/31/2005", "A02 护理 3 50 8 150 计次 12/31/2005", "A01 洗发 1 30 0 30 计次 1/2/2006"},
                             Texts(OpenForm(Of HairdressingObjList)().ListView1))
            End Sub)
     End Sub
