@@ -158,7 +158,14 @@ Public Class Manoeuvre
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
-        ' Re-enabling the timer reloads the list once on its next tick.
+        ' Re-enabling the timer reloads the list once on its next tick. The reload leaves no row
+        ' picked, so edit and delete go off on both toolbars and the side links.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        ToolDel.Enabled = False
+        ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True
     End Sub
 
@@ -184,9 +191,11 @@ Public Class Manoeuvre
             ManoeuvreTargetForm.IsAddRecord = False
             ManoeuvreTargetForm.KeyString = Reader("单号") & ""
         End If
-        ' The material lines are looked up by the 单号 read from the database, not by the list text.
+        Reader.Close()
+        ' The material lines are looked up by the 单号 read from the database (KeyString), not by
+        ' the list text; a record gone since the list was filled leaves it empty and lists no line.
         sql1 = "select 材料编号,材料名称,数量,单价,金额 from 调拨记录材料 Where 单号='" & _
-         Replace(Reader("单号") & "", "'", "''") & "'"
+         Replace(ManoeuvreTargetForm.KeyString, "'", "''") & "'"
         Try
             Dim DataBaseAdapterSelect As New OleDb.OleDbDataAdapter(sql1, Connection.Connect)
             Dim SetData As New DataSet
@@ -235,6 +244,10 @@ Public Class Manoeuvre
                 If OperatData.DeleteRecords("delete * from 调拨记录 where 单号='" & strSql & "'") > 0 Then
                     MainFrm.ToolDel.Enabled = False
                     MainFrm.ToolEdit.Enabled = False
+                    ToolDel.Enabled = False
+                    ToolEdit.Enabled = False
+                    MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                    MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                     Timer1.Enabled = True
                 Else
                     MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")
@@ -370,8 +383,9 @@ Public Class Manoeuvre
             ManoeuvreTargetForm.IsAddRecord = False
             ManoeuvreTargetForm.KeyString = Reader("单号") & ""
         End If
+        Reader.Close()
         sql1 = "select 材料编号,材料名称,数量,单价,金额 from 调拨记录材料 Where 单号='" & _
-         Replace(Reader("单号") & "", "'", "''") & "'"
+         Replace(ManoeuvreTargetForm.KeyString, "'", "''") & "'"
         Try
             Dim DataBaseAdapterSelect As New OleDb.OleDbDataAdapter(sql1, Connection.Connect)
             Dim SetData As New DataSet
@@ -417,6 +431,10 @@ Public Class Manoeuvre
                 If OperatData.DeleteRecords("delete * from 调拨记录 where 单号='" & strSql & "'") > 0 Then
                     MainFrm.ToolDel.Enabled = False
                     MainFrm.ToolEdit.Enabled = False
+                    ToolDel.Enabled = False
+                    ToolEdit.Enabled = False
+                    MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                    MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                     Timer1.Enabled = True
                 Else
                     MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")

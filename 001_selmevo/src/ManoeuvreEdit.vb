@@ -133,6 +133,7 @@ Public Class ManoeuvreEdit
         Do While Rs.Read
             CmbDutyMan.Items.Add(Rs("姓名"))
         Loop
+        Rs.Close()
         CmbDutyMan.Text = DutyMan
     End Sub
 End Class

@@ -17,6 +17,14 @@ Public Class ManoeuvreFind
             SQLStr = SQLStr + "And 单号 like '%" & Replace(Trim(OrderID.Text), "'", "''") & "%'"
         End If
         Call FillCarFind()
+        ' The list was refilled with no row picked, so edit and delete go off on both toolbars and
+        ' the side links.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        Access.ManoeuvreMessage.ToolDel.Enabled = False
+        Access.ManoeuvreMessage.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
     Public Sub FillCarFind()
@@ -58,6 +66,7 @@ Public Class ManoeuvreFind
             Do While dta.Read
                 CmbGetMaterialMan.Items.Add(dta("姓名"))
             Loop
+            dta.Close()
         Catch ex As Exception
 
         End Try

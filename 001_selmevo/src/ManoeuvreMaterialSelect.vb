@@ -48,7 +48,7 @@ Public Class ManoeuvreMaterialSelect
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         If ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = True Then
-        ElseIf ListView1.SelectedItems.Count > 0 And ButSelect.Enabled = False Then
+        ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled = False Then
         ElseIf ListView1.SelectedItems.Count <= 0 And ButSelect.Enabled = True Then
         Else
             ButSelect.Enabled = True

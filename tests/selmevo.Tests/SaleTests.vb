@@ -260,6 +260,7 @@ Public Class ManoeuvreTests
                 SeedOrder("调拨记录", "U1", "王五")
                 SeedOrder("调拨记录", "U2", "赵六")
             End Sub)
+            ClickRow(List.ListView1, 0)
             WhenOpen(Of ManoeuvreFind)(Sub(Find)
                 Find.CmbGetMaterialMan.Text = "赵"
                 Find.Button2.PerformClick()
@@ -267,6 +268,29 @@ Public Class ManoeuvreTests
             End Sub)
             List.ToolFind.PerformClick()
             Assert.Equal({"U2 120"}, Texts(List.ListView1, 0, 3))
+            Dim Frm As MainFrm = OpenForm(Of MainFrm)()
+            Assert.False(Frm.ToolEdit.Enabled Or Frm.Tools1.Link(2) Or List.ToolEdit.Enabled)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An order deleted since the list was filled: the menu's and the toolbar's edit open an empty window.
+    ''' </summary>
+    <Fact>
+    Public Sub EditOfAnOrderGoneSinceTheListWasFilledOpensEmpty()
+        Ui(Sub()
+            Dim List As Manoeuvre = Opened(Sub() SeedOrder("调拨记录", "U1", "王五"))
+            ClickRow(List.ListView1, 0)
+            Seed("delete from 调拨记录材料", "delete from 调拨记录")
+            Dim Shown As New List(Of String)
+            For Each EditButton As ToolStripItem In {CType(List.修改EToolStripMenuItem, ToolStripItem), List.ToolEdit}
+                WhenOpen(Of ManoeuvreEdit)(Sub(Edit)
+                    Shown.Add(Edit.OrderID.Text & Edit.ListView1.Items.Count)
+                    Edit.Close()
+                End Sub)
+                EditButton.PerformClick()
+            Next
+            Assert.Equal({"0", "0"}, Shown)
         End Sub)
     End Sub
 End Class
