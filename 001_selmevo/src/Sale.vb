@@ -28,9 +28,10 @@ Public Class Sale
                 Dim Listtiem As New ListViewItem(NewRow, i)   'i作为图标
                 For j = 1 To dataset.Tables(0).Columns.Count - 1
                     ' Column order follows the select list and must match the nine ListView
-                    ' headers. Numbers pass through CDbl, so 120.50 shows as 120.5. DBNull becomes
-                    ' an empty string, which IsNumeric rejects, so it is added as text.
-                    If IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
+                    ' headers. Numbers pass through CDbl, so 120.50 shows as 120.5; the card
+                    ' number (column 1) is kept as text, so 007 stays 007. DBNull becomes an
+                    ' empty string, which IsNumeric rejects, so it is added as text.
+                    If j <> 1 And IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
                         Listtiem.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
                     Else
                         Listtiem.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
@@ -158,10 +159,11 @@ Public Class Sale
 
     ''' <summary>
     ''' Reloads the detail panel from the database by order number, with single quotes doubled. If
-    ''' no row matches, the panel keeps the old values.
+    ''' no row matches, or no row is focused, the panel keeps the old values.
     ''' </summary>
     Private Sub ListView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.Click
 
+        If ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim ComStr As String
 
         ComStr = "select 单号,会员卡号,客户名称,业务员 ,总额,已收,日期,说明 from 销售记录 Where 单号='" + Replace(Trim(ListView1.FocusedItem.Text + ""), "'", "''") + "'"
@@ -176,6 +178,7 @@ Public Class Sale
             DTHappen.Text = Reader("日期") & ""
             Explain.Text = Reader("说明") & ""
         End If
+        Reader.Close()
 
     End Sub
 
@@ -241,6 +244,11 @@ Public Class Sale
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
+        ' The reload leaves no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True
     End Sub
 
@@ -269,9 +277,11 @@ Public Class Sale
             SaleTargetForm.IsAddRecord = False
             SaleTargetForm.KeyString = Reader("单号") & ""
         End If
+        Reader.Close()
 
-        ' Loads the order's material lines into the edit form, in its column order.
-        Dim ComStr1 As String = "select 材料编号,材料名称,数量,单价,金额 from 销售记录材料 Where 单号='" & Replace(Reader("单号") & "", "'", "''") & "'" '选择视图将要填充信息的各字段
+        ' Loads the order's material lines into the edit form, in its column order, by the number
+        ' read above (KeyString); an order gone since the list was filled leaves it empty.
+        Dim ComStr1 As String = "select 材料编号,材料名称,数量,单价,金额 from 销售记录材料 Where 单号='" & Replace(SaleTargetForm.KeyString, "'", "''") & "'" '选择视图将要填充信息的各字段
         Try
             Dim daterecordset As New OleDb.OleDbDataAdapter(ComStr1, Access.Connection.Connect)  '连接 
             Dim dataset As New DataSet
@@ -314,6 +324,8 @@ Public Class Sale
                 If OperatData.DeleteRecords("delete * from 销售记录 where 单号='" & CurrentKey & "'") > 0 Then
                     MainFrm.ToolDel.Enabled = False
                     MainFrm.ToolEdit.Enabled = False
+                    MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                    MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                     Timer1.Enabled = True
                 Else
                     MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")

@@ -18,6 +18,11 @@ Public Class SaleFind
         If Trim(GuestID.Text) <> "" Then SQLStr = SQLStr & "And 会员卡号 like '%" & Replace(Trim(GuestID.Text), "'", "''") & "%'"
         If Trim(GuestName.Text) <> "" Then SQLStr = SQLStr & "And 客户名称 like '%" & Replace(Trim(GuestName.Text), "'", "''") & "%'"
         FillCarFind()
+        ' The list was refilled with no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
     Sub FillCarFind()
@@ -36,8 +41,9 @@ Public Class SaleFind
                 ListViewItem = New ListViewItem(CellValue, m)
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns a DBNull field into an empty string; numeric text is
-                    ' normalised through CDbl, so "050.00" shows as "50".
-                    If IsNumeric(Trim((ds.Tables(0).Rows(m).Item(j) & ""))) Then
+                    ' normalised through CDbl, so "050.00" shows as "50", except the card number
+                    ' (column 1), which is kept as text, so "007" stays "007".
+                    If j <> 1 And IsNumeric(Trim((ds.Tables(0).Rows(m).Item(j) & ""))) Then
                         ListViewItem.SubItems.Add((CDbl(Trim((ds.Tables(0).Rows(m).Item(j) & "")))))
                     Else
                         ListViewItem.SubItems.Add(Trim((ds.Tables(0).Rows(m).Item(j) & "")))
@@ -47,6 +53,7 @@ Public Class SaleFind
             Next m
             SQLStr = ""
         Catch ex As Exception
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 
@@ -57,6 +64,7 @@ Public Class SaleFind
             Do While ReaderCar.Read
                 CmbDutyMan.Items.Add(ReaderCar.Item("姓名"))
             Loop
+            ReaderCar.Close()
         Catch exp As Exception
         End Try
     End Sub

@@ -154,7 +154,7 @@ Public Class SaleTests
             SeedOrder("销售记录", "S1", "王五")
             SeedOrder("销售记录", "S2", "赵六")
             Frm.ToolStripMenuItem3.PerformClick()
-            Pump()
+            ClickRow(OpenForm(Of Sale)().ListView1, 0)
             WhenOpen(Of SaleFind)(Sub(Find)
                 Find.CmbDutyMan.Text = "赵"
                 Find.Button2.PerformClick()
@@ -162,6 +162,36 @@ Public Class SaleTests
             End Sub)
             Frm.ToolFind.PerformClick()
             Assert.Equal({"S2 赵六"}, Texts(OpenForm(Of Sale)().ListView1, 0, 3))
+            Assert.False(Frm.ToolEdit.Enabled Or Frm.Tools1.Link(2))
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An order deleted since the list was filled opens an empty edit window, not a crash.
+    ''' </summary>
+    <Fact>
+    Public Sub EditOfAnOrderGoneSinceTheListWasFilledOpensEmpty()
+        Ui(Sub()
+            Dim Frm As MainFrm = Main()
+            SeedOrder("销售记录", "S1", "王五")
+            Frm.ToolStripMenuItem3.PerformClick()
+            ClickRow(OpenForm(Of Sale)().ListView1, 0)
+            Seed("delete from 销售记录材料", "delete from 销售记录")
+            Frm.ToolEdit.PerformClick()
+            Dim Edit As SaleEdit = OpenForm(Of SaleEdit)()
+            Assert.Equal({"", "0"}, {Edit.OrderID.Text, Edit.ListView1.Items.Count.ToString})
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AKeyInAnEmptyListDoesNothing()
+        Ui(Sub()
+            Dim Frm As MainFrm = Main()
+            Frm.ToolStripMenuItem3.PerformClick()
+            Dim List As Sale = OpenForm(Of Sale)()
+            Assert.Empty(Texts(List.ListView1))
+            Raise(List.ListView1, "OnKeyUp", New KeyEventArgs(Keys.Down))
+            Assert.Equal("", List.OrderID.Text)
         End Sub)
     End Sub
 End Class
