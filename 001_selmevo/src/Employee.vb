@@ -146,6 +146,7 @@ Public Class Employee
             Address.Text = Ole.Item("地址") & ""
             Explain.Text = Ole.Item("说明") & ""
         End If
+        Ole.Close()
     End Sub
 
     Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
@@ -185,6 +186,8 @@ Public Class Employee
             If OperatData.DeleteRecords("delete * from 员工档案 where 姓名='" & Replace(strEntity, "'", "''") & "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
+                MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 ' The list is reloaded through the timer, and Delete and Edit stay off until a row
                 ' is picked again.
                 Timer1.Enabled = True
@@ -213,6 +216,7 @@ Public Class Employee
             EmployeeEditForm.IsAddRecord = False
             EmployeeEditForm.KeyString = Ole.Item("姓名") & ""
         End If
+        Ole.Close()
     End Sub
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
@@ -228,7 +232,11 @@ Public Class Employee
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
         ' Re-arming the timer reloads the list on its next tick instead of calling FillData
-        ' directly.
+        ' directly. The reload leaves no row picked, so edit and delete and their links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True '重新激活timer1使其重载记录
     End Sub
 

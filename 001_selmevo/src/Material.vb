@@ -171,6 +171,7 @@ Public Class Material
             OutPrice.Text = MyReader.Item("售价") & ""
             Explain.Text = MyReader.Item("备注") & ""
         End If
+        MyReader.Close()
     End Sub
 
     Private Sub ListView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
@@ -235,6 +236,7 @@ Public Class Material
             MyMaterialEdit.IsAddRecord = False
             MyMaterialEdit.KeyString = MyReader.Item("编号") & ""
         End If
+        MyReader.Close()
     End Sub
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
@@ -245,6 +247,8 @@ Public Class Material
             If OperatData.DeleteRecords("delete * from 配件材料 where 编号='" & Replace(strValue, "'", "''") & "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
+                MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 Me.Timer1.Enabled = True
             Else
                 MsgBox("无法删除记录！", 64, "删除")
@@ -253,6 +257,11 @@ Public Class Material
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
+        ' The reload leaves no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Me.Timer1.Enabled = True
     End Sub
 

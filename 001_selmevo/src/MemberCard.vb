@@ -159,9 +159,9 @@ Public Class MemberCard
             frm.MemberCard.Text = MySqlCmd.Item("卡号")
             frm.CmbCardType.Items.Add(MySqlCmd.Item("卡类型") & "")
             frm.CmbCardType.Text = MySqlCmd.Item("卡类型") & ""
-            frm.GuestName.Text = MySqlCmd.Item("客户名称")
-            frm.DTIssueCard.Text = MySqlCmd.Item("发卡日期")
-            frm.IDCard.Text = MySqlCmd.Item("身份证号")
+            frm.GuestName.Text = MySqlCmd.Item("客户名称") & ""
+            frm.DTIssueCard.Text = MySqlCmd.Item("发卡日期") & ""
+            frm.IDCard.Text = MySqlCmd.Item("身份证号") & ""
             frm.Phone.Text = MySqlCmd.Item("电话") & ""
             frm.Address.Text = MySqlCmd.Item("地址") & ""
             frm.Discount.Text = MySqlCmd.Item("折扣") & ""
@@ -171,6 +171,7 @@ Public Class MemberCard
             frm.IsAddRecord = False
             frm.KeyString = MySqlCmd.Item("卡号")
         End If
+        MySqlCmd.Close()
         frm.ShowDialog(Me)
     End Sub
 
@@ -185,9 +186,9 @@ Public Class MemberCard
         If MySqlCmd.Read Then
             MemberCardID.Text = MySqlCmd.Item("卡号")
             CmbCardType.Text = MySqlCmd.Item("卡类型") & ""
-            GuestName.Text = MySqlCmd.Item("客户名称")
-            DTIssueCard.Text = MySqlCmd.Item("发卡日期")
-            IDCard.Text = MySqlCmd.Item("身份证号")
+            GuestName.Text = MySqlCmd.Item("客户名称") & ""
+            DTIssueCard.Text = MySqlCmd.Item("发卡日期") & ""
+            IDCard.Text = MySqlCmd.Item("身份证号") & ""
             Phone.Text = MySqlCmd.Item("电话") & ""
             Address.Text = MySqlCmd.Item("地址") & ""
             Discount.Text = MySqlCmd.Item("折扣") & ""
@@ -195,6 +196,7 @@ Public Class MemberCard
             SurplusValue.Text = MySqlCmd.Item("卡余额") & ""
             Explain.Text = MySqlCmd.Item("备注") & ""
         End If
+        MySqlCmd.Close()
 
     End Sub
 
@@ -236,6 +238,8 @@ Public Class MemberCard
                 ' is picked.
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
+                MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 Timer1.Enabled = True
             Else
                 MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")
@@ -244,6 +248,11 @@ Public Class MemberCard
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
+        ' The reload leaves no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True
     End Sub
 

@@ -70,4 +70,25 @@ Public Class MaterialTests
                Assert.False(Frm.ToolEdit.Enabled Or Frm.ToolDel.Enabled)
            End Sub)
     End Sub
+
+    ''' <summary>
+    ''' A refresh leaves no row picked, so edit and delete and their side links go off.
+    ''' </summary>
+    <Fact>
+    Public Sub RefreshTurnsEditAndDeleteAndTheirLinksOff()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Seed("insert into 配件材料 (编号,名称) values ('M01','洗发水')")
+               Frm.配件档案ToolStripMenuItem.PerformClick()
+               Pump()
+               Dim List As Material = OpenForm(Of Material)()
+               ClickRow(List.ListView1, 0)
+               List.刷新RToolStripMenuItem.PerformClick()
+               Assert.Equal({"M01"}, Texts(List.ListView1, 0))
+               Assert.Equal({False, False, False, False}, {Frm.ToolEdit.Enabled, Frm.ToolDel.Enabled, Frm.Tools1.Link(2), Frm.Tools1.Link(3)})
+               Dim EditLink As LinkLabel = Frm.Tools1.Controls.OfType(Of LinkLabel).First(Function(Lnk) Lnk.Tag = 2)
+               Raise(EditLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(EditLink.Links(0)))
+               Assert.Null(OpenForm(Of MaterialEdit)())
+           End Sub)
+    End Sub
 End Class

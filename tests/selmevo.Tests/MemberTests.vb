@@ -77,4 +77,46 @@ Public Class MemberTests
                Assert.False(Frm.ToolEdit.Enabled Or Frm.ToolDel.Enabled)
            End Sub)
     End Sub
+
+    ''' <summary>
+    ''' A card whose name, issue date and ID number were never filled shows and opens for editing.
+    ''' </summary>
+    <Fact>
+    Public Sub ACardWithEmptyFieldsShowsAndOpensForEditing()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Seed("insert into 会员信息 (卡号,电话) values ('C01','123')")
+               Frm.ToolStripMenuItem13.PerformClick()
+               Pump()
+               Dim List As MemberCard = OpenForm(Of MemberCard)()
+               ClickRow(List.ListView1, 0)
+               Assert.Equal({"C01", "", "123"}, {List.MemberCardID.Text, List.GuestName.Text, List.Phone.Text})
+               Dim Shown As String = Nothing
+               WhenOpen(Of MemberEdit)(Sub(Edit)
+                                           Shown = Edit.MemberCard.Text & "|" & Edit.GuestName.Text & "|" & Edit.IDCard.Text & "|" & Edit.Phone.Text
+                                           Edit.Close()
+                                       End Sub)
+               Frm.ToolEdit.PerformClick()
+               Assert.Equal("C01|||123", Shown)
+           End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' After a delete no row is picked: the side links edit and delete go off with their buttons.
+    ''' </summary>
+    <Fact>
+    Public Sub DeleteTurnsTheEditAndDeleteLinksOff()
+        Ui(Sub()
+               Dim Frm As MainFrm = Main()
+               Seed("insert into 会员信息 (卡号,客户名称,发卡日期,身份证号) values ('C01','王女士','','')")
+               Frm.ToolStripMenuItem13.PerformClick()
+               Pump()
+               ClickRow(OpenForm(Of MemberCard)().ListView1, 0)
+               Assert.True(Frm.Tools1.Link(2) And Frm.Tools1.Link(3))
+               Frm.ToolDel.PerformClick()
+               Pump()
+               Assert.Empty(Rows("select 卡号 from 会员信息"))
+               Assert.Equal({False, False}, {Frm.Tools1.Link(2), Frm.Tools1.Link(3)})
+           End Sub)
+    End Sub
 End Class

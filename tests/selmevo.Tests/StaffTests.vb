@@ -45,7 +45,7 @@ Public Class StaffTests
                Pump()
                Assert.Empty(Rows("select 姓名 from 员工档案"))
                Assert.Empty(List.ListView1.Items)
-               ' The side link 删除 stays on after the delete; with no row it must do nothing.
+               ' The side link 删除 goes off with the delete; clicked all the same, with no row it does nothing.
                Messages.Clear()
                Dim DelLink As LinkLabel = Frm.Tools1.Controls.OfType(Of LinkLabel).First(Function(Lnk) Lnk.Tag = 3)
                Raise(DelLink, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(DelLink.Links(0)))
