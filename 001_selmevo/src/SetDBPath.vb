@@ -7,12 +7,14 @@ Public Class SetDBPath
             If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ComboBox1.Items.Add(FolderBrowserDialog1.SelectedPath)
                 ComboBox1.Text = FolderBrowserDialog1.SelectedPath
+            Else
+                ComboBox1.Text = GetDBPath
             End If
         End If
     End Sub
 
     Private Sub SetDBPath_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Picking this entry opens the folder picker; cancelling leaves "浏览..." as the text.
+        ' Picking this entry opens the folder picker; cancelling puts the current path back.
         ComboBox1.Items.Add("浏览...")
         ComboBox1.Items.Add(GetDBPath)
         ComboBox1.Text = GetDBPath

@@ -28,6 +28,38 @@ Public Class StartTests
             File.Delete(PathFile)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Picking 浏览... and cancelling the folder picker saves no 浏览... as the path.
+    ''' </summary>
+    <Fact>
+    Public Sub SetDBPathCancelledBrowseSavesNoBrowseEntry()
+        Dim PathFile As String = Path.Combine(Application.StartupPath, "DBPath.txt")
+        If File.Exists(PathFile) Then File.Delete(PathFile)
+        Try
+            Ui(Sub()
+                   Dim Frm As New SetDBPath
+                   Frm.Show()
+                   Dim Picker As String = Nothing
+                   Dim Canceller As New Timer With {.Interval = 300}
+                   AddHandler Canceller.Tick, Sub()
+                                                  For Each Opened As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Modal).ToList()
+                                                      Picker = Opened.GetType.Name
+                                                      Opened.Close()
+                                                  Next
+                                              End Sub
+                   Canceller.Start()
+                   Frm.ComboBox1.SelectedIndex = 0
+                   Canceller.Stop()
+                   Assert.NotNull(Picker)
+                   Frm.ButSelect.PerformClick()
+                   Pump(200)
+               End Sub)
+            Assert.Equal(Application.StartupPath, GetDBPath())
+        Finally
+            File.Delete(PathFile)
+        End Try
+    End Sub
     ''' <summary>
     ''' A start-screen tile opens its window; the side links follow the toolbar and click through it.
     ''' </summary>
