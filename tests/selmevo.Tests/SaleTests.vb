@@ -154,7 +154,7 @@ Public Class SaleTests
             SeedOrder("销售记录", "S1", "王五")
             SeedOrder("销售记录", "S2", "赵六")
             Frm.ToolStripMenuItem3.PerformClick()
-            Pump()
+            ClickRow(OpenForm(Of Sale)().ListView1, 0)
             WhenOpen(Of SaleFind)(Sub(Find)
                 Find.CmbDutyMan.Text = "赵"
                 Find.Button2.PerformClick()
@@ -162,6 +162,36 @@ Public Class SaleTests
             End Sub)
             Frm.ToolFind.PerformClick()
             Assert.Equal({"S2 赵六"}, Texts(OpenForm(Of Sale)().ListView1, 0, 3))
+            Assert.False(Frm.ToolEdit.Enabled Or Frm.Tools1.Link(2))
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An order deleted since the list was filled opens an empty edit window, not a crash.
+    ''' </summary>
+    <Fact>
+    Public Sub EditOfAnOrderGoneSinceTheListWasFilledOpensEmpty()
+        Ui(Sub()
+            Dim Frm As MainFrm = Main()
+            SeedOrder("销售记录", "S1", "王五")
+            Frm.ToolStripMenuItem3.PerformClick()
+            ClickRow(OpenForm(Of Sale)().ListView1, 0)
+            Seed("delete from 销售记录材料", "delete from 销售记录")
+            Frm.ToolEdit.PerformClick()
+            Dim Edit As SaleEdit = OpenForm(Of SaleEdit)()
+            Assert.Equal({"", "0"}, {Edit.OrderID.Text, Edit.ListView1.Items.Count.ToString})
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AKeyInAnEmptyListDoesNothing()
+        Ui(Sub()
+            Dim Frm As MainFrm = Main()
+            Frm.ToolStripMenuItem3.PerformClick()
+            Dim List As Sale = OpenForm(Of Sale)()
+            Assert.Empty(Texts(List.ListView1))
+            Raise(List.ListView1, "OnKeyUp", New KeyEventArgs(Keys.Down))
+            Assert.Equal("", List.OrderID.Text)
         End Sub)
     End Sub
 End Class
@@ -260,6 +290,7 @@ Public Class ManoeuvreTests
                 SeedOrder("调拨记录", "U1", "王五")
                 SeedOrder("调拨记录", "U2", "赵六")
             End Sub)
+            ClickRow(List.ListView1, 0)
             WhenOpen(Of ManoeuvreFind)(Sub(Find)
                 Find.CmbGetMaterialMan.Text = "赵"
                 Find.Button2.PerformClick()
@@ -267,6 +298,29 @@ Public Class ManoeuvreTests
             End Sub)
             List.ToolFind.PerformClick()
             Assert.Equal({"U2 120"}, Texts(List.ListView1, 0, 3))
+            Dim Frm As MainFrm = OpenForm(Of MainFrm)()
+            Assert.False(Frm.ToolEdit.Enabled Or Frm.Tools1.Link(2) Or List.ToolEdit.Enabled)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An order deleted since the list was filled: the menu's and the toolbar's edit open an empty window.
+    ''' </summary>
+    <Fact>
+    Public Sub EditOfAnOrderGoneSinceTheListWasFilledOpensEmpty()
+        Ui(Sub()
+            Dim List As Manoeuvre = Opened(Sub() SeedOrder("调拨记录", "U1", "王五"))
+            ClickRow(List.ListView1, 0)
+            Seed("delete from 调拨记录材料", "delete from 调拨记录")
+            Dim Shown As New List(Of String)
+            For Each EditButton As ToolStripItem In {CType(List.修改EToolStripMenuItem, ToolStripItem), List.ToolEdit}
+                WhenOpen(Of ManoeuvreEdit)(Sub(Edit)
+                    Shown.Add(Edit.OrderID.Text & Edit.ListView1.Items.Count)
+                    Edit.Close()
+                End Sub)
+                EditButton.PerformClick()
+            Next
+            Assert.Equal({"0", "0"}, Shown)
         End Sub)
     End Sub
 End Class
