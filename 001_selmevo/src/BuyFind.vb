@@ -24,6 +24,11 @@ Public Class BuyFind
             SQLParams.Add("%" + Trim(ProviderName.Text) + "%")
         End If
         FillCarFind()
+        ' The list was refilled with no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
     Sub FillCarFind()
         Dim ConStr As String

@@ -192,6 +192,8 @@ Public Class HairdressingObj
             If OperatData.DeleteRecords("delete * from 美容项目 where 项目编号='" & Replace(strkey, "'", "''") & "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
+                MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 Timer1.Enabled = True
             Else
                 MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")
@@ -200,6 +202,11 @@ Public Class HairdressingObj
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
+        ' The reload leaves no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True
     End Sub
 

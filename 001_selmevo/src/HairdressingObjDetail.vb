@@ -7,9 +7,10 @@ Public Class HairdressingObjDetail
         Dim Sql As String
 
         ' A service appears once per billing method, its orders of every date added up. The
-        ' discount is in tenths: 折扣 8 on 总额 100 gives 80. The select order matches the five list
-        ' columns.
-        Sql = "select 项目编号,项目名称,sum(次数),sum(折扣*总额/10) ,计费方式 from 美容记录项目详细 Group by 项目编号,计费方式,项目名称"
+        ' discount is in tenths: 折扣 8 on 总额 100 gives 80; as in the order's own total, a 折扣
+        ' outside 1 to 9 (0 for a customer without a card) leaves 总额 whole. The select order
+        ' matches the five list columns.
+        Sql = "select 项目编号,项目名称,sum(次数),sum(iif(折扣>0 and 折扣<10,折扣*总额/10,总额)) ,计费方式 from 美容记录项目详细 Group by 项目编号,计费方式,项目名称"
 
         Try
             Dim da As New OleDbDataAdapter(Sql, Connection.Connect)
@@ -184,6 +185,8 @@ Public Class HairdressingObjDetail
             If OperatData.DeleteRecords(Sql) > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
+                MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 ' On success, the list is reloaded through the timer.
                 Timer1.Enabled = True
             Else
@@ -193,6 +196,11 @@ Public Class HairdressingObjDetail
     End Sub
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
+        ' The reload leaves no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True
     End Sub
 

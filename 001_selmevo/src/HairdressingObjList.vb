@@ -191,6 +191,8 @@ Public Class HairdressingObjList
             If OperatData.DeleteRecords("delete * from 美容项目 where 项目编号='" + Replace(ID, "'", "''") + "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
+                MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 ' Reloads through the timer rather than calling FillData directly.
                 Timer1.Enabled = True
 
@@ -203,6 +205,11 @@ Public Class HairdressingObjList
 
 
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
+        ' The reload leaves no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True
     End Sub
 

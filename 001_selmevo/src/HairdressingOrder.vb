@@ -126,6 +126,11 @@ Public Class HairdressingOrder
     End Sub
     Private Sub 刷新RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 刷新RToolStripMenuItem.Click
         ' Reload is deferred to the next Timer1 tick.
+        ' The reload leaves no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
         Timer1.Enabled = True
     End Sub
 
@@ -145,6 +150,8 @@ Public Class HairdressingOrder
             If OperatData.DeleteRecords("delete * from 美容记录 where 单号='" & Replace(UserName, "'", "''") & "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
+                MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+                MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 Timer1.Enabled = True
             Else
                 MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")

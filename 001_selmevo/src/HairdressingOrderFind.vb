@@ -51,6 +51,11 @@ Public Class HairdressingOrderFind
         End If
 
         FillCarFind()
+        ' The list was refilled with no row picked, so edit and delete and their side links go off.
+        MainFrm.ToolDel.Enabled = False
+        MainFrm.ToolEdit.Enabled = False
+        MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
+        MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
     Sub FillCarFind()

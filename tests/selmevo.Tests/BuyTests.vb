@@ -163,6 +163,7 @@ Public Class BuyTests
     Public Sub FindNarrowsTheListBySupplier()
         Ui(Sub()
                Dim List As Buy = Open(Of Buy)(Function(M) M.配件采购CToolStripMenuItem)
+               ClickRow(List.ListView1, 0)
                WhenOpen(Of BuyFind)(Sub(Find)
                                         Find.ProviderName.Text = "乙"
                                         Find.Button2.PerformClick()
@@ -171,6 +172,7 @@ Public Class BuyTests
                Frm.ToolFind.PerformClick()
                Assert.Equal(1, List.ListView1.Items.Count)
                Assert.Equal("P2 乙商行 100", Texts(List.ListView1, 0, 1, 3)(0))
+               Assert.False(Frm.ToolEdit.Enabled Or Frm.Tools1.Link(2))
            End Sub)
     End Sub
 

@@ -125,6 +125,7 @@ Public Class OrderTests
         Ui(Sub()
                Dim Frm As MainFrm = Seeded(True)
                Dim Order As HairdressingOrder = OpenOrders(Frm)
+               ClickRow(Order.ListView1, 0)
                WhenOpen(Of HairdressingOrderFind)(Sub(Dlg)
                                                       Dlg.GuestName.Text = "张"
                                                       Dlg.Button2.PerformClick()
@@ -132,6 +133,7 @@ Public Class OrderTests
                                                   End Sub)
                Frm.ToolFind.PerformClick()
                Assert.Equal({"D001"}, Texts(Order.ListView1, 0))
+               Assert.False(Frm.ToolEdit.Enabled Or Frm.Tools1.Link(2))
            End Sub)
     End Sub
 

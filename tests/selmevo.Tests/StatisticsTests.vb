@@ -17,7 +17,7 @@ Public Class StatisticsTests
     Public Sub ItemTotalsAddUpEachServiceAtItsDiscount()
         Ui(Sub()
                Seeded().项目统计ToolStripMenuItem.PerformClick()
-               Assert.Equal({"A01 洗发 2 24 计次", "A02 护理 3 120 计次"}, Texts(OpenForm(Of HairdressingObjDetail)().ListView1))
+               Assert.Equal({"A01 洗发 2 54 计次", "A02 护理 3 120 计次"}, Texts(OpenForm(Of HairdressingObjDetail)().ListView1))
            End Sub)
     End Sub
 
