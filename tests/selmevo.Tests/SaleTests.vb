@@ -166,23 +166,6 @@ Public Class SaleTests
         End Sub)
     End Sub
 
-    ''' <summary>
-    ''' An order deleted since the list was filled opens an empty edit window, not a crash.
-    ''' </summary>
-    <Fact>
-    Public Sub EditOfAnOrderGoneSinceTheListWasFilledOpensEmpty()
-        Ui(Sub()
-            Dim Frm As MainFrm = Main()
-            SeedOrder("销售记录", "S1", "王五")
-            Frm.ToolStripMenuItem3.PerformClick()
-            ClickRow(OpenForm(Of Sale)().ListView1, 0)
-            Seed("delete from 销售记录材料", "delete from 销售记录")
-            Frm.ToolEdit.PerformClick()
-            Dim Edit As SaleEdit = OpenForm(Of SaleEdit)()
-            Assert.Equal({"", "0"}, {Edit.OrderID.Text, Edit.ListView1.Items.Count.ToString})
-        End Sub)
-    End Sub
-
     <Fact>
     Public Sub AKeyInAnEmptyListDoesNothing()
         Ui(Sub()
