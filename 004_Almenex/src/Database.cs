@@ -85,7 +85,7 @@ namespace Almenex
                 }
                 Interaction.MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库");
             }
-            catch (Exception ex)
+            catch (Exception)
             {
                 Interaction.MsgBox("查询出错,请确认各属性及参数的正确性!\r\n\r\nCondition= " + Condition, MsgBoxStyle.Question, "数据库查询出错");
             }
@@ -97,7 +97,6 @@ namespace Almenex
         public double DeleteRecords(string Sentence)
         {
             // 删除
-            double functionReturnValue;
             Sentence = "Delete " + Strings.Mid(Sentence, 7);
 
             try
@@ -108,22 +107,19 @@ namespace Almenex
                     double Deleted = cmd.ExecuteNonQuery();
                     if (Deleted >= 1.0) // 检查是否生效
                     {
-                        functionReturnValue = Deleted;
-                        return functionReturnValue;
+                        return Deleted;
                     }
                 }
                 else
                 {
                     Interaction.MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库");
-                    functionReturnValue = -1.0;
-                    return functionReturnValue;
+                    return -1.0;
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
                 Interaction.MsgBox("删除失败,请检查" + Sentence + "是否正确!", MsgBoxStyle.Question, "删除失败");
-                functionReturnValue = -2.0;
-                return functionReturnValue;
+                return -2.0;
             }
 
             return 0.0;
@@ -132,7 +128,6 @@ namespace Almenex
         public bool InsertRecords(string Sentence)
         {
             // 插入
-            bool functionReturnValue;
             Sentence = "Insert " + Strings.Mid(Sentence, 7);
 
             try
@@ -142,8 +137,7 @@ namespace Almenex
                     cmd = new OleDbCommand(Sentence, Conn);
                     if (cmd.ExecuteNonQuery() >= 1)
                     {
-                        functionReturnValue = true;
-                        return functionReturnValue;
+                        return true;
                     }
                 }
                 else
@@ -151,7 +145,7 @@ namespace Almenex
                     Interaction.MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库");
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
                 Interaction.MsgBox("插入记录时出错,请查看是不是由于 [主键] 的值相同而出了差错!\r\n" + Sentence, MsgBoxStyle.Question, "插入出错");
             }
@@ -162,7 +156,6 @@ namespace Almenex
         public double UpdateRecords(string Sentence)
         {
             // 更新
-            double functionReturnValue;
             Sentence = "Update " + Strings.Mid(Sentence, 7);
 
             try
@@ -173,21 +166,18 @@ namespace Almenex
                     double changed = cmd.ExecuteNonQuery();
                     if (changed >= 1.0)
                     {
-                        functionReturnValue = changed;
-                        return functionReturnValue;
+                        return changed;
                     }
                 }
                 else
                 {
-                    functionReturnValue = -1.0;
-                    return functionReturnValue;
+                    return -1.0;
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
                 Interaction.MsgBox("更新失败,请检查" + Sentence + "是否正确!", MsgBoxStyle.Question, "更新失败");
-                functionReturnValue = -2.0;
-                return functionReturnValue;
+                return -2.0;
             }
 
             return 0.0;

@@ -23,8 +23,7 @@ namespace Almenex.My.Resources
             {
                 if (resourceMan == null)
                 {
-                    ResourceManager manager = new ResourceManager("Almenex.Resources", typeof(Resources).Assembly);
-                    resourceMan = manager;
+                    resourceMan = new ResourceManager("Almenex.Resources", typeof(Resources).Assembly);
                 }
                 return resourceMan;
             }
