@@ -174,9 +174,8 @@ namespace AxFlexCell
 					throw new AxHost.InvalidActiveXStateException("BackColor1", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
 				// The control stores colors as OLE color values, which are unsigned 32-bit. AxHost
-				// converts them to System.Drawing.Color on the way out and back on the way in. The
-				// casts only change the static type.
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColor1);
+				// converts them to System.Drawing.Color on the way out and back on the way in.
+				return AxHost.GetColorFromOleColor(ocx.BackColor1);
 			}
 			set
 			{
@@ -186,7 +185,7 @@ namespace AxFlexCell
 				}
 				// System colors and known colors are converted by AxHost.GetOleColorFromColor, so
 				// the control receives the matching OLE form.
-				ocx.BackColor1 = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColor1 = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -201,7 +200,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColor2", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColor2);
+				return AxHost.GetColorFromOleColor(ocx.BackColor2);
 			}
 			set
 			{
@@ -209,7 +208,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColor2", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BackColor2 = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColor2 = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -224,7 +223,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorActiveCellSel", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColorActiveCellSel);
+				return AxHost.GetColorFromOleColor(ocx.BackColorActiveCellSel);
 			}
 			set
 			{
@@ -232,7 +231,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorActiveCellSel", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BackColorActiveCellSel = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColorActiveCellSel = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -247,7 +246,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorBkg", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColorBkg);
+				return AxHost.GetColorFromOleColor(ocx.BackColorBkg);
 			}
 			set
 			{
@@ -255,7 +254,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorBkg", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BackColorBkg = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColorBkg = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -270,7 +269,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorFixed", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColorFixed);
+				return AxHost.GetColorFromOleColor(ocx.BackColorFixed);
 			}
 			set
 			{
@@ -278,7 +277,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorFixed", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BackColorFixed = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColorFixed = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -293,7 +292,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorFixedSel", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColorFixedSel);
+				return AxHost.GetColorFromOleColor(ocx.BackColorFixedSel);
 			}
 			set
 			{
@@ -301,7 +300,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorFixedSel", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BackColorFixedSel = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColorFixedSel = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -316,7 +315,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorScrollBar", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColorScrollBar);
+				return AxHost.GetColorFromOleColor(ocx.BackColorScrollBar);
 			}
 			set
 			{
@@ -324,7 +323,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorScrollBar", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BackColorScrollBar = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColorScrollBar = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -339,7 +338,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorSel", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BackColorSel);
+				return AxHost.GetColorFromOleColor(ocx.BackColorSel);
 			}
 			set
 			{
@@ -347,7 +346,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BackColorSel", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BackColorSel = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BackColorSel = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -384,7 +383,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BorderColor", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.BorderColor);
+				return AxHost.GetColorFromOleColor(ocx.BorderColor);
 			}
 			set
 			{
@@ -392,7 +391,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("BorderColor", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.BorderColor = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.BorderColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -462,7 +461,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("CellBorderColor", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.CellBorderColor);
+				return AxHost.GetColorFromOleColor(ocx.CellBorderColor);
 			}
 			set
 			{
@@ -470,7 +469,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("CellBorderColor", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.CellBorderColor = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.CellBorderColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -485,7 +484,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("CellBorderColorFixed", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.CellBorderColorFixed);
+				return AxHost.GetColorFromOleColor(ocx.CellBorderColorFixed);
 			}
 			set
 			{
@@ -493,7 +492,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("CellBorderColorFixed", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.CellBorderColorFixed = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.CellBorderColorFixed = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -555,7 +554,7 @@ namespace AxFlexCell
 				// The control exposes a COM font, and AxHost converts between that and a managed
 				// Font. The Font returned is a new conversion, so changing it has no effect on the
 				// grid until it is assigned back.
-				return (Font) AxHost.GetFontFromIFont(ocx.DefaultFont);
+				return AxHost.GetFontFromIFont(ocx.DefaultFont);
 			}
 			set
 			{
@@ -865,7 +864,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("ForeColorFixed", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.ForeColorFixed);
+				return AxHost.GetColorFromOleColor(ocx.ForeColorFixed);
 			}
 			set
 			{
@@ -873,7 +872,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("ForeColorFixed", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.ForeColorFixed = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.ForeColorFixed = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -932,7 +931,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("GridColor", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.GridColor);
+				return AxHost.GetColorFromOleColor(ocx.GridColor);
 			}
 			set
 			{
@@ -940,7 +939,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("GridColor", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.GridColor = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.GridColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -1317,7 +1316,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("SelectionBorderColor", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return (Color) AxHost.GetColorFromOleColor((uint) ocx.SelectionBorderColor);
+				return AxHost.GetColorFromOleColor(ocx.SelectionBorderColor);
 			}
 			set
 			{
@@ -1325,7 +1324,7 @@ namespace AxFlexCell
 				{
 					throw new AxHost.InvalidActiveXStateException("SelectionBorderColor", AxHost.ActiveXInvokeKind.PropertySet);
 				}
-				ocx.SelectionBorderColor = (uint) AxHost.GetOleColorFromColor(value);
+				ocx.SelectionBorderColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		
@@ -1785,8 +1784,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("AutoFitRowHeight", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			object AutoFitRowHeightRet = ocx.AutoFitRowHeight(row);
-			return AutoFitRowHeightRet;
+			return ocx.AutoFitRowHeight(row);
 		}
 		
 		public virtual void ClosePrintPreviewWindow()
@@ -1808,7 +1806,7 @@ namespace AxFlexCell
             // default. Reflection is used because the typed overload needs an explicit value.
             // Exceptions thrown by the control arrive wrapped in TargetInvocationException, not
             // raised directly as they are in DirectPrint(object).
-            object[] _params01 = new object[] { System.Reflection.Missing.Value };
+            object[] args = new object[] { System.Reflection.Missing.Value };
 			Type t = typeof(FlexCell._Grid);
             // GetMethod looks up by name only. If the interface ever gains a second DirectPrint
             // overload, this throws AmbiguousMatchException. If the name is not found, it returns
@@ -1816,8 +1814,7 @@ namespace AxFlexCell
             System.Reflection.MethodInfo m = t.GetMethod("DirectPrint");
             // The unboxing cast assumes the control returns a bool. A null or a value of another
             // type throws here.
-            bool DirectPrintRet = (bool)m.Invoke(ocx, _params01);
-			return DirectPrintRet;
+            return (bool)m.Invoke(ocx, args);
 		}
 		
 		public virtual bool DirectPrint(object pageNo)
@@ -1828,8 +1825,7 @@ namespace AxFlexCell
 			}
 			// pageNo is passed through as an object, so its type and range are checked only by the
 			// control.
-			bool DirectPrintRet = ocx.DirectPrint(pageNo);
-			return DirectPrintRet;
+			return ocx.DirectPrint(pageNo);
 		}
 		
 		public virtual bool ExportToHTML(string filename)
@@ -1838,8 +1834,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("ExportToHTML", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool ExportToHTMLRet = ocx.ExportToHTML(filename);
-			return ExportToHTMLRet;
+			return ocx.ExportToHTML(filename);
 		}
 		
 		public virtual bool ExportToXML(string filename)
@@ -1848,8 +1843,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("ExportToXML", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool ExportToXMLRet = ocx.ExportToXML(filename);
-			return ExportToXMLRet;
+			return ocx.ExportToXML(filename);
 		}
 		
 		public virtual string ExportToXMLString()
@@ -1858,8 +1852,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("ExportToXMLString", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string ExportToXMLStringRet = ocx.ExportToXMLString();
-			return ExportToXMLStringRet;
+			return ocx.ExportToXMLString();
 		}
 		
 		public virtual bool ExportToCSV(string filename)
@@ -1871,13 +1864,12 @@ namespace AxFlexCell
             // This is the same call as ExportToCSV(filename, false, false), so fixed rows and
             // fixed columns are left out. Going through reflection only changes how errors
             // surface: they come wrapped in TargetInvocationException.
-            object[] _params01 = new object[] { filename, false, false };
+            object[] args = new object[] { filename, false, false };
 			Type t = typeof(FlexCell._Grid);
             // The lookup is by name alone. A second ExportToCSV overload on the interface would
             // make it ambiguous.
             System.Reflection.MethodInfo m = t.GetMethod("ExportToCSV");
-            bool ExportToCSVRet = (bool)m.Invoke(ocx, _params01);
-			return ExportToCSVRet;
+            return (bool)m.Invoke(ocx, args);
 		}
 		
 		/// <summary>
@@ -1891,8 +1883,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("ExportToCSV", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool ExportToCSVRet = ocx.ExportToCSV(filename, exportFixedRow, exportFixedCol);
-			return ExportToCSVRet;
+			return ocx.ExportToCSV(filename, exportFixedRow, exportFixedCol);
 		}
 		
 		public virtual bool ExportToExcel(string filename)
@@ -1904,11 +1895,10 @@ namespace AxFlexCell
             // This matches ExportToExcel(filename, false, false): fixed rows and columns are not
             // exported. Any exception from the control arrives wrapped in
             // TargetInvocationException.
-            object[] _params01 = new object[] {filename, false, false};
+            object[] args = new object[] {filename, false, false};
 			Type t = typeof(FlexCell._Grid);
             System.Reflection.MethodInfo m = t.GetMethod("ExportToExcel");            
-			bool ExportToExcelRet = (bool)m.Invoke(ocx, _params01);
-			return ExportToExcelRet;
+			return (bool)m.Invoke(ocx, args);
 		}
 		
 		public virtual bool ExportToExcel(string filename, bool exportFixedRow, bool exportFixedCol)
@@ -1917,8 +1907,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("ExportToExcel", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool ExportToExcelRet = ocx.ExportToExcel(filename, exportFixedRow, exportFixedCol);
-			return ExportToExcelRet;
+			return ocx.ExportToExcel(filename, exportFixedRow, exportFixedCol);
 		}
 		
 		public virtual bool LoadFromXML(string strFileName)
@@ -1927,8 +1916,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("LoadFromXML", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool LoadFromXMLRet = ocx.LoadFromXML(strFileName);
-			return LoadFromXMLRet;
+			return ocx.LoadFromXML(strFileName);
 		}
 		
 		public virtual bool LoadFromXMLString(string strXML)
@@ -1937,8 +1925,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("LoadFromXMLString", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool LoadFromXMLStringRet = ocx.LoadFromXMLString(strXML);
-			return LoadFromXMLStringRet;
+			return ocx.LoadFromXMLString(strXML);
 		}
 		
 		public virtual bool NewFile()
@@ -1947,8 +1934,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("NewFile", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool NewFileRet = ocx.NewFile();
-			return NewFileRet;
+			return ocx.NewFile();
 		}
 		
 		/// <summary>
@@ -1961,8 +1947,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("HitTest", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			FlexCell.Cell HitTestRet = ocx.HitTest(x, y);
-			return HitTestRet;
+			return ocx.HitTest(x, y);
 		}
 		
 		/// <summary>
@@ -1975,8 +1960,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("HttpDownloadFile", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool HttpDownloadFileRet = ocx.HttpDownloadFile(strURL, strFileName);
-			return HttpDownloadFileRet;
+			return ocx.HttpDownloadFile(strURL, strFileName);
 		}
 		
 		/// <summary>
@@ -1988,8 +1972,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("HttpOpenFile", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool HttpOpenFileRet = ocx.HttpOpenFile(strURL);
-			return HttpOpenFileRet;
+			return ocx.HttpOpenFile(strURL);
 		}
 		
 		/// <summary>
@@ -2001,8 +1984,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("HttpLoadFromXML", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool HttpLoadFromXMLRet = ocx.HttpLoadFromXML(strURL);
-			return HttpLoadFromXMLRet;
+			return ocx.HttpLoadFromXML(strURL);
 		}
 		
 		public virtual bool OpenFile(string strFileName)
@@ -2011,8 +1993,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("OpenFile", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool OpenFileRet = ocx.OpenFile(strFileName);
-			return OpenFileRet;
+			return ocx.OpenFile(strFileName);
 		}
 		
 		public virtual void InsertCol(int startCol, int count)
@@ -2039,8 +2020,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("PrintDialog", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool PrintDialogRet = ocx.PrintDialog();
-			return PrintDialogRet;
+			return ocx.PrintDialog();
 		}
 		
 		public virtual void PrintPreview()
@@ -2050,13 +2030,13 @@ namespace AxFlexCell
 				throw new AxHost.InvalidActiveXStateException("PrintPreview", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
             // Missing.Value stands in for the optional zoom argument so the control uses its own
-            // default zoom. The three-argument-free typed overload cannot express "not supplied".
-            object[] _params01 = new object[] { System.Reflection.Missing.Value };
+            // default zoom. The typed overload cannot express "not supplied".
+            object[] args = new object[] { System.Reflection.Missing.Value };
 			Type t = typeof(FlexCell._Grid);
 			System.Reflection.MethodInfo m = t.GetMethod("PrintPreview");
 			// The return value of Invoke is discarded, matching the void signature. Failures
 			// inside the control surface as TargetInvocationException.
-			m.Invoke(ocx, _params01);
+			m.Invoke(ocx, args);
 		}
 		
 		public virtual void PrintPreview(object zoom)
@@ -2075,10 +2055,10 @@ namespace AxFlexCell
 				throw new AxHost.InvalidActiveXStateException("PrintPreviewVirtualGrid", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
             // As in PrintPreview(), Missing.Value leaves the zoom to the control's default.
-            object[] _params01 = new object[] { System.Reflection.Missing.Value };
+            object[] args = new object[] { System.Reflection.Missing.Value };
 			Type t = typeof(FlexCell._Grid);
 			System.Reflection.MethodInfo m = t.GetMethod("PrintPreviewVirtualGrid");
-			m.Invoke(ocx, _params01);
+			m.Invoke(ocx, args);
 		}
 		
 		public virtual void PrintPreviewVirtualGrid(object zoom)
@@ -2123,8 +2103,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("SaveChartAsBitmap", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool SaveChartAsBitmapRet = ocx.SaveChartAsBitmap(row, col, strFileName);
-			return SaveChartAsBitmapRet;
+			return ocx.SaveChartAsBitmap(row, col, strFileName);
 		}
 		
 		public virtual bool SaveFile(string strFileName)
@@ -2133,8 +2112,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("SaveFile", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool SaveFileRet = ocx.SaveFile(strFileName);
-			return SaveFileRet;
+			return ocx.SaveFile(strFileName);
 		}
 		
 		/// <summary>
@@ -2147,8 +2125,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("SetRegisterInformation", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool SetRegisterInformationRet = ocx.SetRegisterInformation(registeredOwner, serialNumber);
-			return SetRegisterInformationRet;
+			return ocx.SetRegisterInformation(registeredOwner, serialNumber);
 		}
 		
 		/// <summary>
@@ -2161,8 +2138,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("Range", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			FlexCell.Range RangeRet = ocx.Range(firstRow, firstCol, lastRow, lastCol);
-			return RangeRet;
+			return ocx.Range(firstRow, firstCol, lastRow, lastCol);
 		}
 		
 		/// <summary>
@@ -2175,8 +2151,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("get_RowHeight", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			int get_RowHeightRet = ocx.get_RowHeight(row);
-			return get_RowHeightRet;
+			return ocx.get_RowHeight(row);
 		}
 		
 		/// <summary>
@@ -2197,8 +2172,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("Cell", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			FlexCell.Cell CellRet = ocx.Cell(row, col);
-			return CellRet;
+			return ocx.Cell(row, col);
 		}
 		
 		public virtual FlexCell.Chart Chart(int row, int col)
@@ -2207,8 +2181,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("Chart", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			FlexCell.Chart ChartRet = ocx.Chart(row, col);
-			return ChartRet;
+			return ocx.Chart(row, col);
 		}
 		
 		public virtual FlexCell.Column Column(int col)
@@ -2217,8 +2190,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("Column", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			FlexCell.Column ColumnRet = ocx.Column(col);
-			return ColumnRet;
+			return ocx.Column(col);
 		}
 		
 		public virtual FlexCell.ComboBox ComboBox(int col)
@@ -2227,8 +2199,7 @@ namespace AxFlexCell
 			{
 				throw new AxHost.InvalidActiveXStateException("ComboBox", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			FlexCell.ComboBox ComboBoxRet = ocx.ComboBox(col);
-			return ComboBoxRet;
+			return ocx.ComboBox(col);
 		}
 		
 		/// <summary>
