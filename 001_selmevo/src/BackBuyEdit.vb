@@ -91,7 +91,7 @@ Public Class BackBuyEdit
         End If
     End Sub
 
-    Private Sub SaleEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BackBuyEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim MatData As OleDb.OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
         CmbDutyMan.Items.Clear()
         While MatData.Read

@@ -66,7 +66,7 @@ Public Class BuyEdit
         End If
     End Sub
 
-    Private Sub SaleEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BuyEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Rd As OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
         Me.CmbDutyMan.Items.Clear()
         Do While Rd.Read

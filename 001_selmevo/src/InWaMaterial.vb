@@ -54,7 +54,7 @@ Public Class InWaMaterial
         MainFrm.ToolPrint.Enabled = True
     End Sub
 
-    Private Sub Material_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub InWaMaterial_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainFrm.ToolMenuAdd = Nothing
         MainFrm.ToolMenuEdit = Nothing
         MainFrm.ToolMenuDel = Nothing
@@ -78,7 +78,7 @@ Public Class InWaMaterial
         MainFrm.Tools2.Link(4) = MainFrm.ToolPrint.Enabled
     End Sub
 
-    Private Sub Material_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InWaMaterial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem
@@ -113,7 +113,7 @@ Public Class InWaMaterial
         Next
     End Sub
 
-    Private Sub Material_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub InWaMaterial_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Dim i As Integer = 0
         Dim j As Integer = 0
         For i = 0 To ListView1.Columns.Count - 2

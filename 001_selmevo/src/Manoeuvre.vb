@@ -66,7 +66,7 @@ Public Class Manoeuvre
     ''' Runs each time this window gets focus, so the main toolbar is pointed back at this form's
     ''' items. Edit and delete start disabled until a row is clicked.
     ''' </summary>
-    Private Sub Sale_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub Manoeuvre_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
       
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
@@ -91,7 +91,7 @@ Public Class Manoeuvre
         MainFrm.Tools2.Link(4) = MainFrm.ToolPrint.Enabled
     End Sub
 
-    Private Sub Sale_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Manoeuvre_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim ListViewTemp As Integer = 0
         Dim ListColumnWidth As Integer = 0
         For ListViewTemp = 0 To ListView1.Columns.Count - 2

@@ -59,7 +59,7 @@ Public Class ManoeuvreFind
     ''' <summary>
     ''' Load errors are ignored, which can leave the customer list empty or partly filled.
     ''' </summary>
-    Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ManoeuvreFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             Dim dta As OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
             CmbGetMaterialMan.Items.Clear()

@@ -82,7 +82,7 @@ Public Class ManoeuvreMaterialSelect
         Me.Close()
     End Sub
 
-    Private Sub HairdressingMaterialListForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ManoeuvreMaterialSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Left += 150
         Me.Top -= 100
     End Sub

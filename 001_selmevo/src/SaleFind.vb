@@ -57,7 +57,7 @@ Public Class SaleFind
         End Try
     End Sub
 
-    Private Sub CarFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SaleFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim ReaderCar As OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
             CmbDutyMan.Items.Clear()
