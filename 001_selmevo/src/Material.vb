@@ -31,7 +31,7 @@ Public Class Material
                 ListView1.Items.AddRange(New ListViewItem() {aListViewItem})
             Next
         Catch ex As Exception
-            MsgBox("无法打开数据库！", 64, " 连接数据库")
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
     ''' <summary>
@@ -240,8 +240,7 @@ Public Class Material
     End Sub
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
-        ' 36 is Yes/No buttons (4) plus the question icon (32). 64 below is the information icon.
-        If MsgBox("确认要删除这条记录吗？", 36, "删除") = MsgBoxResult.Yes Then
+        If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "删除") = MsgBoxResult.Yes Then
             Dim strValue As String
             strValue = Trim(ListView1.FocusedItem.Text & "")
             If OperatData.DeleteRecords("delete * from 配件材料 where 编号='" & Replace(strValue, "'", "''") & "'") > 0 Then
@@ -251,7 +250,7 @@ Public Class Material
                 MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
                 Me.Timer1.Enabled = True
             Else
-                MsgBox("无法删除记录！", 64, "删除")
+                MsgBox("无法删除记录！", MsgBoxStyle.Information, "删除")
             End If
         End If
     End Sub
