@@ -17,28 +17,28 @@ Public Class Sale
         ' Items.Clear runs only after Fill succeeds. A failed query leaves the previous rows on
         ' screen, and a failure inside the loop leaves a partial list.
         Try
-            Dim daterecordset As New OleDb.OleDbDataAdapter(ComStr1, Access.Connection.Connect)  '连接 
+            Dim adapter As New OleDb.OleDbDataAdapter(ComStr1, Access.Connection.Connect)  '连接 
             Dim dataset As New DataSet
-            daterecordset.Fill(dataset)    '填充数据
+            adapter.Fill(dataset)    '填充数据
             ListView1.Items.Clear()
-            Dim i, j, k As Integer
+            Dim i, j As Integer
             For i = 0 To dataset.Tables(0).Rows.Count - 1
                 Dim NewRow As String
                 NewRow = Trim(dataset.Tables(0).Rows(i)(0))
-                Dim Listtiem As New ListViewItem(NewRow, i)   'i作为图标
+                Dim ListItem As New ListViewItem(NewRow, i)   'i作为图标
                 For j = 1 To dataset.Tables(0).Columns.Count - 1
                     ' Column order follows the select list and must match the nine ListView
                     ' headers. Numbers pass through CDbl, so 120.50 shows as 120.5; the card
                     ' number (column 1) is kept as text, so 007 stays 007. DBNull becomes an
                     ' empty string, which IsNumeric rejects, so it is added as text.
                     If j <> 1 And IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
-                        Listtiem.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
+                        ListItem.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
                     Else
-                        Listtiem.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
+                        ListItem.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
                     End If
                 Next
                 '程序每次执行，增加一个条目
-                ListView1.Items.AddRange(New System.Windows.Forms.ListViewItem() {Listtiem})
+                ListView1.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListItem})
             Next
         Catch err As Exception
             ' Any error in the load, not only a connection failure, ends up at this one message.
@@ -283,24 +283,24 @@ Public Class Sale
         ' read above (KeyString); an order gone since the list was filled leaves it empty.
         Dim ComStr1 As String = "select 材料编号,材料名称,数量,单价,金额 from 销售记录材料 Where 单号='" & Replace(SaleTargetForm.KeyString, "'", "''") & "'" '选择视图将要填充信息的各字段
         Try
-            Dim daterecordset As New OleDb.OleDbDataAdapter(ComStr1, Access.Connection.Connect)  '连接 
+            Dim adapter As New OleDb.OleDbDataAdapter(ComStr1, Access.Connection.Connect)  '连接 
             Dim dataset As New DataSet
-            daterecordset.Fill(dataset)    '填充数据
+            adapter.Fill(dataset)    '填充数据
             SaleTargetForm.ListView1.Items.Clear()
-            Dim i, j, k As Integer
+            Dim i, j As Integer
             For i = 0 To dataset.Tables(0).Rows.Count - 1
                 Dim NewRow As String
                 NewRow = Trim(dataset.Tables(0).Rows(i)(0))
-                Dim Listtiem As New ListViewItem(NewRow, i)   'i作为图标
+                Dim ListItem As New ListViewItem(NewRow, i)   'i作为图标
                 For j = 1 To dataset.Tables(0).Columns.Count - 1
                     If IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
-                        Listtiem.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
+                        ListItem.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
                     Else
-                        Listtiem.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
+                        ListItem.SubItems.Add(Trim(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
                     End If
                 Next
                 '程序每次执行，增加一个条目
-                SaleTargetForm.ListView1.Items.AddRange(New System.Windows.Forms.ListViewItem() {Listtiem})
+                SaleTargetForm.ListView1.Items.AddRange(New System.Windows.Forms.ListViewItem() {ListItem})
             Next
 
         Catch err As Exception
