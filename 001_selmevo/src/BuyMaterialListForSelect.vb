@@ -7,12 +7,12 @@ Public Class BuyMaterialListForSelect
     Public ForSale As Boolean = False
 
     Sub FillData()
-        Dim sq As String
-        sq = "select 编号,名称,品牌,型号," & IIf(ForSale, "售价", "进价") & " from 配件材料 "
+        Dim sql As String
+        sql = "select 编号,名称,品牌,型号," & IIf(ForSale, "售价", "进价") & " from 配件材料 "
         Try
-            Dim adpater As New OleDb.OleDbDataAdapter(sq, Access.Connection.Connect)
+            Dim adapter As New OleDb.OleDbDataAdapter(sql, Access.Connection.Connect)
             Dim dataset As New DataSet()
-            adpater.Fill(dataset)
+            adapter.Fill(dataset)
             ListView1.Items.Clear()
             Dim i As Integer
             Dim j As Integer
@@ -67,11 +67,11 @@ Public Class BuyMaterialListForSelect
             item.SubItems.Add(Trim(Str(Val(MaterialNum.Text & "") * Val(ListView1.SelectedItems(K).SubItems.Item(4).Text & ""))))
             TargetList.Items.AddRange(New ListViewItem() {item})
         Next K
-        Dim listx As Double = 0
+        Dim SumCount As Double = 0
         For K = 0 To TargetList.Items.Count - 1
-            listx = listx + Val(TargetList.Items(K).SubItems(4).Text)
+            SumCount = SumCount + Val(TargetList.Items(K).SubItems(4).Text)
         Next K
-        TargetCount.Text = listx
+        TargetCount.Text = SumCount
         Me.Close()
     End Sub
 End Class

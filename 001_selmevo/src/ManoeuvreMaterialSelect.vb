@@ -3,19 +3,17 @@ Imports System.Data.OleDb
 Public Class ManoeuvreMaterialSelect
     Dim OperatData As New Almenex.Operation(Access.Connection.Connect)
     Sub FillData()
-        Dim sq As String
-        sq = "select 编号,名称,品牌,型号,进价 from 配件材料 "
+        Dim sql As String
+        sql = "select 编号,名称,品牌,型号,进价 from 配件材料 "
         Try
-            Dim adpater As New OleDbDataAdapter(sq, Access.Connection.Connect)
+            Dim adapter As New OleDbDataAdapter(sql, Access.Connection.Connect)
             Dim dataset As New DataSet()
-            adpater.Fill(dataset)
+            adapter.Fill(dataset)
             ListView1.Items.Clear()
             Dim i As Integer
             Dim j As Integer
             For i = 0 To dataset.Tables(0).Rows.Count - 1
-                Dim aa As String
-                aa = Trim(dataset.Tables(0).Rows(i)(0))
-                Dim K As New ListViewItem(aa, i)
+                Dim K As New ListViewItem(Trim(dataset.Tables(0).Rows(i)(0)), i)
                 For j = 1 To dataset.Tables(0).Columns.Count - 1
                     ' Null fields become empty text through the & "" concatenation.
                     If IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
@@ -58,9 +56,7 @@ Public Class ManoeuvreMaterialSelect
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click
         Dim K As Integer = 0
         For K = 0 To ListView1.SelectedItems.Count - 1
-            Dim aa As String
-            aa = ListView1.SelectedItems(K).SubItems(0).Text
-            Dim item As New ListViewItem(aa, ListView1.FocusedItem.Index)
+            Dim item As New ListViewItem(ListView1.SelectedItems(K).SubItems(0).Text, ListView1.FocusedItem.Index)
             item.SubItems.Add(Trim(ListView1.SelectedItems(K).SubItems.Item(1).Text & ""))
             item.SubItems.Add(Trim(Str(Val(MaterialNum.Text & ""))))
             ' Sub-item 4 is 进价 because of the column order in the FillData query.
@@ -71,14 +67,14 @@ Public Class ManoeuvreMaterialSelect
             item.SubItems.Add(Trim(Str(Val(MaterialNum.Text & "") * Val(ListView1.SelectedItems(K).SubItems.Item(4).Text & ""))))
             Access.ManoeuvreTargetForm.ListView1.Items.AddRange(New ListViewItem() {item})
         Next K
-        Dim listx As Double
-        listx = 0
+        Dim SumCount As Double
+        SumCount = 0
         ' Sums every row in the target list, including rows added earlier, not just this
         ' selection.
         For K = 0 To Access.ManoeuvreTargetForm.ListView1.Items.Count - 1
-            listx = listx + Val(Access.ManoeuvreTargetForm.ListView1.Items(K).SubItems(4).Text)
+            SumCount = SumCount + Val(Access.ManoeuvreTargetForm.ListView1.Items(K).SubItems(4).Text)
         Next K
-        Access.ManoeuvreTargetForm.AllCount.Text = listx
+        Access.ManoeuvreTargetForm.AllCount.Text = SumCount
         Me.Close()
     End Sub
 
