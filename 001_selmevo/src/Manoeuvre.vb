@@ -22,7 +22,7 @@ Public Class Manoeuvre
             Dim TotalRows As Integer
             Dim TurnRows As Integer
             Dim TotalColumns As Integer
-            Dim TuneColumns As Integer
+            Dim TurnColumns As Integer
             ' Clearing first keeps Items(TurnRows) pointing at the row just added.
             ListView1.Items.Clear()
             TotalRows = SetData.Tables(0).Rows.Count - 1
@@ -30,13 +30,13 @@ Public Class Manoeuvre
                 TempStrings = Trim(SetData.Tables(0).Rows(TurnRows)(0))
                 ListItem = New ListViewItem(TempStrings, TurnRows)
                 TotalColumns = SetData.Tables(0).Columns.Count() - 1
-                For TuneColumns = 1 To TotalColumns
+                For TurnColumns = 1 To TotalColumns
                     ' Numeric cells pass through CDbl, so stored text such as "012.50" is shown as
                     ' 12.5.
-                    If IsNumeric(Trim(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & "")) Then
-                        ListItem.SubItems.Add(CDbl(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & ""))
+                    If IsNumeric(Trim(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & "")) Then
+                        ListItem.SubItems.Add(CDbl(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & ""))
                     Else
-                        ListItem.SubItems.Add(Trim(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & ""))
+                        ListItem.SubItems.Add(Trim(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & ""))
                     End If
                 Next
                 Me.ListView1.Items.AddRange(New ListViewItem() {ListItem})
@@ -177,7 +177,7 @@ Public Class Manoeuvre
         Dim Sql As String = "select 单号,客户名称,业务员 ,总额,日期,说明 from 调拨记录 Where 单号='" & _
         Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim Reader As OleDb.OleDbDataReader = OperatData.GetRecords(Sql)
-        Dim sql1 As String
+        Dim SqlDetail As String
         If Reader.Read Then
             ManoeuvreTargetForm.OrderID.Text = Reader("单号") & ""
             ManoeuvreTargetForm.GuestName.Text = Reader("客户名称") & ""
@@ -194,10 +194,10 @@ Public Class Manoeuvre
         Reader.Close()
         ' The material lines are looked up by the 单号 read from the database (KeyString), not by
         ' the list text; a record gone since the list was filled leaves it empty and lists no line.
-        sql1 = "select 材料编号,材料名称,数量,单价,金额 from 调拨记录材料 Where 单号='" & _
+        SqlDetail = "select 材料编号,材料名称,数量,单价,金额 from 调拨记录材料 Where 单号='" & _
          Replace(ManoeuvreTargetForm.KeyString, "'", "''") & "'"
         Try
-            Dim DataBaseAdapterSelect As New OleDb.OleDbDataAdapter(sql1, Connection.Connect)
+            Dim DataBaseAdapterSelect As New OleDb.OleDbDataAdapter(SqlDetail, Connection.Connect)
             Dim SetData As New DataSet
             DataBaseAdapterSelect.Fill(SetData)
             Dim ListItem As ListViewItem
@@ -205,7 +205,7 @@ Public Class Manoeuvre
             Dim TotalRows As Integer
             Dim TurnRows As Integer
             Dim TotalColumns As Integer
-            Dim TuneColumns As Integer
+            Dim TurnColumns As Integer
             ' Material columns fill the edit form's list in the order 材料编号, 材料名称, 数量, 单价, 金额.
             ManoeuvreTargetForm.ListView1.Items.Clear()
             TotalRows = SetData.Tables(0).Rows.Count - 1
@@ -213,11 +213,11 @@ Public Class Manoeuvre
                 TempStrings = Trim(SetData.Tables(0).Rows(TurnRows)(0))
                 ListItem = New ListViewItem(TempStrings, TurnRows)
                 TotalColumns = SetData.Tables(0).Columns.Count() - 1
-                For TuneColumns = 1 To TotalColumns
-                    If IsNumeric(Trim(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & "")) Then
-                        ListItem.SubItems.Add(CDbl(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & ""))
+                For TurnColumns = 1 To TotalColumns
+                    If IsNumeric(Trim(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & "")) Then
+                        ListItem.SubItems.Add(CDbl(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & ""))
                     Else
-                        ListItem.SubItems.Add(Trim(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & ""))
+                        ListItem.SubItems.Add(Trim(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & ""))
                     End If
                 Next
                 ManoeuvreTargetForm.ListView1.Items.AddRange(New ListViewItem() {ListItem})
@@ -236,12 +236,12 @@ Public Class Manoeuvre
             MsgBox("该记录已审核，无法删除！", MsgBoxStyle.Information, "提示")
         Else
             If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "删除") = MsgBoxResult.Yes Then
-                Dim strSql As String
-                strSql = Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''")
+                Dim CurrentKey As String
+                CurrentKey = Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''")
                 ' Material lines are removed before the header. Their count is not checked, and
                 ' success is judged by the header delete alone.
-                OperatData.DeleteRecords("delete * from  调拨记录材料 where 单号='" & strSql & "'")
-                If OperatData.DeleteRecords("delete * from 调拨记录 where 单号='" & strSql & "'") > 0 Then
+                OperatData.DeleteRecords("delete * from  调拨记录材料 where 单号='" & CurrentKey & "'")
+                If OperatData.DeleteRecords("delete * from 调拨记录 where 单号='" & CurrentKey & "'") > 0 Then
                     MainFrm.ToolDel.Enabled = False
                     MainFrm.ToolEdit.Enabled = False
                     ToolDel.Enabled = False
@@ -371,7 +371,7 @@ Public Class Manoeuvre
         Dim Sql As String = "select 单号,客户名称,业务员 ,总额,日期,说明 from 调拨记录 Where 单号='" & _
         Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim Reader As OleDb.OleDbDataReader = OperatData.GetRecords(Sql)
-        Dim sql1 As String
+        Dim SqlDetail As String
         If Reader.Read Then
             ManoeuvreTargetForm.OrderID.Text = Reader("单号") & ""
             ManoeuvreTargetForm.GuestName.Text = Reader("客户名称") & ""
@@ -384,10 +384,10 @@ Public Class Manoeuvre
             ManoeuvreTargetForm.KeyString = Reader("单号") & ""
         End If
         Reader.Close()
-        sql1 = "select 材料编号,材料名称,数量,单价,金额 from 调拨记录材料 Where 单号='" & _
+        SqlDetail = "select 材料编号,材料名称,数量,单价,金额 from 调拨记录材料 Where 单号='" & _
          Replace(ManoeuvreTargetForm.KeyString, "'", "''") & "'"
         Try
-            Dim DataBaseAdapterSelect As New OleDb.OleDbDataAdapter(sql1, Connection.Connect)
+            Dim DataBaseAdapterSelect As New OleDb.OleDbDataAdapter(SqlDetail, Connection.Connect)
             Dim SetData As New DataSet
             DataBaseAdapterSelect.Fill(SetData)
             Dim ListItem As ListViewItem
@@ -395,18 +395,18 @@ Public Class Manoeuvre
             Dim TotalRows As Integer
             Dim TurnRows As Integer
             Dim TotalColumns As Integer
-            Dim TuneColumns As Integer
+            Dim TurnColumns As Integer
             ManoeuvreTargetForm.ListView1.Items.Clear()
             TotalRows = SetData.Tables(0).Rows.Count - 1
             For TurnRows = 0 To TotalRows
                 TempStrings = Trim(SetData.Tables(0).Rows(TurnRows)(0))
                 ListItem = New ListViewItem(TempStrings, TurnRows)
                 TotalColumns = SetData.Tables(0).Columns.Count() - 1
-                For TuneColumns = 1 To TotalColumns
-                    If IsNumeric(Trim(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & "")) Then
-                        ListItem.SubItems.Add(CDbl(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & ""))
+                For TurnColumns = 1 To TotalColumns
+                    If IsNumeric(Trim(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & "")) Then
+                        ListItem.SubItems.Add(CDbl(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & ""))
                     Else
-                        ListItem.SubItems.Add(Trim(SetData.Tables(0).Rows(TurnRows)(TuneColumns) & ""))
+                        ListItem.SubItems.Add(Trim(SetData.Tables(0).Rows(TurnRows)(TurnColumns) & ""))
                     End If
                 Next
                 ManoeuvreTargetForm.ListView1.Items.AddRange(New ListViewItem() {ListItem})
@@ -425,10 +425,10 @@ Public Class Manoeuvre
             MsgBox("该记录已审核，无法删除！", MsgBoxStyle.Information, "提示")
         Else
             If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "删除") = MsgBoxResult.Yes Then
-                Dim strSql As String
-                strSql = Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''")
-                OperatData.DeleteRecords("delete * from  调拨记录材料 where 单号='" & strSql & "'")
-                If OperatData.DeleteRecords("delete * from 调拨记录 where 单号='" & strSql & "'") > 0 Then
+                Dim CurrentKey As String
+                CurrentKey = Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''")
+                OperatData.DeleteRecords("delete * from  调拨记录材料 where 单号='" & CurrentKey & "'")
+                If OperatData.DeleteRecords("delete * from 调拨记录 where 单号='" & CurrentKey & "'") > 0 Then
                     MainFrm.ToolDel.Enabled = False
                     MainFrm.ToolEdit.Enabled = False
                     ToolDel.Enabled = False
