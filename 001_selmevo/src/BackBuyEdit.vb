@@ -92,12 +92,12 @@ Public Class BackBuyEdit
     End Sub
 
     Private Sub BackBuyEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim MatData As OleDb.OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
+        Dim EmpData As OleDb.OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
         CmbDutyMan.Items.Clear()
-        While MatData.Read
-            CmbDutyMan.Items.Add(MatData.Item("姓名"))
+        While EmpData.Read
+            CmbDutyMan.Items.Add(EmpData.Item("姓名"))
         End While
-        MatData.Close()
+        EmpData.Close()
         ' The purchase orders not yet returned follow the browse entry; choosing one loads it as the return.
         Dim BuyData As OleDb.OleDbDataReader = OperatData.GetRecords("select 单号 from 采购记录 where 单号 not in (select 单号 from 采购退货记录)")
         While BuyData.Read

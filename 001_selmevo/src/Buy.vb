@@ -160,8 +160,8 @@ Public Class Buy
     End Sub
 
     Private Sub 查找FToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 查找FToolStripMenuItem.Click
-        Dim NewRecord As New BuyFind() '显示新界面
-        NewRecord.ShowDialog()
+        Dim TargetFind As New BuyFind() '显示新界面
+        TargetFind.ShowDialog()
     End Sub
 
     Private Sub 修改EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修改EToolStripMenuItem.Click
@@ -228,19 +228,19 @@ Public Class Buy
         '快速读取记录
         If Me.ListView1.FocusedItem Is Nothing Then Exit Sub
         Dim StrSql As String
-        Dim Myda As OleDb.OleDbDataReader
+        Dim Reader As OleDb.OleDbDataReader
         StrSql = "select 单号,供应商名称,导购员 ,总额,已付,日期,说明 from 采购记录 Where 单号='" & Replace(Trim(Me.ListView1.FocusedItem.Text & ""), "'", "''") & "'"
-        Myda = OperatData.GetRecords(StrSql)
-        If Myda.Read Then
-            Me.OrderID.Text = Myda("单号") & ""
-            Me.ProviderName.Text = Myda("供应商名称") & ""
-            Me.CmbDutyMan.Text = Myda("导购员") & ""
-            Me.AllCount.Text = Myda("总额") & ""
-            Me.AlreadyGet.Text = Myda("已付") & ""
-            Me.DTHappen.Text = Myda("日期") & ""
-            Me.Explain.Text = Myda("说明") & ""
+        Reader = OperatData.GetRecords(StrSql)
+        If Reader.Read Then
+            Me.OrderID.Text = Reader("单号") & ""
+            Me.ProviderName.Text = Reader("供应商名称") & ""
+            Me.CmbDutyMan.Text = Reader("导购员") & ""
+            Me.AllCount.Text = Reader("总额") & ""
+            Me.AlreadyGet.Text = Reader("已付") & ""
+            Me.DTHappen.Text = Reader("日期") & ""
+            Me.Explain.Text = Reader("说明") & ""
         End If
-        Myda.Close()
+        Reader.Close()
     End Sub
 
     ''' <summary>

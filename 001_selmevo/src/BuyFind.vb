@@ -31,30 +31,30 @@ Public Class BuyFind
         MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
     Sub FillCarFind()
-        Dim ConStr As String
+        Dim SQL As String
         Try
-            ConStr = "select 单号,供应商名称,导购员 ,总额,已付,日期,状态,说明 from 采购记录 Where " & SQLStr
-            Dim adpUSER As Data.OleDb.OleDbDataAdapter = New OleDbDataAdapter(ConStr, Connection.Connect)
+            SQL = "select 单号,供应商名称,导购员 ,总额,已付,日期,状态,说明 from 采购记录 Where " & SQLStr
+            Dim adapter As Data.OleDb.OleDbDataAdapter = New OleDbDataAdapter(SQL, Connection.Connect)
             For Each Param As String In SQLParams
                 ' OLE DB binds "?" by position, not name, so SQLParams must keep the same order as
                 ' the clauses appended to SQLStr.
-                adpUSER.SelectCommand.Parameters.AddWithValue("?", Param)
+                adapter.SelectCommand.Parameters.AddWithValue("?", Param)
             Next
-            Dim dsUSER As New DataSet
-            adpUSER.Fill(dsUSER)
+            Dim ds As New DataSet
+            adapter.Fill(ds)
             Dim CurRCount, CurCCount As Integer
             ' Results replace the records window's list rather than adding to it.
             BuyMessage.ListView1.Items.Clear()
-            For CurRCount = 0 To dsUSER.Tables(0).Rows.Count - 1
-                Dim ID As String = Trim(dsUSER.Tables(0).Rows(CurRCount).Item(0))
+            For CurRCount = 0 To ds.Tables(0).Rows.Count - 1
+                Dim ID As String = Trim(ds.Tables(0).Rows(CurRCount).Item(0))
                 Dim Temp As New ListViewItem(ID, CurRCount)
-                For CurCCount = 1 To dsUSER.Tables(0).Columns.Count - 1
-                    If IsNumeric(Trim(dsUSER.Tables(0).Rows(CurRCount).Item(CurCCount) & "")) Then
+                For CurCCount = 1 To ds.Tables(0).Columns.Count - 1
+                    If IsNumeric(Trim(ds.Tables(0).Rows(CurRCount).Item(CurCCount) & "")) Then
                         ' & "" turns DBNull into "", which stays text; numeric text goes through
                         ' Double, so "12.50" shows as "12.5".
-                        Temp.SubItems.Add(CDbl(dsUSER.Tables(0).Rows(CurRCount).Item(CurCCount) & ""))
+                        Temp.SubItems.Add(CDbl(ds.Tables(0).Rows(CurRCount).Item(CurCCount) & ""))
                     Else
-                        Temp.SubItems.Add(Trim(dsUSER.Tables(0).Rows(CurRCount).Item(CurCCount) & ""))
+                        Temp.SubItems.Add(Trim(ds.Tables(0).Rows(CurRCount).Item(CurCCount) & ""))
                     End If
                 Next
                 BuyMessage.ListView1.Items.AddRange(New ListViewItem() {Temp})

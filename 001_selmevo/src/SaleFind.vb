@@ -28,7 +28,7 @@ Public Class SaleFind
     Sub FillCarFind()
         Dim SQL As String = "select 单号,会员卡号,客户名称,业务员 ,总额,已收,日期,状态,说明 from 销售记录 Where " & SQLStr
         Try
-            Dim ListViewItem As ListViewItem
+            Dim Item As ListViewItem
             Dim sda As New OleDbDataAdapter(SQL, Connection.Connect)
             Dim ds As New DataSet
             sda.Fill(ds)
@@ -38,18 +38,18 @@ Public Class SaleFind
                 ' The first select column, 单号, becomes the item text and the rest become subitems
                 ' in select-list order.
                 Dim CellValue As String = Trim(ds.Tables(0).Rows(m).Item(0))
-                ListViewItem = New ListViewItem(CellValue, m)
+                Item = New ListViewItem(CellValue, m)
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns a DBNull field into an empty string; numeric text is
                     ' normalised through CDbl, so "050.00" shows as "50", except the card number
                     ' (column 1), which is kept as text, so "007" stays "007".
                     If j <> 1 And IsNumeric(Trim((ds.Tables(0).Rows(m).Item(j) & ""))) Then
-                        ListViewItem.SubItems.Add((CDbl(Trim((ds.Tables(0).Rows(m).Item(j) & "")))))
+                        Item.SubItems.Add((CDbl(Trim((ds.Tables(0).Rows(m).Item(j) & "")))))
                     Else
-                        ListViewItem.SubItems.Add(Trim((ds.Tables(0).Rows(m).Item(j) & "")))
+                        Item.SubItems.Add(Trim((ds.Tables(0).Rows(m).Item(j) & "")))
                     End If
                 Next j
-                Access.SaleMessage.ListView1.Items.AddRange(New ListViewItem() {ListViewItem})
+                Access.SaleMessage.ListView1.Items.AddRange(New ListViewItem() {Item})
             Next m
             SQLStr = ""
         Catch ex As Exception
@@ -59,12 +59,12 @@ Public Class SaleFind
 
     Private Sub SaleFind_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim ReaderCar As OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
+            Dim Reader As OleDbDataReader = OperatData.GetRecords("select 姓名 from 员工档案 ")
             CmbDutyMan.Items.Clear()
-            Do While ReaderCar.Read
-                CmbDutyMan.Items.Add(ReaderCar.Item("姓名"))
+            Do While Reader.Read
+                CmbDutyMan.Items.Add(Reader.Item("姓名"))
             Loop
-            ReaderCar.Close()
+            Reader.Close()
         Catch exp As Exception
         End Try
     End Sub
