@@ -127,11 +127,11 @@ Public Class BackBuyEdit
             OperatData.InsertRecords("Insert into 采购退货配件材料 " & _
                                     "(单号,配件编号,配件名称,数量,单价,总额) " & _
                                         "values ( '" & SqlStr(Trim(OrderID.Text)) & "'," & _
-                                             "'" & SqlStr(Trim(ListView1.Items(i).SubItems(0).Text.ToString)) & "'," & _
-                                             "'" & SqlStr(Trim(ListView1.Items(i).SubItems(1).Text.ToString)) & "'," & _
-                                             "" & Val(ListView1.Items(i).SubItems(2).Text.ToString) & "," & _
-                                             "" & Val(ListView1.Items(i).SubItems(3).Text.ToString) & "," & _
-                                             "" & Val(ListView1.Items(i).SubItems(4).Text.ToString) & ")")
+                                             "'" & SqlStr(Trim(ListView1.Items(i).SubItems(0).Text)) & "'," & _
+                                             "'" & SqlStr(Trim(ListView1.Items(i).SubItems(1).Text)) & "'," & _
+                                             "" & Val(ListView1.Items(i).SubItems(2).Text) & "," & _
+                                             "" & Val(ListView1.Items(i).SubItems(3).Text) & "," & _
+                                             "" & Val(ListView1.Items(i).SubItems(4).Text) & ")")
         Next
     End Sub
 
@@ -190,8 +190,8 @@ Public Class BackBuyEdit
             ' LabDiscount is read in tenths and applies only when it is strictly between 0 and 10.
             ' For example, 8 on a sum of 200 gives 160; any other value leaves the sum
             ' undiscounted.
-            If Val(LabDiscount.Text) + 0 > 0 And Val(LabDiscount.Text) + 0 < 10 Then
-                AllCount.Text = AmountAll * (Val(LabDiscount.Text) + 0) / 10
+            If Val(LabDiscount.Text) > 0 And Val(LabDiscount.Text) < 10 Then
+                AllCount.Text = AmountAll * Val(LabDiscount.Text) / 10
             Else
                 AllCount.Text = AmountAll
             End If

@@ -127,7 +127,7 @@ Public Class BuyEdit
         OperatData.DeleteRecords("delete * from  采购配件材料 where 单号='" & SqlText(Trim(Me.KeyString)) & "'")
         Dim i As Integer = 0
         For i = 0 To Me.ListView1.Items.Count - 1 '一共有多少行
-            OperatData.InsertRecords("Insert into 采购配件材料 (单号,配件编号,配件名称,数量,单价,总额) values ( '" & SqlText(Trim(OrderID.Text)) & "','" & SqlText(Trim(Me.ListView1.Items(i).SubItems(0).Text.ToString)) & "','" & SqlText(Trim(Me.ListView1.Items(i).SubItems(1).Text.ToString)) & "'," & Val(Me.ListView1.Items(i).SubItems(2).Text.ToString) & "," & Val(Me.ListView1.Items(i).SubItems(3).Text.ToString) & "," & Val(Me.ListView1.Items(i).SubItems(4).Text.ToString) & ")")
+            OperatData.InsertRecords("Insert into 采购配件材料 (单号,配件编号,配件名称,数量,单价,总额) values ( '" & SqlText(Trim(OrderID.Text)) & "','" & SqlText(Trim(Me.ListView1.Items(i).SubItems(0).Text)) & "','" & SqlText(Trim(Me.ListView1.Items(i).SubItems(1).Text)) & "'," & Val(Me.ListView1.Items(i).SubItems(2).Text) & "," & Val(Me.ListView1.Items(i).SubItems(3).Text) & "," & Val(Me.ListView1.Items(i).SubItems(4).Text) & ")")
         Next
     End Sub
 

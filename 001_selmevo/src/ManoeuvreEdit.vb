@@ -79,8 +79,8 @@ Public Class ManoeuvreEdit
         Next
         ' A discount only applies when it is strictly between 0 and 10, read as tenths: 8 on a sum
         ' of 250 gives 200. Zero, 10 or non-numeric text leaves the sum unchanged.
-        If Val(LabDiscount.Text) + 0 > 0 And Val(LabDiscount.Text) + 0 < 10 Then
-            AllCount.Text = SumCount * (Val(LabDiscount.Text) + 0) / 10
+        If Val(LabDiscount.Text) > 0 And Val(LabDiscount.Text) < 10 Then
+            AllCount.Text = SumCount * Val(LabDiscount.Text) / 10
         Else
             AllCount.Text = SumCount
         End If
@@ -112,12 +112,12 @@ Public Class ManoeuvreEdit
             ' total.
             OperatData.InsertRecords("Insert into 调拨记录材料 (单号,材料编号,材料名称,数量,折扣,单价,金额) " & _
                                     "values ( '" & SqlText(Trim(OrderID.Text)) & "','" & _
-                                    SqlText(Trim(ListView1.Items(i).SubItems(0).Text.ToString)) & _
-                                    "','" & SqlText(Trim(ListView1.Items(i).SubItems(1).Text.ToString)) & "'," & _
-                                    Val(ListView1.Items(i).SubItems(2).Text.ToString) & "," & _
+                                    SqlText(Trim(ListView1.Items(i).SubItems(0).Text)) & _
+                                    "','" & SqlText(Trim(ListView1.Items(i).SubItems(1).Text)) & "'," & _
+                                    Val(ListView1.Items(i).SubItems(2).Text) & "," & _
                                     Val(LabDiscount.Text) & "," & _
-                                    Val(ListView1.Items(i).SubItems(3).Text.ToString) & "," & _
-                                    Val(ListView1.Items(i).SubItems(4).Text.ToString) & ")")
+                                    Val(ListView1.Items(i).SubItems(3).Text) & "," & _
+                                    Val(ListView1.Items(i).SubItems(4).Text) & ")")
         Next
     End Sub
 
