@@ -7,7 +7,7 @@ Public Class BackBuyEdit
     ''' Doubles each single quote so the value can sit inside a quoted SQL literal, e.g. O'Neil
     ''' becomes O''Neil.
     ''' </summary>
-    Private Function SqlStr(ByVal Value As String) As String
+    Private Function SqlText(ByVal Value As String) As String
         Return Replace(Value, "'", "''")
     End Function
 
@@ -18,7 +18,7 @@ Public Class BackBuyEdit
         Else
             ' The status is looked up by KeyString, the order number the dialog was opened with;
             ' an audited return closes the dialog without saving anything.
-            If Trim(OperatData.GetUniqueValue("Select 状态 From 采购退货记录 Where 单号='" & SqlStr(KeyString) & "'")) = "已审" Then
+            If Trim(OperatData.GetUniqueValue("Select 状态 From 采购退货记录 Where 单号='" & SqlText(KeyString) & "'")) = "已审" Then
                 MsgBox("该记录已审核，无法修改！", MsgBoxStyle.Information, "提示")
                 Me.Close()
                 Exit Sub
@@ -35,7 +35,7 @@ Public Class BackBuyEdit
                 If IsAddRecord = True Then
                     ' Appending "" makes the lookup result a string before comparing it with the
                     ' trimmed order number.
-                    If OperatData.GetUniqueValue("select 单号 from 采购退货记录 where 单号='" & SqlStr(Trim(OrderID.Text)) & "'") & "" = Trim(OrderID.Text) Then
+                    If OperatData.GetUniqueValue("select 单号 from 采购退货记录 where 单号='" & SqlText(Trim(OrderID.Text)) & "'") & "" = Trim(OrderID.Text) Then
                         MsgBox("单已经退货，请重新选择！", MsgBoxStyle.Information, "提示")
                         OrderID.Focus()
 
@@ -46,7 +46,7 @@ Public Class BackBuyEdit
                     ' received text into 0.
                     If OperatData.InsertRecords("insert into 采购退货记录 " & _
                                                 "(单号,供应商名称,退货员,总额,已收,日期,状态,说明 ) " & _
-                                                " values ( '" & SqlStr(Trim(OrderID.Text)) & "','" & SqlStr(Trim(ProviderName.Text)) & "','" & SqlStr(Trim(CmbDutyMan.Text)) & "'," & Val(AllCount.Text) & "," & Val(AlreadyGet.Text) & ",'" & SqlStr(Trim(DTHappen.Text)) & "','未审','" & SqlStr(Trim(Explain.Text)) & "')") Then
+                                                " values ( '" & SqlText(Trim(OrderID.Text)) & "','" & SqlText(Trim(ProviderName.Text)) & "','" & SqlText(Trim(CmbDutyMan.Text)) & "'," & Val(AllCount.Text) & "," & Val(AlreadyGet.Text) & ",'" & SqlText(Trim(DTHappen.Text)) & "','未审','" & SqlText(Trim(Explain.Text)) & "')") Then
                         MainFrm.ToolMenuReFresh.PerformClick()
                         MsgBox("采购退货成功！", MsgBoxStyle.Information, "提示")
                         MainFrm.ToolMenuReFresh.PerformClick()
@@ -59,7 +59,7 @@ Public Class BackBuyEdit
                 Else
                     ' When editing, keeping the original order number is allowed. Only a change to
                     ' a number that already exists is rejected.
-                    If (Not (Trim(OrderID.Text) = Trim(KeyString))) And (OperatData.GetUniqueValue("select 单号 from 采购退货记录 where 单号='" & SqlStr(Trim(OrderID.Text)) & "'") & "" = Trim(OrderID.Text)) Then
+                    If (Not (Trim(OrderID.Text) = Trim(KeyString))) And (OperatData.GetUniqueValue("select 单号 from 采购退货记录 where 单号='" & SqlText(Trim(OrderID.Text)) & "'") & "" = Trim(OrderID.Text)) Then
                         MsgBox("此单号已经存在，请重新输入！", MsgBoxStyle.Information, "提示")
                         OrderID.Focus()
                         Exit Sub
@@ -67,14 +67,14 @@ Public Class BackBuyEdit
                     ' Matches on the original KeyString so the row can be renamed to the new order
                     ' number. The status column is left as it is.
                     If OperatData.UpdateRecords("Update  采购退货记录 Set " & _
-                                               "单号='" & SqlStr(Trim(OrderID.Text)) & "'," & _
-                                               "供应商名称='" & SqlStr(Trim(ProviderName.Text)) & "'," & _
-                                               "退货员='" & SqlStr(Trim(CmbDutyMan.Text)) & "'," & _
+                                               "单号='" & SqlText(Trim(OrderID.Text)) & "'," & _
+                                               "供应商名称='" & SqlText(Trim(ProviderName.Text)) & "'," & _
+                                               "退货员='" & SqlText(Trim(CmbDutyMan.Text)) & "'," & _
                                                "总额=" & Val(AllCount.Text) & "," & _
                                                "已收=" & Val(AlreadyGet.Text) & "," & _
-                                               "日期='" & SqlStr(Trim(DTHappen.Text)) & "'," & _
-                                               "说明='" & SqlStr(Trim(Explain.Text)) & "'" & _
-                                               " Where 单号='" & SqlStr(KeyString) & "'") > 0 Then
+                                               "日期='" & SqlText(Trim(DTHappen.Text)) & "'," & _
+                                               "说明='" & SqlText(Trim(Explain.Text)) & "'" & _
+                                               " Where 单号='" & SqlText(KeyString) & "'") > 0 Then
                         MainFrm.ToolMenuReFresh.PerformClick()
                         MsgBox("修改采购退货成功！", MsgBoxStyle.Information, "提示")
                         Me.Close()
@@ -121,14 +121,14 @@ Public Class BackBuyEdit
     ''' return price, total. Reordering the columns breaks this mapping.
     ''' </summary>
     Sub SaveMaterial()
-        OperatData.DeleteRecords("delete * from  采购退货配件材料 where 单号='" & SqlStr(Trim(KeyString)) & "'")
+        OperatData.DeleteRecords("delete * from  采购退货配件材料 where 单号='" & SqlText(Trim(KeyString)) & "'")
         Dim i As Integer = 0
         For i = 0 To ListView1.Items.Count - 1
             OperatData.InsertRecords("Insert into 采购退货配件材料 " & _
                                     "(单号,配件编号,配件名称,数量,单价,总额) " & _
-                                        "values ( '" & SqlStr(Trim(OrderID.Text)) & "'," & _
-                                             "'" & SqlStr(Trim(ListView1.Items(i).SubItems(0).Text)) & "'," & _
-                                             "'" & SqlStr(Trim(ListView1.Items(i).SubItems(1).Text)) & "'," & _
+                                        "values ( '" & SqlText(Trim(OrderID.Text)) & "'," & _
+                                             "'" & SqlText(Trim(ListView1.Items(i).SubItems(0).Text)) & "'," & _
+                                             "'" & SqlText(Trim(ListView1.Items(i).SubItems(1).Text)) & "'," & _
                                              "" & Val(ListView1.Items(i).SubItems(2).Text) & "," & _
                                              "" & Val(ListView1.Items(i).SubItems(3).Text) & "," & _
                                              "" & Val(ListView1.Items(i).SubItems(4).Text) & ")")
