@@ -6,10 +6,10 @@ Public Class InWaMaterial
     '定义成Public类型，以提供其它窗体使用
     Public SQLStr As String = "1=1"
     Public Sub FillData()
-        Dim SQLStr As String
-        SQLStr = "select 编号,名称,品牌,型号  from 配件材料 Where " & Me.SQLStr
+        Dim SQL As String
+        SQL = "select 编号,名称,品牌,型号  from 配件材料 Where " & Me.SQLStr
         Try
-            Dim da As New OleDbDataAdapter(SQLStr, Connection.Connect)
+            Dim da As New OleDbDataAdapter(SQL, Connection.Connect)
             Dim ds As New DataSet
             da.Fill(ds)
             Dim iRowCount, J As Integer
