@@ -17,9 +17,7 @@ Public Class Buy
             Dim myItem As ListViewItem
             Me.ListView1.Items.Clear()
             For M = 0 To myData.Tables(0).Rows.Count - 1
-                Dim StrTempValue As String
-                StrTempValue = Trim(myData.Tables(0).Rows(M)(0))
-                myItem = New ListViewItem(StrTempValue, M)
+                myItem = New ListViewItem(Trim(myData.Tables(0).Rows(M)(0)), M)
                 For N = 1 To myData.Tables(0).Columns.Count - 1
                     ' & "" turns a DBNull into "". Numeric text is passed through CDbl, so
                     ' "120.50" shows as "120.5" and "80.00" shows as "80".
@@ -201,10 +199,7 @@ Public Class Buy
             Access.BuyTargetForm.ListView1.Items.Clear()
 
             For M = 0 To myData1.Tables(0).Rows.Count - 1
-                Dim StrTempValue As String
-                StrTempValue = Trim(myData1.Tables(0).Rows(M)(0))
-
-                myItem = New ListViewItem(StrTempValue, M)
+                myItem = New ListViewItem(Trim(myData1.Tables(0).Rows(M)(0)), M)
                 For N = 1 To myData1.Tables(0).Columns.Count - 1
                     If IsNumeric(Trim(myData1.Tables(0).Rows(M)(N) & "")) Then
                         myItem.SubItems.Add(CStr(CDbl(myData1.Tables(0).Rows(M)(N) & "")))

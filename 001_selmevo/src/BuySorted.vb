@@ -20,13 +20,11 @@ Public Class BuySorted
             Dim ds As New DataSet
             Dim TemIndex As Integer
             Dim ListItem As ListViewItem
-            Dim st As String
             da.Fill(ds)
             ListView1.Items.Clear()
 
             For TemIndex = 0 To ds.Tables(0).Rows.Count - 1
-                st = Trim(ds.Tables(0).Rows(TemIndex).Item(0))
-                ListItem = New ListViewItem(st, TemIndex)
+                ListItem = New ListViewItem(Trim(ds.Tables(0).Rows(TemIndex).Item(0)), TemIndex)
                 Dim CurrentIndex As Integer
                 For CurrentIndex = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns a DBNull into an empty string, so a null sum shows as

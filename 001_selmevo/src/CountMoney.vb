@@ -81,9 +81,7 @@ Public Class CountMoney
         ListView1.Items.Clear()
         Dim i As Integer
         For i = 0 To 3
-            Dim text As String
-            text = " "
-            Dim lv1 As New ListViewItem(text, i)
+            Dim lv1 As New ListViewItem(" ", i)
             Dim j As Integer
             For j = 1 To 4
                 lv1.SubItems.Add(" ")

@@ -23,9 +23,7 @@ Public Class Sale
             ListView1.Items.Clear()
             Dim i, j As Integer
             For i = 0 To dataset.Tables(0).Rows.Count - 1
-                Dim NewRow As String
-                NewRow = Trim(dataset.Tables(0).Rows(i)(0))
-                Dim ListItem As New ListViewItem(NewRow, i)   'i作为图标
+                Dim ListItem As New ListViewItem(Trim(dataset.Tables(0).Rows(i)(0)), i)   'i作为图标
                 For j = 1 To dataset.Tables(0).Columns.Count - 1
                     ' Column order follows the select list and must match the nine ListView
                     ' headers. Numbers pass through CDbl, so 120.50 shows as 120.5; the card
@@ -289,9 +287,7 @@ Public Class Sale
             SaleTargetForm.ListView1.Items.Clear()
             Dim i, j As Integer
             For i = 0 To dataset.Tables(0).Rows.Count - 1
-                Dim NewRow As String
-                NewRow = Trim(dataset.Tables(0).Rows(i)(0))
-                Dim ListItem As New ListViewItem(NewRow, i)   'i作为图标
+                Dim ListItem As New ListViewItem(Trim(dataset.Tables(0).Rows(i)(0)), i)   'i作为图标
                 For j = 1 To dataset.Tables(0).Columns.Count - 1
                     If IsNumeric(Trim(dataset.Tables(0).Rows(i)(j) & "")) Then
                         ListItem.SubItems.Add(CDbl(dataset.Tables(0).Rows(i)(j) & ""))   '取相应字段的值
