@@ -59,7 +59,7 @@ Public Class HairdressingObjDetail
     ''' Activated runs each time this window regains focus, so the main toolbar is pointed back at
     ''' this form's menu items, timer and list.
     ''' </summary>
-    Private Sub HairdressingObj_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub HairdressingObjDetail_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         MainFrm.ToolMenuAdd = Me.添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = Me.修改EToolStripMenuItem
         MainFrm.ToolMenuDel = Me.删除DToolStripMenuItem
@@ -85,7 +85,7 @@ Public Class HairdressingObjDetail
     ''' Clearing the references on close stops the main toolbar from acting on this closed form's
     ''' controls.
     ''' </summary>
-    Private Sub HairdressingObj_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub HairdressingObjDetail_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainFrm.ToolMenuAdd = Nothing
         MainFrm.ToolMenuEdit = Nothing
         MainFrm.ToolMenuDel = Nothing
@@ -111,7 +111,7 @@ Public Class HairdressingObjDetail
     ''' The last column takes the remaining width, minus 20 pixels of margin. For example, 792 -
     ''' (90+100+90+90) - 20 = 402.
     ''' </summary>
-    Private Sub HairdressingObj_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub HairdressingObjDetail_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim i As Integer = 0
         Dim w As Integer = 0
         For i = 0 To ListView1.Columns.Count - 2
@@ -120,7 +120,7 @@ Public Class HairdressingObjDetail
         ListView1.Columns(ListView1.Columns.Count - 1).Width = ListView1.Width - w - 20
     End Sub
 
-    Private Sub HairdressingObj_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingObjDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainFrm.ToolMenuAdd = Me.添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = Me.修改EToolStripMenuItem
         MainFrm.ToolMenuDel = Me.删除DToolStripMenuItem

@@ -60,7 +60,7 @@ Public Class HairdressingObjList
     ''' This repeats the Load hand-over because another list window may have taken over MainFrm's
     ''' slots while this one was inactive.
     ''' </summary>
-    Private Sub HairdressingObj_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub HairdressingObjList_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem
@@ -90,7 +90,7 @@ Public Class HairdressingObjList
     ''' Clears every slot filled in Load and Activated, so MainFrm holds no reference to a closed
     ''' form.
     ''' </summary>
-    Private Sub HairdressingObj_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub HairdressingObjList_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainFrm.ToolMenuAdd = Nothing
         MainFrm.ToolMenuEdit = Nothing
         MainFrm.ToolMenuDel = Nothing
@@ -118,7 +118,7 @@ Public Class HairdressingObjList
     ''' Stretches the last column to fill the rest of the list, minus 20 pixels. At 792 wide the
     ''' other columns sum to 610, so 日期 gets 162.
     ''' </summary>
-    Private Sub HairdressingObj_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub HairdressingObjList_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim i, TotalWidth As Integer
         TotalWidth = 0
         For i = 0 To ListView1.Columns.Count - 2
@@ -127,7 +127,7 @@ Public Class HairdressingObjList
         ListView1.Columns(ListView1.Columns.Count - 1).Width = ListView1.Width - TotalWidth - 20
     End Sub
 
-    Private Sub HairdressingObj_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingObjList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem

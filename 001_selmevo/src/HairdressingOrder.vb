@@ -57,7 +57,7 @@ Public Class HairdressingOrder
     ''' Re-registers on every activation because MainFrm's toolbar is shared by several forms and
     ''' must act on whichever one is in front. Delete and edit stay off until a row is selected.
     ''' </summary>
-    Private Sub Buy_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub HairdressingOrder_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem
@@ -84,7 +84,7 @@ Public Class HairdressingOrder
     ''' Gives the last column (说明) whatever width is left. With the designer widths
     ''' 90+100+90+103+80+80+100+60 = 703 and a 792-pixel list, it gets 792-703-20 = 69.
     ''' </summary>
-    Private Sub Buy_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub HairdressingOrder_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim ColIndex As Integer = 0
         Dim Alls As Integer = 0
         For ColIndex = 0 To Me.ListView1.Columns.Count - 2
@@ -96,7 +96,7 @@ Public Class HairdressingOrder
     ''' Same registration as Activated, done at load so the toolbar is wired before the first
     ''' activation.
     ''' </summary>
-    Private Sub Buy_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub HairdressingOrder_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem

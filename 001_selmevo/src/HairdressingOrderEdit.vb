@@ -106,7 +106,7 @@ Public Class HairdressingOrderEdit
 
     End Sub
 
-    Private Sub SaleEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingOrderEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Dim TempRead As OleDb.OleDbDataReader

@@ -66,7 +66,7 @@ Public Class HairdressingSorted
     ''' Each time this window is activated, its menu items, timer and list are handed to the main
     ''' window's toolbar. Find is switched on there.
     ''' </summary>
-    Private Sub BuySorted_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub HairdressingSorted_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem
@@ -95,7 +95,7 @@ Public Class HairdressingSorted
     ''' Drops every reference handed over in Load and Activated, and switches off the main toolbar
     ''' buttons.
     ''' </summary>
-    Private Sub BuySorted_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub HairdressingSorted_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         MainFrm.ToolMenuAdd = Nothing
         MainFrm.ToolMenuEdit = Nothing
         MainFrm.ToolMenuDel = Nothing
@@ -113,7 +113,7 @@ Public Class HairdressingSorted
         MainFrm.ToolPrint.Enabled = False
     End Sub
 
-    Private Sub BuySorted_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingSorted_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem

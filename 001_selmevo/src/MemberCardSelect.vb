@@ -40,7 +40,7 @@ Public Class MemberCardSelect
     End Sub
 
     '窗体加载时执行的代码
-    Private Sub GuestListForSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MemberCardSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Left = Me.Left + 150
         Me.Top = Me.Top - 50
     End Sub
