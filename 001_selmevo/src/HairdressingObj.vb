@@ -4,14 +4,14 @@ Imports System.Data.OleDb
 Public Class HairdressingObj
     Dim OperatData As New Operation(Access.Connection.Connect)
     Sub FillData()
-        Dim AdpInv As OleDb.OleDbDataAdapter
+        Dim Adapter As OleDb.OleDbDataAdapter
         ' The column order must match the ListView headers, because each column after the first
         ' becomes the next subitem in order.
         Dim Ssql = "select 项目编号,项目名称,工时,标准价 ,最低价,计费方式,保养周期,备注 from 美容项目"
         Try
-            AdpInv = New OleDb.OleDbDataAdapter(Ssql, Access.Connection.Connect)
+            Adapter = New OleDb.OleDbDataAdapter(Ssql, Access.Connection.Connect)
             Dim MyDs As New DataSet
-            AdpInv.Fill(MyDs)
+            Adapter.Fill(MyDs)
             ' The list is cleared only after Fill succeeds, so a failed query keeps the old rows
             ' on screen.
             ListView1.Items.Clear()
@@ -20,18 +20,18 @@ Public Class HairdressingObj
                 ' Column 0 has no "" guard, so a null code throws and ends the load in the catch
                 ' below.
                 Dim strid As String = Trim(CStr(MyDs.Tables(0).Rows(kk).Item(0)))
-                Dim detailid = New ListViewItem(strid, kk)
+                Dim Item = New ListViewItem(strid, kk)
                 For k1 = 1 To MyDs.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string. The prices (columns 3 and 4)
                     ' are rewritten through CDbl, so "35.50" shows as "35.5"; text of digits
                     ' keeps its leading zeros.
                     If k1 >= 3 And k1 <= 4 And IsNumeric(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & ""))) Then
-                        detailid.SubItems.Add(CStr(CDbl(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
+                        Item.SubItems.Add(CStr(CDbl(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
                     Else
-                        detailid.SubItems.Add(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
+                        Item.SubItems.Add(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
                     End If
                 Next k1
-                ListView1.Items.AddRange(New ListViewItem() {detailid})
+                ListView1.Items.AddRange(New ListViewItem() {Item})
             Next kk
         Catch ex As Exception
             MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
@@ -212,32 +212,32 @@ Public Class HairdressingObj
 
     Private Sub 修改EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修改EToolStripMenuItem.Click
         Dim Ssql As String
-        Dim A As HairdressingEdit = New HairdressingEdit()
-        A.Show()
+        Dim EditForm As HairdressingEdit = New HairdressingEdit()
+        EditForm.Show()
         Ssql = "select 项目编号,项目名称,工时,标准价 ,最低价,计费方式,保养周期,备注 " & _
         " from 美容项目 Where 项目编号='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
         Dim OleRst As OleDbDataReader
         OleRst = OperatData.GetRecords(Ssql)
         If OleRst.Read = True Then
-            A.ObjID.Text = OleRst("项目编号") & ""
-            A.ObjName.Text = OleRst("项目名称") & ""
-            A.CmbJobTime.Text = OleRst("工时") & ""
-            A.StanderValue.Text = OleRst("标准价") & ""
-            A.MinValue.Text = OleRst("最低价") & ""
-            A.CmbComputStyle.Text = OleRst("计费方式") & ""
-            A.CmbMaintainPeriod.Text = OleRst("保养周期") & ""
-            A.Explain.Text = OleRst("备注") & ""
+            EditForm.ObjID.Text = OleRst("项目编号") & ""
+            EditForm.ObjName.Text = OleRst("项目名称") & ""
+            EditForm.CmbJobTime.Text = OleRst("工时") & ""
+            EditForm.StanderValue.Text = OleRst("标准价") & ""
+            EditForm.MinValue.Text = OleRst("最低价") & ""
+            EditForm.CmbComputStyle.Text = OleRst("计费方式") & ""
+            EditForm.CmbMaintainPeriod.Text = OleRst("保养周期") & ""
+            EditForm.Explain.Text = OleRst("备注") & ""
             ' KeyString holds the code as read, so the edit form has the record's key separately
             ' from the editable code box.
-            A.IsAddRecord = False
-            A.KeyString = OleRst("项目编号") & ""
+            EditForm.IsAddRecord = False
+            EditForm.KeyString = OleRst("项目编号") & ""
         End If
         OleRst.Close()
     End Sub
 
     Private Sub 添加AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加AToolStripMenuItem.Click
-        Dim A As HairdressingEdit = New HairdressingEdit()
-        A.Show()
+        Dim EditForm As HairdressingEdit = New HairdressingEdit()
+        EditForm.Show()
     End Sub
 
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click

@@ -22,9 +22,9 @@ Public Class HairdressingObjDetail
             ListView1.Items.Clear()
             Dim idx As Integer
             For idx = 0 To ds.Tables(0).Rows.Count - 1
-                Dim s1 As String
-                s1 = Trim(ds.Tables(0).Rows(idx).Item(0))
-                Dim item = New ListViewItem(s1, idx)
+                Dim Code As String
+                Code = Trim(ds.Tables(0).Rows(idx).Item(0))
+                Dim item = New ListViewItem(Code, idx)
                 Dim j As Integer
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string, which is not numeric, so
@@ -233,11 +233,9 @@ Public Class HairdressingObjDetail
     End Sub
 
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click
-        Dim Sum1 As String
         ' Five widths, one per list column, in list order.
         MainFrm.PrinterFieldsSize("100,125,100,150,80", 5)
-        Sum1 = "项目编号          项目名称             次数                 总额(未折)                    计费方式"
-        MainFrm.Printer("美容记录项目统计", Sum1, GetListViewAll(ListView1))
+        MainFrm.Printer("美容记录项目统计", "项目编号          项目名称             次数                 总额(未折)                    计费方式", GetListViewAll(ListView1))
     End Sub
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged

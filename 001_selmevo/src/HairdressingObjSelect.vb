@@ -72,13 +72,13 @@ Public Class HairdressingObjSelect
     End Sub
 
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click
-        Dim Text As String
+        Dim Code As String
         Dim LvIt As ListViewItem
-        Dim allcount As Double
+        Dim Total As Double
         Dim i As Integer
         For i = 0 To Me.ListView1.SelectedItems.Count - 1
-            Text = ListView1.SelectedItems(i).SubItems(0).Text
-            LvIt = New ListViewItem(Text, ListView1.SelectedItems(i).Index)
+            Code = ListView1.SelectedItems(i).SubItems(0).Text
+            LvIt = New ListViewItem(Code, ListView1.SelectedItems(i).Index)
             ' Target columns are code, name, count, unit price, subtotal, charge type; the total
             ' below reads subtotal at 4 and charge type at 5.
             LvIt.SubItems.Add(Trim(ListView1.SelectedItems(i).SubItems(1).Text & ""))
@@ -90,20 +90,20 @@ Public Class HairdressingObjSelect
             LvIt.SubItems.Add(Trim(ListView1.SelectedItems(i).SubItems(3).Text & ""))
             Access.HairdressingOrderMessageEdit.ListView1.Items.AddRange(New ListViewItem() {LvIt})
         Next
-        allcount = 0
+        Total = 0
         For i = 0 To Access.HairdressingOrderMessageEdit.ListView1.Items.Count - 1
             ' Totals every row of the order list, not only the rows just added; rows whose charge
             ' type is 赠送 add nothing.
             If Access.HairdressingOrderMessageEdit.ListView1.Items(i).SubItems(5).Text <> "赠送" Then
-                allcount = allcount + Val(Access.HairdressingOrderMessageEdit.ListView1.Items(i).SubItems(4).Text)
+                Total = Total + Val(Access.HairdressingOrderMessageEdit.ListView1.Items(i).SubItems(4).Text)
             End If
         Next
         ' Discount is in tenths and applies only strictly between 0 and 10, e.g. 8 on 200 gives
         ' 200 * 8 / 10 = 160; any other value leaves the total undiscounted.
-        If Val(Access.HairdressingOrderMessageEdit.LabDiscount.Text) + 0 > 0 And Val(Access.HairdressingOrderMessageEdit.LabDiscount.Text) + 0 < 10 Then
-            Access.HairdressingOrderMessageEdit.AllCount.Text = allcount * (Val(Access.HairdressingOrderMessageEdit.LabDiscount.Text) + 0) / 10
+        If Val(Access.HairdressingOrderMessageEdit.LabDiscount.Text) > 0 And Val(Access.HairdressingOrderMessageEdit.LabDiscount.Text) < 10 Then
+            Access.HairdressingOrderMessageEdit.AllCount.Text = Total * Val(Access.HairdressingOrderMessageEdit.LabDiscount.Text) / 10
         Else
-            Access.HairdressingOrderMessageEdit.AllCount.Text = allcount
+            Access.HairdressingOrderMessageEdit.AllCount.Text = Total
         End If
         Me.Close()
     End Sub
