@@ -86,11 +86,11 @@ Public Class HairdressingOrder
     ''' </summary>
     Private Sub HairdressingOrder_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim ColIndex As Integer = 0
-        Dim Alls As Integer = 0
+        Dim TotalWidth As Integer = 0
         For ColIndex = 0 To Me.ListView1.Columns.Count - 2
-            Alls += Me.ListView1.Columns(ColIndex).Width
+            TotalWidth += Me.ListView1.Columns(ColIndex).Width
         Next
-        Me.ListView1.Columns(Me.ListView1.Columns.Count - 1).Width = ListView1.Width - Alls - 20
+        Me.ListView1.Columns(Me.ListView1.Columns.Count - 1).Width = ListView1.Width - TotalWidth - 20
     End Sub
     ''' <summary>
     ''' Same registration as Activated, done at load so the toolbar is wired before the first
@@ -143,11 +143,11 @@ Public Class HairdressingOrder
             Exit Sub
         End If
         If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "删除") = MsgBoxResult.Yes Then
-            Dim UserName As String = Trim(ListView1.FocusedItem.Text & "")
+            Dim OrderNo As String = Trim(ListView1.FocusedItem.Text & "")
             ' Item rows (美容记录项目) go first. Only the 美容记录 delete count decides success. Single
             ' quotes are doubled to keep the order number inside the SQL literal.
-            OperatData.DeleteRecords("delete * from  美容记录项目 where 单号='" & Replace(UserName, "'", "''") & "'")
-            If OperatData.DeleteRecords("delete * from 美容记录 where 单号='" & Replace(UserName, "'", "''") & "'") > 0 Then
+            OperatData.DeleteRecords("delete * from  美容记录项目 where 单号='" & Replace(OrderNo, "'", "''") & "'")
+            If OperatData.DeleteRecords("delete * from 美容记录 where 单号='" & Replace(OrderNo, "'", "''") & "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
                 MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled

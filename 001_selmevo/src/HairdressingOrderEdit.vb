@@ -135,18 +135,18 @@ Public Class HairdressingOrderEdit
         Try
             ListView1.FocusedItem.Remove()
 
-            Dim Temp As Double = 0
+            Dim Total As Double = 0
             Dim I As Integer = 0
 
             For I = 0 To ListView1.Items.Count - 1
-                If Trim(ListView1.Items(I).SubItems(5).Text) <> "赠送" Then Temp += Val(ListView1.Items(I).SubItems(4).Text)
+                If Trim(ListView1.Items(I).SubItems(5).Text) <> "赠送" Then Total += Val(ListView1.Items(I).SubItems(4).Text)
             Next
 
 
             If Val(LabDiscount.Text) > 0 And Val(LabDiscount.Text) < 10 Then
-                AllCount.Text = Temp * Val(LabDiscount.Text) / 10
+                AllCount.Text = Total * Val(LabDiscount.Text) / 10
             Else
-                AllCount.Text = Temp
+                AllCount.Text = Total
 
             End If
 
@@ -180,7 +180,7 @@ Public Class HairdressingOrderEdit
 
         For I = 0 To ListView1.Items.Count - 1
 
-            OperatData.InsertRecords("Insert into 美容记录项目 (单号,项目编号,项目名称,次数,单价,折扣,总额,计费方式) values ( '" & Replace(Trim(OrderID.Text), "'", "''") & "','" & Replace(Trim(ListView1.Items.Item(I).SubItems(0).Text.ToString), "'", "''") & "','" & Replace(Trim(ListView1.Items.Item(I).SubItems(1).Text.ToString), "'", "''") & "'," & Val(ListView1.Items.Item(I).SubItems(2).Text.ToString) & "," & Val(ListView1.Items.Item(I).SubItems(3).Text.ToString) & "," & Val(LabDiscount.Text) & "," & Val(ListView1.Items.Item(I).SubItems(4).Text.ToString) & ",'" & Replace(Trim(ListView1.Items.Item(I).SubItems(5).Text.ToString), "'", "''") & "')")
+            OperatData.InsertRecords("Insert into 美容记录项目 (单号,项目编号,项目名称,次数,单价,折扣,总额,计费方式) values ( '" & Replace(Trim(OrderID.Text), "'", "''") & "','" & Replace(Trim(ListView1.Items.Item(I).SubItems(0).Text), "'", "''") & "','" & Replace(Trim(ListView1.Items.Item(I).SubItems(1).Text), "'", "''") & "'," & Val(ListView1.Items.Item(I).SubItems(2).Text) & "," & Val(ListView1.Items.Item(I).SubItems(3).Text) & "," & Val(LabDiscount.Text) & "," & Val(ListView1.Items.Item(I).SubItems(4).Text) & ",'" & Replace(Trim(ListView1.Items.Item(I).SubItems(5).Text), "'", "''") & "')")
 
         Next
 
@@ -203,9 +203,9 @@ Public Class HairdressingOrderEdit
 
 
         If CmbMemberCard.Text = "[浏览....]" Then
-            Dim TMFrm As New MemberCardSelect
+            Dim CardPicker As New MemberCardSelect
 
-            TMFrm.ShowDialog()
+            CardPicker.ShowDialog()
         ElseIf CmbMemberCard.Text = "[临时客户]" Then
 
             GuestName.Text = ""
@@ -216,18 +216,18 @@ Public Class HairdressingOrderEdit
             CmbMemberCard.Text = "[临时客户]"
         End If
 
-        Dim Temp As Double = 0
+        Dim Total As Double = 0
         Dim I As Integer = 0
 
         For I = 0 To ListView1.Items.Count - 1
-            If Trim(ListView1.Items(I).SubItems(5).Text) <> "赠送" Then Temp += Val(ListView1.Items(I).SubItems(4).Text)
+            If Trim(ListView1.Items(I).SubItems(5).Text) <> "赠送" Then Total += Val(ListView1.Items(I).SubItems(4).Text)
         Next
 
 
-        If Val(LabDiscount.Text) + 0 > 0 And Val(LabDiscount.Text) + 0 < 10 Then
-            AllCount.Text = Temp * (Val(LabDiscount.Text) + 0) / 10
+        If Val(LabDiscount.Text) > 0 And Val(LabDiscount.Text) < 10 Then
+            AllCount.Text = Total * Val(LabDiscount.Text) / 10
         Else
-            AllCount.Text = Temp
+            AllCount.Text = Total
 
         End If
 

@@ -75,7 +75,7 @@ Public Class HairdressingOrderFind
 
             Dim mdatSet As New DataSet
 
-            Dim LoopA As Integer
+            Dim Row As Integer
 
             DataAdapter.Fill(mdatSet)
 
@@ -84,28 +84,28 @@ Public Class HairdressingOrderFind
             Access.HairdressingOrderMessage.ListView1.Items.Clear()
 
 
-            For LoopA = 0 To mdatSet.Tables(0).Rows.Count - 1
-                Dim CompanyID As String
-                Dim IDCompany As Integer
+            For Row = 0 To mdatSet.Tables(0).Rows.Count - 1
+                Dim OrderNo As String
+                Dim Col As Integer
                 Dim ListItem As ListViewItem
 
-                CompanyID = Trim(mdatSet.Tables(0).Rows(LoopA).Item(0))
-                ListItem = New ListViewItem(CompanyID, LoopA)
+                OrderNo = Trim(mdatSet.Tables(0).Rows(Row).Item(0))
+                ListItem = New ListViewItem(OrderNo, Row)
 
 
-                For IDCompany = 1 To mdatSet.Tables(0).Columns.Count - 1
+                For Col = 1 To mdatSet.Tables(0).Columns.Count - 1
                     ' Appending "" turns a DBNull field into an empty string, so Trim, IsNumeric
                     ' and CDbl never see a null. Only 总额 and 已收 (columns 4 and 5) go through
                     ' CDbl; a card, name or remark of digits keeps its leading zeros.
-                    If IDCompany >= 4 And IDCompany <= 5 And IsNumeric(Trim(mdatSet.Tables(0).Rows(LoopA).Item(IDCompany) & "")) Then
-                        ListItem.SubItems.Add(CDbl(mdatSet.Tables(0).Rows(LoopA).Item(IDCompany) & ""))
+                    If Col >= 4 And Col <= 5 And IsNumeric(Trim(mdatSet.Tables(0).Rows(Row).Item(Col) & "")) Then
+                        ListItem.SubItems.Add(CDbl(mdatSet.Tables(0).Rows(Row).Item(Col) & ""))
                     Else
-                        ListItem.SubItems.Add(Trim(mdatSet.Tables(0).Rows(LoopA).Item(IDCompany) & ""))
+                        ListItem.SubItems.Add(Trim(mdatSet.Tables(0).Rows(Row).Item(Col) & ""))
                     End If
-                Next IDCompany
+                Next Col
                 Access.HairdressingOrderMessage.ListView1.Items.AddRange(New ListViewItem() {ListItem})
 
-            Next LoopA
+            Next Row
 
 
             SQLStr = ""
