@@ -33,9 +33,8 @@ Public Class HairdressingSorted
 
         Catch ex As Exception
             ' Any failure lands here, even one partway through the loop. The list is then left
-            ' cleared or only partly filled. 0 + 64 + 0 gives an OK button with the information
-            ' icon.
-            MsgBox("无法打开数据库！", 0 + 64 + 0, " 连接数据库")
+            ' cleared or only partly filled.
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 
