@@ -23,7 +23,7 @@ Public Class Employee
                 Next
                 ListView1.Items.AddRange(New ListViewItem() {lvt})
             Next
-        Catch str As Exception
+        Catch ex As Exception
             MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
@@ -131,11 +131,11 @@ Public Class Employee
 
     Private Sub ListView1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.Click
         If ListView1.FocusedItem Is Nothing Then Exit Sub
-        Dim qurey As String, Ole As OleDbDataReader
+        Dim Query As String, Ole As OleDbDataReader
         ' Details are looked up by the name shown in the list, with single quotes doubled. Only
         ' the first matching row is read.
-        qurey = "select 姓名,性别,电话,手机,身份证,地址,说明 from 员工档案 Where 姓名='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
-        Ole = OperatData.GetRecords(qurey)
+        Query = "select 姓名,性别,电话,手机,身份证,地址,说明 from 员工档案 Where 姓名='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
+        Ole = OperatData.GetRecords(Query)
         ' If no row matches, the detail boxes keep their previous values.
         If Ole.Read Then
             EmployeeName.Text = Ole.Item("姓名") & ""
@@ -181,9 +181,9 @@ Public Class Employee
 
     Private Sub 删除DToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除DToolStripMenuItem.Click
         If MsgBox("确认要删除这条记录吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "删除") = MsgBoxResult.Yes Then
-            Dim strEntity As String = Trim(ListView1.FocusedItem.Text & "")
+            Dim PersonName As String = Trim(ListView1.FocusedItem.Text & "")
             ' Rows are matched by name alone, so every row with this name is removed.
-            If OperatData.DeleteRecords("delete * from 员工档案 where 姓名='" & Replace(strEntity, "'", "''") & "'") > 0 Then
+            If OperatData.DeleteRecords("delete * from 员工档案 where 姓名='" & Replace(PersonName, "'", "''") & "'") > 0 Then
                 MainFrm.ToolDel.Enabled = False
                 MainFrm.ToolEdit.Enabled = False
                 MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
@@ -200,9 +200,9 @@ Public Class Employee
     Private Sub 修改EToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修改EToolStripMenuItem.Click
         Dim EmployeeEditForm As New EmployeeEdit
         EmployeeEditForm.Show()
-        Dim qurey As String, Ole As OleDbDataReader
-        qurey = "select 姓名,性别,电话,手机,身份证,地址,说明 from 员工档案 Where 姓名='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
-        Ole = OperatData.GetRecords(qurey)
+        Dim Query As String, Ole As OleDbDataReader
+        Query = "select 姓名,性别,电话,手机,身份证,地址,说明 from 员工档案 Where 姓名='" & Replace(Trim(ListView1.FocusedItem.Text & ""), "'", "''") & "'"
+        Ole = OperatData.GetRecords(Query)
         If Ole.Read Then
             EmployeeEditForm.EmployeeName.Text = Ole.Item("姓名") & ""
             EmployeeEditForm.Sex.Text = Ole.Item("性别") & ""

@@ -1,5 +1,5 @@
 Public Class Logo
-    Dim TempSecond As Integer
+    Dim Ticks As Integer
 
     Private Sub Logo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PictureBox1.Left = 0
@@ -12,7 +12,7 @@ Public Class Logo
     ''' With a 200 ms interval, the third tick closes the splash after about 0.6 seconds.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        TempSecond += 1
-        If TempSecond >= 3 Then Me.Close()
+        Ticks += 1
+        If Ticks >= 3 Then Me.Close()
     End Sub
 End Class

@@ -22,11 +22,11 @@ Public Class MemberCard
             ListView1.Items.Clear()
             Dim i, j As Integer
             For i = 0 To ds.Tables(0).Rows.Count - 1
-                Dim lvtemp As String
+                Dim CardNo As String
                 ' A null card number makes CStr raise, which lands in the catch below. Rows
                 ' already added stay in the list.
-                lvtemp = Trim(CStr(ds.Tables(0).Rows(i).Item(0)))
-                Dim it As New ListViewItem(lvtemp, i)
+                CardNo = Trim(CStr(ds.Tables(0).Rows(i).Item(0)))
+                Dim it As New ListViewItem(CardNo, i)
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) Then
                         ' Numeric values go through CDbl before display, so a balance of 100.50
@@ -154,24 +154,24 @@ Public Class MemberCard
         ' Single quotes are doubled so the card number stays one string literal. If no row
         ' matches, the dialog still opens with empty fields and IsAddRecord unchanged.
         sqlcmd = "select 卡号,卡类型,客户名称,发卡日期,身份证号,电话,地址,折扣,状态,卡余额,备注 from 会员信息 Where 卡号='" & Trim(ListView1.FocusedItem.Text & "").Replace("'", "''") & "'"
-        Dim MySqlCmd As OleDb.OleDbDataReader = OperatData.GetRecords(sqlcmd)
-        If MySqlCmd.Read Then
-            frm.MemberCard.Text = MySqlCmd.Item("卡号")
-            frm.CmbCardType.Items.Add(MySqlCmd.Item("卡类型") & "")
-            frm.CmbCardType.Text = MySqlCmd.Item("卡类型") & ""
-            frm.GuestName.Text = MySqlCmd.Item("客户名称") & ""
-            frm.DTIssueCard.Text = MySqlCmd.Item("发卡日期") & ""
-            frm.IDCard.Text = MySqlCmd.Item("身份证号") & ""
-            frm.Phone.Text = MySqlCmd.Item("电话") & ""
-            frm.Address.Text = MySqlCmd.Item("地址") & ""
-            frm.Discount.Text = MySqlCmd.Item("折扣") & ""
-            frm.Appearance.Text = MySqlCmd.Item("状态") & ""
-            frm.SurplusValue.Text = MySqlCmd.Item("卡余额") & ""
-            frm.Explain.Text = MySqlCmd.Item("备注") & ""
+        Dim Reader As OleDb.OleDbDataReader = OperatData.GetRecords(sqlcmd)
+        If Reader.Read Then
+            frm.MemberCard.Text = Reader.Item("卡号")
+            frm.CmbCardType.Items.Add(Reader.Item("卡类型") & "")
+            frm.CmbCardType.Text = Reader.Item("卡类型") & ""
+            frm.GuestName.Text = Reader.Item("客户名称") & ""
+            frm.DTIssueCard.Text = Reader.Item("发卡日期") & ""
+            frm.IDCard.Text = Reader.Item("身份证号") & ""
+            frm.Phone.Text = Reader.Item("电话") & ""
+            frm.Address.Text = Reader.Item("地址") & ""
+            frm.Discount.Text = Reader.Item("折扣") & ""
+            frm.Appearance.Text = Reader.Item("状态") & ""
+            frm.SurplusValue.Text = Reader.Item("卡余额") & ""
+            frm.Explain.Text = Reader.Item("备注") & ""
             frm.IsAddRecord = False
-            frm.KeyString = MySqlCmd.Item("卡号")
+            frm.KeyString = Reader.Item("卡号")
         End If
-        MySqlCmd.Close()
+        Reader.Close()
         frm.ShowDialog(Me)
     End Sub
 
@@ -182,21 +182,21 @@ Public Class MemberCard
         End If
         Dim sqlcmd As String
         sqlcmd = "select 卡号,卡类型,客户名称,发卡日期,身份证号,电话,地址,折扣,状态,卡余额,备注 from 会员信息 Where 卡号='" & Trim(ListView1.FocusedItem.Text & "").Replace("'", "''") & "'"
-        Dim MySqlCmd As OleDb.OleDbDataReader = OperatData.GetRecords(sqlcmd)
-        If MySqlCmd.Read Then
-            MemberCardID.Text = MySqlCmd.Item("卡号")
-            CmbCardType.Text = MySqlCmd.Item("卡类型") & ""
-            GuestName.Text = MySqlCmd.Item("客户名称") & ""
-            DTIssueCard.Text = MySqlCmd.Item("发卡日期") & ""
-            IDCard.Text = MySqlCmd.Item("身份证号") & ""
-            Phone.Text = MySqlCmd.Item("电话") & ""
-            Address.Text = MySqlCmd.Item("地址") & ""
-            Discount.Text = MySqlCmd.Item("折扣") & ""
-            Appearance.Text = MySqlCmd.Item("状态") & ""
-            SurplusValue.Text = MySqlCmd.Item("卡余额") & ""
-            Explain.Text = MySqlCmd.Item("备注") & ""
+        Dim Reader As OleDb.OleDbDataReader = OperatData.GetRecords(sqlcmd)
+        If Reader.Read Then
+            MemberCardID.Text = Reader.Item("卡号")
+            CmbCardType.Text = Reader.Item("卡类型") & ""
+            GuestName.Text = Reader.Item("客户名称") & ""
+            DTIssueCard.Text = Reader.Item("发卡日期") & ""
+            IDCard.Text = Reader.Item("身份证号") & ""
+            Phone.Text = Reader.Item("电话") & ""
+            Address.Text = Reader.Item("地址") & ""
+            Discount.Text = Reader.Item("折扣") & ""
+            Appearance.Text = Reader.Item("状态") & ""
+            SurplusValue.Text = Reader.Item("卡余额") & ""
+            Explain.Text = Reader.Item("备注") & ""
         End If
-        MySqlCmd.Close()
+        Reader.Close()
 
     End Sub
 

@@ -24,9 +24,9 @@ Public Class SetDBPath
         Try
             ' True opens the file for appending, so every save adds one more line after the
             ' earlier ones.
-            Dim dofile As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(Application.StartupPath & "\DBPath.txt", True)
-            dofile.WriteLine(Trim(ComboBox1.Text))
-            dofile.Close()
+            Dim Writer As StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(Application.StartupPath & "\DBPath.txt", True)
+            Writer.WriteLine(Trim(ComboBox1.Text))
+            Writer.Close()
             Me.Close()
             MsgBox("数据路径已改变！", MsgBoxStyle.Information, "提示")
         Catch ex As Exception
