@@ -15,24 +15,24 @@ Public Class HairdressingObj
             ' The list is cleared only after Fill succeeds, so a failed query keeps the old rows
             ' on screen.
             ListView1.Items.Clear()
-            Dim kk, k1 As Integer
-            For kk = 0 To MyDs.Tables(0).Rows.Count - 1
+            Dim Row, Col As Integer
+            For Row = 0 To MyDs.Tables(0).Rows.Count - 1
                 ' Column 0 has no "" guard, so a null code throws and ends the load in the catch
                 ' below.
-                Dim strid As String = Trim(CStr(MyDs.Tables(0).Rows(kk).Item(0)))
-                Dim Item = New ListViewItem(strid, kk)
-                For k1 = 1 To MyDs.Tables(0).Columns.Count - 1
+                Dim Code As String = Trim(CStr(MyDs.Tables(0).Rows(Row).Item(0)))
+                Dim Item = New ListViewItem(Code, Row)
+                For Col = 1 To MyDs.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string. The prices (columns 3 and 4)
                     ' are rewritten through CDbl, so "35.50" shows as "35.5"; text of digits
                     ' keeps its leading zeros.
-                    If k1 >= 3 And k1 <= 4 And IsNumeric(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & ""))) Then
-                        Item.SubItems.Add(CStr(CDbl(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
+                    If Col >= 3 And Col <= 4 And IsNumeric(Trim(CStr(MyDs.Tables(0).Rows(Row).Item(Col) & ""))) Then
+                        Item.SubItems.Add(CStr(CDbl(MyDs.Tables(0).Rows(Row).Item(Col) & "")))
                     Else
-                        Item.SubItems.Add(Trim(CStr(MyDs.Tables(0).Rows(kk).Item(k1) & "")))
+                        Item.SubItems.Add(Trim(CStr(MyDs.Tables(0).Rows(Row).Item(Col) & "")))
                     End If
-                Next k1
+                Next Col
                 ListView1.Items.AddRange(New ListViewItem() {Item})
-            Next kk
+            Next Row
         Catch ex As Exception
             MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
