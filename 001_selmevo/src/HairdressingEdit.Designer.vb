@@ -29,7 +29,7 @@ Partial Class HairdressingEdit
         Me.Label7 = New System.Windows.Forms.Label
         Me.MinValue = New System.Windows.Forms.TextBox
         Me.Label6 = New System.Windows.Forms.Label
-        Me.StanderValue = New System.Windows.Forms.TextBox
+        Me.StandardValue = New System.Windows.Forms.TextBox
         Me.Label4 = New System.Windows.Forms.Label
         Me.CmbJobTime = New System.Windows.Forms.ComboBox
         Me.Label16 = New System.Windows.Forms.Label
@@ -67,7 +67,7 @@ Partial Class HairdressingEdit
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.MinValue)
         Me.GroupBox1.Controls.Add(Me.Label6)
-        Me.GroupBox1.Controls.Add(Me.StanderValue)
+        Me.GroupBox1.Controls.Add(Me.StandardValue)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.CmbJobTime)
         Me.GroupBox1.Controls.Add(Me.Label16)
@@ -135,12 +135,12 @@ Partial Class HairdressingEdit
         Me.Label6.TabIndex = 36
         Me.Label6.Text = "最低价："
         '
-        'StanderValue
+        'StandardValue
         '
-        Me.StanderValue.Location = New System.Drawing.Point(88, 80)
-        Me.StanderValue.Name = "StanderValue"
-        Me.StanderValue.Size = New System.Drawing.Size(106, 21)
-        Me.StanderValue.TabIndex = 4
+        Me.StandardValue.Location = New System.Drawing.Point(88, 80)
+        Me.StandardValue.Name = "StandardValue"
+        Me.StandardValue.Size = New System.Drawing.Size(106, 21)
+        Me.StandardValue.TabIndex = 4
         '
         'Label4
         '
@@ -239,7 +239,7 @@ Partial Class HairdressingEdit
     Public WithEvents Label7 As System.Windows.Forms.Label
     Public WithEvents MinValue As System.Windows.Forms.TextBox
     Public WithEvents Label6 As System.Windows.Forms.Label
-    Public WithEvents StanderValue As System.Windows.Forms.TextBox
+    Public WithEvents StandardValue As System.Windows.Forms.TextBox
     Public WithEvents Label4 As System.Windows.Forms.Label
     Public WithEvents CmbJobTime As System.Windows.Forms.ComboBox
     Public WithEvents Label16 As System.Windows.Forms.Label

@@ -31,7 +31,7 @@ Public Class HairdressingEdit
             Else
                 ' Val turns non-numeric price text into 0, and "12.5元" into 12.5.
                 If OperatData.InsertRecords("insert into 美容项目 (项目编号,项目名称,工时,标准价,最低价,计费方式,保养周期,备注) " & _
-                                        " values ( '" & SqlText(Trim(ObjID.Text)) & "','" & SqlText(Trim(ObjName.Text)) & "','" & SqlText(Trim(CmbJobTime.Text)) & "'," & Val(StanderValue.Text) & _
+                                        " values ( '" & SqlText(Trim(ObjID.Text)) & "','" & SqlText(Trim(ObjName.Text)) & "','" & SqlText(Trim(CmbJobTime.Text)) & "'," & Val(StandardValue.Text) & _
                                         "," & Val(MinValue.Text) & ",'" & SqlText(Trim(CmbComputStyle.Text)) & "','" & SqlText(Trim(CmbMaintainPeriod.Text)) & "','" & SqlText(Trim(Explain.Text)) & "')") Then
                     MainFrm.ToolMenuReFresh.PerformClick()
                     MsgBox("添加美容项目成功！", MsgBoxStyle.Information, "提示")
@@ -51,7 +51,7 @@ Public Class HairdressingEdit
                 ' Where matches KeyString, the code before editing, so a changed code rewrites
                 ' that same row. Success needs at least one updated row.
                 If OperatData.UpdateRecords("Update 美容项目 Set 项目编号='" & SqlText(Trim(ObjID.Text)) & "',项目名称='" & SqlText(Trim(ObjName.Text)) & "',工时='" & SqlText(Trim(CmbJobTime.Text)) & _
-                                                      "',标准价=" & Val(StanderValue.Text) & ",最低价=" & Val(MinValue.Text) & ",计费方式='" & SqlText(Trim(CmbComputStyle.Text)) & _
+                                                      "',标准价=" & Val(StandardValue.Text) & ",最低价=" & Val(MinValue.Text) & ",计费方式='" & SqlText(Trim(CmbComputStyle.Text)) & _
                                                       "',保养周期='" & SqlText(Trim(CmbMaintainPeriod.Text)) & "',备注='" & SqlText(Trim(Explain.Text)) & "' Where 项目编号='" & SqlText(KeyString) & "'") > 0 Then
                     MainFrm.ToolMenuReFresh.PerformClick()
                     MsgBox("修改美容项目成功！", MsgBoxStyle.Information, "提示")

@@ -49,7 +49,7 @@ Partial Class HairdressingObj
         Me.Label7 = New System.Windows.Forms.Label
         Me.MinValue = New System.Windows.Forms.TextBox
         Me.Label6 = New System.Windows.Forms.Label
-        Me.StanderValue = New System.Windows.Forms.TextBox
+        Me.StandardValue = New System.Windows.Forms.TextBox
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label16 = New System.Windows.Forms.Label
         Me.ObjName = New System.Windows.Forms.TextBox
@@ -201,7 +201,7 @@ Partial Class HairdressingObj
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label7)
         Me.SplitContainer1.Panel2.Controls.Add(Me.MinValue)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label6)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.StanderValue)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.StandardValue)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label4)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label16)
         Me.SplitContainer1.Panel2.Controls.Add(Me.ObjName)
@@ -293,14 +293,14 @@ Partial Class HairdressingObj
         Me.Label6.TabIndex = 60
         Me.Label6.Text = "最低价："
         '
-        'StanderValue
+        'StandardValue
         '
-        Me.StanderValue.BackColor = System.Drawing.Color.White
-        Me.StanderValue.Location = New System.Drawing.Point(471, 14)
-        Me.StanderValue.Name = "StanderValue"
-        Me.StanderValue.ReadOnly = True
-        Me.StanderValue.Size = New System.Drawing.Size(106, 21)
-        Me.StanderValue.TabIndex = 52
+        Me.StandardValue.BackColor = System.Drawing.Color.White
+        Me.StandardValue.Location = New System.Drawing.Point(471, 14)
+        Me.StandardValue.Name = "StandardValue"
+        Me.StandardValue.ReadOnly = True
+        Me.StandardValue.Size = New System.Drawing.Size(106, 21)
+        Me.StandardValue.TabIndex = 52
         '
         'Label4
         '
@@ -401,7 +401,7 @@ Partial Class HairdressingObj
     Public WithEvents Label7 As System.Windows.Forms.Label
     Public WithEvents MinValue As System.Windows.Forms.TextBox
     Public WithEvents Label6 As System.Windows.Forms.Label
-    Public WithEvents StanderValue As System.Windows.Forms.TextBox
+    Public WithEvents StandardValue As System.Windows.Forms.TextBox
     Public WithEvents Label4 As System.Windows.Forms.Label
     Public WithEvents Label16 As System.Windows.Forms.Label
     Public WithEvents ObjName As System.Windows.Forms.TextBox

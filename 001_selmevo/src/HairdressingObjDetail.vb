@@ -214,7 +214,7 @@ Public Class HairdressingObjDetail
             OpenEdit.ObjID.Text = objread("项目编号") & ""
             OpenEdit.ObjName.Text = objread("项目名称") & ""
             OpenEdit.CmbJobTime.Text = objread("工时") & ""
-            OpenEdit.StanderValue.Text = objread("标准价") & ""
+            OpenEdit.StandardValue.Text = objread("标准价") & ""
             OpenEdit.MinValue.Text = objread("最低价") & ""
             OpenEdit.CmbComputStyle.Text = objread("计费方式") & ""
             OpenEdit.CmbMaintainPeriod.Text = objread("保养周期") & ""

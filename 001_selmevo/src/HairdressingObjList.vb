@@ -227,7 +227,7 @@ Public Class HairdressingObjList
             ObjForm.ObjID.Text = dr.Item("项目编号") & ""
             ObjForm.ObjName.Text = dr.Item("项目名称") & ""
             ObjForm.CmbJobTime.Text = dr.Item("工时") & ""
-            ObjForm.StanderValue.Text = dr.Item("标准价") & ""
+            ObjForm.StandardValue.Text = dr.Item("标准价") & ""
             ObjForm.MinValue.Text = dr.Item("最低价") & ""
             ObjForm.CmbComputStyle.Text = dr.Item("计费方式") & ""
             ObjForm.CmbMaintainPeriod.Text = dr.Item("保养周期") & ""

@@ -16,7 +16,7 @@ Public Class ServiceItemTests
                Edit.Button2.PerformClick()
                Edit.ObjID.Text = "X01"
                Edit.ObjName.Text = "面部护理"
-               Edit.StanderValue.Text = "80"
+               Edit.StandardValue.Text = "80"
                Edit.CmbComputStyle.Text = "客付"
                Edit.Button2.PerformClick()
                Pump()
@@ -24,7 +24,7 @@ Public Class ServiceItemTests
                Assert.Equal({"X01|面部护理|80.0|客付"}, Rows("select 项目编号 || '|' || 项目名称 || '|' || 标准价 || '|' || 计费方式 from 美容项目 where 项目名称 > ''"))
                Dim List As HairdressingObj = OpenForm(Of HairdressingObj)()
                ClickRow(List.ListView1, 1)
-               Assert.Equal({"面部护理", "80"}, {List.ObjName.Text, List.StanderValue.Text})
+               Assert.Equal({"面部护理", "80"}, {List.ObjName.Text, List.StandardValue.Text})
            End Sub)
     End Sub
 
