@@ -40,7 +40,7 @@ Partial Class Employee
         Me.打印PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
         Me.Sex = New System.Windows.Forms.TextBox
-        Me.MovePhone = New System.Windows.Forms.TextBox
+        Me.MobilePhone = New System.Windows.Forms.TextBox
         Me.Label7 = New System.Windows.Forms.Label
         Me.Explain = New System.Windows.Forms.TextBox
         Me.Label6 = New System.Windows.Forms.Label
@@ -185,7 +185,7 @@ Partial Class Employee
         'SplitContainer1.Panel2
         '
         Me.SplitContainer1.Panel2.Controls.Add(Me.Sex)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.MovePhone)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.MobilePhone)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label7)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Explain)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label6)
@@ -211,14 +211,14 @@ Partial Class Employee
         Me.Sex.Size = New System.Drawing.Size(65, 21)
         Me.Sex.TabIndex = 28
         '
-        'MovePhone
+        'MobilePhone
         '
-        Me.MovePhone.BackColor = System.Drawing.Color.White
-        Me.MovePhone.Location = New System.Drawing.Point(358, 16)
-        Me.MovePhone.Name = "MovePhone"
-        Me.MovePhone.ReadOnly = True
-        Me.MovePhone.Size = New System.Drawing.Size(103, 21)
-        Me.MovePhone.TabIndex = 27
+        Me.MobilePhone.BackColor = System.Drawing.Color.White
+        Me.MobilePhone.Location = New System.Drawing.Point(358, 16)
+        Me.MobilePhone.Name = "MobilePhone"
+        Me.MobilePhone.ReadOnly = True
+        Me.MobilePhone.Size = New System.Drawing.Size(103, 21)
+        Me.MobilePhone.TabIndex = 27
         '
         'Label7
         '
@@ -365,7 +365,7 @@ Partial Class Employee
     Friend WithEvents 刷新RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 打印PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
-    Public WithEvents MovePhone As System.Windows.Forms.TextBox
+    Public WithEvents MobilePhone As System.Windows.Forms.TextBox
     Public WithEvents Label7 As System.Windows.Forms.Label
     Public WithEvents Explain As System.Windows.Forms.TextBox
     Public WithEvents Label6 As System.Windows.Forms.Label

@@ -26,7 +26,7 @@ Partial Class EmployeeEdit
         Me.Label2 = New System.Windows.Forms.Label
         Me.Phone = New System.Windows.Forms.TextBox
         Me.Label3 = New System.Windows.Forms.Label
-        Me.MovePhone = New System.Windows.Forms.TextBox
+        Me.MobilePhone = New System.Windows.Forms.TextBox
         Me.Label4 = New System.Windows.Forms.Label
         Me.IDCard = New System.Windows.Forms.TextBox
         Me.Label5 = New System.Windows.Forms.Label
@@ -46,7 +46,7 @@ Partial Class EmployeeEdit
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.Phone)
         Me.GroupBox1.Controls.Add(Me.Label3)
-        Me.GroupBox1.Controls.Add(Me.MovePhone)
+        Me.GroupBox1.Controls.Add(Me.MobilePhone)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.IDCard)
         Me.GroupBox1.Controls.Add(Me.Label5)
@@ -118,12 +118,12 @@ Partial Class EmployeeEdit
         Me.Label4.TabIndex = 23
         Me.Label4.Text = "手机："
         '
-        'MovePhone
+        'MobilePhone
         '
-        Me.MovePhone.Location = New System.Drawing.Point(280, 50)
-        Me.MovePhone.Name = "MovePhone"
-        Me.MovePhone.Size = New System.Drawing.Size(106, 21)
-        Me.MovePhone.TabIndex = 3
+        Me.MobilePhone.Location = New System.Drawing.Point(280, 50)
+        Me.MobilePhone.Name = "MobilePhone"
+        Me.MobilePhone.Size = New System.Drawing.Size(106, 21)
+        Me.MobilePhone.TabIndex = 3
         '
         'Label5
         '
@@ -206,7 +206,7 @@ Partial Class EmployeeEdit
     Public WithEvents Label2 As System.Windows.Forms.Label
     Public WithEvents Phone As System.Windows.Forms.TextBox
     Public WithEvents Label3 As System.Windows.Forms.Label
-    Public WithEvents MovePhone As System.Windows.Forms.TextBox
+    Public WithEvents MobilePhone As System.Windows.Forms.TextBox
     Public WithEvents Label4 As System.Windows.Forms.Label
     Public WithEvents IDCard As System.Windows.Forms.TextBox
     Public WithEvents Label5 As System.Windows.Forms.Label

@@ -29,7 +29,7 @@ Public Class EmployeeEdit
 
         If IsAddRecord Then
             If SaveRecord("insert into 员工档案 (姓名,性别,电话,手机,身份证,地址,说明) values (?,?,?,?,?,?,?)", _
-                          Trim(EmployeeName.Text), Trim(Sex.Text), Trim(Phone.Text), Trim(MovePhone.Text), _
+                          Trim(EmployeeName.Text), Trim(Sex.Text), Trim(Phone.Text), Trim(MobilePhone.Text), _
                           Trim(IDCard.Text), Trim(Address.Text), Trim(Explain.Text)) > 0 Then
                 MainFrm.ToolMenuReFresh.PerformClick()
                 MsgBox("添加员工档案成功！", MsgBoxStyle.Information, "提示")
@@ -41,7 +41,7 @@ Public Class EmployeeEdit
             ' Where matches KeyString, the name before editing, so a changed name rewrites that
             ' same row.
             If SaveRecord("update 员工档案 set 姓名=?,性别=?,电话=?,手机=?,身份证=?,地址=?,说明=? where 姓名=?", _
-                          Trim(EmployeeName.Text), Trim(Sex.Text), Trim(Phone.Text), Trim(MovePhone.Text), _
+                          Trim(EmployeeName.Text), Trim(Sex.Text), Trim(Phone.Text), Trim(MobilePhone.Text), _
                           Trim(IDCard.Text), Trim(Address.Text), Trim(Explain.Text), KeyString) > 0 Then
                 MainFrm.ToolMenuReFresh.PerformClick()
                 MsgBox("修改员工档案成功！", MsgBoxStyle.Information, "提示")
