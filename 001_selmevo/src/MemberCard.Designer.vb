@@ -41,10 +41,10 @@ Partial Class MemberCard
         Me.打印PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
         Me.CmbCardType = New System.Windows.Forms.TextBox
-        Me.Appearance = New System.Windows.Forms.TextBox
+        Me.CardStatus = New System.Windows.Forms.TextBox
         Me.DTIssueCard = New System.Windows.Forms.TextBox
         Me.Label11 = New System.Windows.Forms.Label
-        Me.SurplusValue = New System.Windows.Forms.TextBox
+        Me.Balance = New System.Windows.Forms.TextBox
         Me.Label10 = New System.Windows.Forms.Label
         Me.Label9 = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
@@ -198,10 +198,10 @@ Partial Class MemberCard
         'SplitContainer1.Panel2
         '
         Me.SplitContainer1.Panel2.Controls.Add(Me.CmbCardType)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.Appearance)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.CardStatus)
         Me.SplitContainer1.Panel2.Controls.Add(Me.DTIssueCard)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label11)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.SurplusValue)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.Balance)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label10)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label9)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label7)
@@ -232,14 +232,14 @@ Partial Class MemberCard
         Me.CmbCardType.Size = New System.Drawing.Size(93, 21)
         Me.CmbCardType.TabIndex = 101
         '
-        'Appearance
+        'CardStatus
         '
-        Me.Appearance.BackColor = System.Drawing.Color.White
-        Me.Appearance.Location = New System.Drawing.Point(249, 66)
-        Me.Appearance.Name = "Appearance"
-        Me.Appearance.ReadOnly = True
-        Me.Appearance.Size = New System.Drawing.Size(93, 21)
-        Me.Appearance.TabIndex = 100
+        Me.CardStatus.BackColor = System.Drawing.Color.White
+        Me.CardStatus.Location = New System.Drawing.Point(249, 66)
+        Me.CardStatus.Name = "CardStatus"
+        Me.CardStatus.ReadOnly = True
+        Me.CardStatus.Size = New System.Drawing.Size(93, 21)
+        Me.CardStatus.TabIndex = 100
         '
         'DTIssueCard
         '
@@ -259,14 +259,14 @@ Partial Class MemberCard
         Me.Label11.TabIndex = 87
         Me.Label11.Text = "卡类型："
         '
-        'SurplusValue
+        'Balance
         '
-        Me.SurplusValue.BackColor = System.Drawing.Color.White
-        Me.SurplusValue.Location = New System.Drawing.Point(87, 95)
-        Me.SurplusValue.Name = "SurplusValue"
-        Me.SurplusValue.ReadOnly = True
-        Me.SurplusValue.Size = New System.Drawing.Size(93, 21)
-        Me.SurplusValue.TabIndex = 86
+        Me.Balance.BackColor = System.Drawing.Color.White
+        Me.Balance.Location = New System.Drawing.Point(87, 95)
+        Me.Balance.Name = "Balance"
+        Me.Balance.ReadOnly = True
+        Me.Balance.Size = New System.Drawing.Size(93, 21)
+        Me.Balance.TabIndex = 86
         '
         'Label10
         '
@@ -462,7 +462,7 @@ Partial Class MemberCard
     Friend WithEvents 打印PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Public WithEvents SurplusValue As System.Windows.Forms.TextBox
+    Public WithEvents Balance As System.Windows.Forms.TextBox
     Public WithEvents Label10 As System.Windows.Forms.Label
     Public WithEvents Label9 As System.Windows.Forms.Label
     Public WithEvents Label7 As System.Windows.Forms.Label
@@ -481,6 +481,6 @@ Partial Class MemberCard
     Public WithEvents Label3 As System.Windows.Forms.Label
     Public WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents CmbCardType As System.Windows.Forms.TextBox
-    Friend WithEvents Appearance As System.Windows.Forms.TextBox
+    Friend WithEvents CardStatus As System.Windows.Forms.TextBox
     Friend WithEvents DTIssueCard As System.Windows.Forms.TextBox
 End Class

@@ -165,8 +165,8 @@ Public Class MemberCard
             frm.Phone.Text = Reader.Item("电话") & ""
             frm.Address.Text = Reader.Item("地址") & ""
             frm.Discount.Text = Reader.Item("折扣") & ""
-            frm.Appearance.Text = Reader.Item("状态") & ""
-            frm.SurplusValue.Text = Reader.Item("卡余额") & ""
+            frm.CardStatus.Text = Reader.Item("状态") & ""
+            frm.Balance.Text = Reader.Item("卡余额") & ""
             frm.Explain.Text = Reader.Item("备注") & ""
             frm.IsAddRecord = False
             frm.KeyString = Reader.Item("卡号")
@@ -192,8 +192,8 @@ Public Class MemberCard
             Phone.Text = Reader.Item("电话") & ""
             Address.Text = Reader.Item("地址") & ""
             Discount.Text = Reader.Item("折扣") & ""
-            Appearance.Text = Reader.Item("状态") & ""
-            SurplusValue.Text = Reader.Item("卡余额") & ""
+            CardStatus.Text = Reader.Item("状态") & ""
+            Balance.Text = Reader.Item("卡余额") & ""
             Explain.Text = Reader.Item("备注") & ""
         End If
         Reader.Close()

@@ -34,9 +34,9 @@ Partial Class MemberEdit
         Me.Label6 = New System.Windows.Forms.Label
         Me.Discount = New System.Windows.Forms.TextBox
         Me.Label7 = New System.Windows.Forms.Label
-        Me.SurplusValue = New System.Windows.Forms.TextBox
+        Me.Balance = New System.Windows.Forms.TextBox
         Me.Label8 = New System.Windows.Forms.Label
-        Me.Appearance = New System.Windows.Forms.TextBox
+        Me.CardStatus = New System.Windows.Forms.TextBox
         Me.Label9 = New System.Windows.Forms.Label
         Me.Explain = New System.Windows.Forms.TextBox
         Me.Label10 = New System.Windows.Forms.Label
@@ -62,9 +62,9 @@ Partial Class MemberEdit
         Me.GroupBox1.Controls.Add(Me.Label6)
         Me.GroupBox1.Controls.Add(Me.Discount)
         Me.GroupBox1.Controls.Add(Me.Label7)
-        Me.GroupBox1.Controls.Add(Me.SurplusValue)
+        Me.GroupBox1.Controls.Add(Me.Balance)
         Me.GroupBox1.Controls.Add(Me.Label8)
-        Me.GroupBox1.Controls.Add(Me.Appearance)
+        Me.GroupBox1.Controls.Add(Me.CardStatus)
         Me.GroupBox1.Controls.Add(Me.Label9)
         Me.GroupBox1.Controls.Add(Me.Explain)
         Me.GroupBox1.Controls.Add(Me.Label10)
@@ -203,12 +203,12 @@ Partial Class MemberEdit
         Me.Label8.TabIndex = 27
         Me.Label8.Text = "余额："
         '
-        'SurplusValue
+        'Balance
         '
-        Me.SurplusValue.Location = New System.Drawing.Point(280, 110)
-        Me.SurplusValue.Name = "SurplusValue"
-        Me.SurplusValue.Size = New System.Drawing.Size(106, 21)
-        Me.SurplusValue.TabIndex = 7
+        Me.Balance.Location = New System.Drawing.Point(280, 110)
+        Me.Balance.Name = "Balance"
+        Me.Balance.Size = New System.Drawing.Size(106, 21)
+        Me.Balance.TabIndex = 7
         '
         'Label9
         '
@@ -219,13 +219,13 @@ Partial Class MemberEdit
         Me.Label9.TabIndex = 28
         Me.Label9.Text = "状态："
         '
-        'Appearance
+        'CardStatus
         '
-        Me.Appearance.Text = "正常"
-        Me.Appearance.Location = New System.Drawing.Point(88, 140)
-        Me.Appearance.Name = "Appearance"
-        Me.Appearance.Size = New System.Drawing.Size(106, 21)
-        Me.Appearance.TabIndex = 8
+        Me.CardStatus.Text = "正常"
+        Me.CardStatus.Location = New System.Drawing.Point(88, 140)
+        Me.CardStatus.Name = "CardStatus"
+        Me.CardStatus.Size = New System.Drawing.Size(106, 21)
+        Me.CardStatus.TabIndex = 8
         '
         'Label10
         '
@@ -300,9 +300,9 @@ Partial Class MemberEdit
     Public WithEvents Label6 As System.Windows.Forms.Label
     Public WithEvents Discount As System.Windows.Forms.TextBox
     Public WithEvents Label7 As System.Windows.Forms.Label
-    Public WithEvents SurplusValue As System.Windows.Forms.TextBox
+    Public WithEvents Balance As System.Windows.Forms.TextBox
     Public WithEvents Label8 As System.Windows.Forms.Label
-    Public WithEvents Appearance As System.Windows.Forms.TextBox
+    Public WithEvents CardStatus As System.Windows.Forms.TextBox
     Public WithEvents Label9 As System.Windows.Forms.Label
     Public WithEvents Explain As System.Windows.Forms.TextBox
     Public WithEvents Label10 As System.Windows.Forms.Label

@@ -34,7 +34,7 @@ Public Class MemberEdit
             If SaveRecord("insert into 会员信息 (卡号,卡类型,客户名称,发卡日期,身份证号,电话,地址,折扣,状态,卡余额,备注) values (?,?,?,?,?,?,?,?,?,?,?)", _
                           Trim(MemberCard.Text), Trim(CmbCardType.Text), Trim(GuestName.Text), Trim(DTIssueCard.Text), _
                           Trim(IDCard.Text), Trim(Phone.Text), Trim(Address.Text), Val(Discount.Text), _
-                          Trim(Appearance.Text), Val(SurplusValue.Text), Trim(Explain.Text)) > 0 Then
+                          Trim(CardStatus.Text), Val(Balance.Text), Trim(Explain.Text)) > 0 Then
                 MainFrm.ToolMenuReFresh.PerformClick()
                 MsgBox("添加会员信息成功！", MsgBoxStyle.Information, "提示")
                 Close()
@@ -47,7 +47,7 @@ Public Class MemberEdit
             If SaveRecord("update 会员信息 set 卡号=?,卡类型=?,客户名称=?,发卡日期=?,身份证号=?,电话=?,地址=?,折扣=?,状态=?,卡余额=?,备注=? where 卡号=?", _
                           Trim(MemberCard.Text), Trim(CmbCardType.Text), Trim(GuestName.Text), Trim(DTIssueCard.Text), _
                           Trim(IDCard.Text), Trim(Phone.Text), Trim(Address.Text), Val(Discount.Text), _
-                          Trim(Appearance.Text), Val(SurplusValue.Text), Trim(Explain.Text), KeyString) > 0 Then
+                          Trim(CardStatus.Text), Val(Balance.Text), Trim(Explain.Text), KeyString) > 0 Then
                 MainFrm.ToolMenuReFresh.PerformClick()
                 MsgBox("修改会员信息成功！", MsgBoxStyle.Information, "提示")
                 Close()

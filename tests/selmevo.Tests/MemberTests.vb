@@ -16,7 +16,7 @@ Public Class MemberTests
                                            Edit.MemberCard.Text = "C01"
                                            Edit.CmbCardType.Text = "金卡"
                                            Edit.GuestName.Text = "王女士"
-                                           Edit.SurplusValue.Text = "500"
+                                           Edit.Balance.Text = "500"
                                            Edit.Button2.PerformClick()
                                        End Sub)
                Frm.ToolAdd.PerformClick()
@@ -25,7 +25,7 @@ Public Class MemberTests
                Assert.Equal({"C01|金卡|王女士|500.0|10.0"}, Rows("select 卡号 || '|' || 卡类型 || '|' || 客户名称 || '|' || 卡余额 || '|' || 折扣 from 会员信息 where 卡号 > 'C00'"))
                Dim List As MemberCard = OpenForm(Of MemberCard)()
                ClickRow(List.ListView1, 1)
-               Assert.Equal({"王女士", "500", "正常"}, {List.GuestName.Text, List.SurplusValue.Text, List.Appearance.Text})
+               Assert.Equal({"王女士", "500", "正常"}, {List.GuestName.Text, List.Balance.Text, List.CardStatus.Text})
            End Sub)
     End Sub
 
