@@ -22,9 +22,9 @@ Public Class HairdressingObjDetail
             ListView1.Items.Clear()
             Dim idx As Integer
             For idx = 0 To ds.Tables(0).Rows.Count - 1
-                Dim s1 As String
-                s1 = Trim(ds.Tables(0).Rows(idx).Item(0))
-                Dim item = New ListViewItem(s1, idx)
+                Dim Code As String
+                Code = Trim(ds.Tables(0).Rows(idx).Item(0))
+                Dim item = New ListViewItem(Code, idx)
                 Dim j As Integer
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string, which is not numeric, so
@@ -59,7 +59,7 @@ Public Class HairdressingObjDetail
     ''' Activated runs each time this window regains focus, so the main toolbar is pointed back at
     ''' this form's menu items, timer and list.
     ''' </summary>
-    Private Sub HairdressingObj_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub HairdressingObjDetail_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         MainFrm.ToolMenuAdd = Me.添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = Me.修改EToolStripMenuItem
         MainFrm.ToolMenuDel = Me.删除DToolStripMenuItem
@@ -85,7 +85,7 @@ Public Class HairdressingObjDetail
     ''' Clearing the references on close stops the main toolbar from acting on this closed form's
     ''' controls.
     ''' </summary>
-    Private Sub HairdressingObj_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub HairdressingObjDetail_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainFrm.ToolMenuAdd = Nothing
         MainFrm.ToolMenuEdit = Nothing
         MainFrm.ToolMenuDel = Nothing
@@ -111,7 +111,7 @@ Public Class HairdressingObjDetail
     ''' The last column takes the remaining width, minus 20 pixels of margin. For example, 792 -
     ''' (90+100+90+90) - 20 = 402.
     ''' </summary>
-    Private Sub HairdressingObj_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub HairdressingObjDetail_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim i As Integer = 0
         Dim w As Integer = 0
         For i = 0 To ListView1.Columns.Count - 2
@@ -120,7 +120,7 @@ Public Class HairdressingObjDetail
         ListView1.Columns(ListView1.Columns.Count - 1).Width = ListView1.Width - w - 20
     End Sub
 
-    Private Sub HairdressingObj_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingObjDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainFrm.ToolMenuAdd = Me.添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = Me.修改EToolStripMenuItem
         MainFrm.ToolMenuDel = Me.删除DToolStripMenuItem
@@ -214,7 +214,7 @@ Public Class HairdressingObjDetail
             OpenEdit.ObjID.Text = objread("项目编号") & ""
             OpenEdit.ObjName.Text = objread("项目名称") & ""
             OpenEdit.CmbJobTime.Text = objread("工时") & ""
-            OpenEdit.StanderValue.Text = objread("标准价") & ""
+            OpenEdit.StandardValue.Text = objread("标准价") & ""
             OpenEdit.MinValue.Text = objread("最低价") & ""
             OpenEdit.CmbComputStyle.Text = objread("计费方式") & ""
             OpenEdit.CmbMaintainPeriod.Text = objread("保养周期") & ""
@@ -233,11 +233,9 @@ Public Class HairdressingObjDetail
     End Sub
 
     Private Sub 打印PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click
-        Dim Sum1 As String
         ' Five widths, one per list column, in list order.
         MainFrm.PrinterFieldsSize("100,125,100,150,80", 5)
-        Sum1 = "项目编号          项目名称             次数                 总额(未折)                    计费方式"
-        MainFrm.Printer("美容记录项目统计", Sum1, GetListViewAll(ListView1))
+        MainFrm.Printer("美容记录项目统计", "项目编号          项目名称             次数                 总额(未折)                    计费方式", GetListViewAll(ListView1))
     End Sub
 
     Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged

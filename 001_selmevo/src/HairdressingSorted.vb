@@ -33,9 +33,8 @@ Public Class HairdressingSorted
 
         Catch ex As Exception
             ' Any failure lands here, even one partway through the loop. The list is then left
-            ' cleared or only partly filled. 0 + 64 + 0 gives an OK button with the information
-            ' icon.
-            MsgBox("无法打开数据库！", 0 + 64 + 0, " 连接数据库")
+            ' cleared or only partly filled.
+            MsgBox("无法打开数据库！", MsgBoxStyle.Information, " 连接数据库")
         End Try
     End Sub
 
@@ -66,7 +65,7 @@ Public Class HairdressingSorted
     ''' Each time this window is activated, its menu items, timer and list are handed to the main
     ''' window's toolbar. Find is switched on there.
     ''' </summary>
-    Private Sub BuySorted_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub HairdressingSorted_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem
@@ -95,7 +94,7 @@ Public Class HairdressingSorted
     ''' Drops every reference handed over in Load and Activated, and switches off the main toolbar
     ''' buttons.
     ''' </summary>
-    Private Sub BuySorted_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub HairdressingSorted_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         MainFrm.ToolMenuAdd = Nothing
         MainFrm.ToolMenuEdit = Nothing
         MainFrm.ToolMenuDel = Nothing
@@ -113,7 +112,7 @@ Public Class HairdressingSorted
         MainFrm.ToolPrint.Enabled = False
     End Sub
 
-    Private Sub BuySorted_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HairdressingSorted_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainFrm.ToolMenuAdd = 添加AToolStripMenuItem
         MainFrm.ToolMenuEdit = 修改EToolStripMenuItem
         MainFrm.ToolMenuDel = 删除DToolStripMenuItem
