@@ -23,14 +23,14 @@ Public Class BuyFind
             SQLStr = SQLStr + "And 供应商名称 like ?"
             SQLParams.Add("%" + Trim(ProviderName.Text) + "%")
         End If
-        FillCarFind()
+        FillFind()
         ' The list was refilled with no row picked, so edit and delete and their side links go off.
         MainFrm.ToolDel.Enabled = False
         MainFrm.ToolEdit.Enabled = False
         MainFrm.Tools1.Link(2) = MainFrm.ToolEdit.Enabled
         MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
-    Sub FillCarFind()
+    Sub FillFind()
         Dim SQL As String
         Try
             SQL = "select 单号,供应商名称,导购员 ,总额,已付,日期,状态,说明 from 采购记录 Where " & SQLStr

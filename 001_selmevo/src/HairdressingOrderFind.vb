@@ -50,7 +50,7 @@ Public Class HairdressingOrderFind
             SQLParams.Add("%" & Trim(GuestName.Text) & "%")
         End If
 
-        FillCarFind()
+        FillFind()
         ' The list was refilled with no row picked, so edit and delete and their side links go off.
         MainFrm.ToolDel.Enabled = False
         MainFrm.ToolEdit.Enabled = False
@@ -58,7 +58,7 @@ Public Class HairdressingOrderFind
         MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
-    Sub FillCarFind()
+    Sub FillFind()
         Dim CurrentSQL As String
 
         CurrentSQL = "select 单号,会员卡号,客户名称 ,业务员,总额,已收,日期,状态,说明 from 美容记录 Where " & SQLStr

@@ -16,7 +16,7 @@ Public Class ManoeuvreFind
         If Trim(OrderID.Text) <> "" Then
             SQLStr = SQLStr + "And 单号 like '%" & Replace(Trim(OrderID.Text), "'", "''") & "%'"
         End If
-        Call FillCarFind()
+        Call FillFind()
         ' The list was refilled with no row picked, so edit and delete go off on both toolbars and
         ' the side links.
         MainFrm.ToolDel.Enabled = False
@@ -27,7 +27,7 @@ Public Class ManoeuvreFind
         MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
-    Public Sub FillCarFind()
+    Public Sub FillFind()
         Dim SQL As String = "select 单号,业务员,客户名称,总额,日期,状态 from 调拨记录 Where " + SQLStr
         Try
             Dim oleDAC As New OleDbDataAdapter(SQL, Access.Connection.Connect)

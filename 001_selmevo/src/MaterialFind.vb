@@ -25,7 +25,7 @@ Public Class MaterialFind
             SQLStr = SQLStr + " And 型号 like ?"
             SQLParams.Add("%" + Trim(Model.Text) + "%")
         End If
-        FillCarFind()
+        FillFind()
         ' The list was refilled with no row picked, so edit and delete go off as after a save.
         MainFrm.ToolDel.Enabled = False
         MainFrm.ToolEdit.Enabled = False
@@ -37,7 +37,7 @@ Public Class MaterialFind
     ''' loads or is activated, with the same columns and formatting as Material.FillData. Its
     ''' refresh brings back the whole list.
     ''' </summary>
-    Sub FillCarFind()
+    Sub FillFind()
         Dim SQL As String = "select 编号,名称,品牌,型号 ,进价,售价,备注 from 配件材料 Where " & SQLStr
         Try
             Dim adapter As New OleDb.OleDbDataAdapter(SQL, Access.Connection.Connect)

@@ -21,7 +21,7 @@ Public Class MemberFind
             SQLStr = SQLStr + " And 卡类型 like ?"
             SQLParams.Add("%" + Trim(CmbCardType.Text) + "%")
         End If
-        FillCarFind()
+        FillFind()
         ' The list was refilled with no row picked, so edit and delete go off as after a save.
         MainFrm.ToolDel.Enabled = False
         MainFrm.ToolEdit.Enabled = False
@@ -33,7 +33,7 @@ Public Class MemberFind
     ''' loads or is activated, with the same columns and formatting as MemberCard.FillData. Its
     ''' refresh brings back the whole list.
     ''' </summary>
-    Sub FillCarFind()
+    Sub FillFind()
         Dim SQL As String = "select 卡号,卡类型,客户名称,发卡日期,卡余额 ,折扣,状态,备注 from 会员信息 Where " & SQLStr
         Try
             Dim adapter As New OleDb.OleDbDataAdapter(SQL, Access.Connection.Connect)

@@ -17,7 +17,7 @@ Public Class SaleFind
         If Trim(OrderID.Text) <> "" Then SQLStr = SQLStr & "And 单号 like '%" & Replace(Trim(OrderID.Text), "'", "''") & "%'"
         If Trim(GuestID.Text) <> "" Then SQLStr = SQLStr & "And 会员卡号 like '%" & Replace(Trim(GuestID.Text), "'", "''") & "%'"
         If Trim(GuestName.Text) <> "" Then SQLStr = SQLStr & "And 客户名称 like '%" & Replace(Trim(GuestName.Text), "'", "''") & "%'"
-        FillCarFind()
+        FillFind()
         ' The list was refilled with no row picked, so edit and delete and their side links go off.
         MainFrm.ToolDel.Enabled = False
         MainFrm.ToolEdit.Enabled = False
@@ -25,7 +25,7 @@ Public Class SaleFind
         MainFrm.Tools1.Link(3) = MainFrm.ToolDel.Enabled
     End Sub
 
-    Sub FillCarFind()
+    Sub FillFind()
         Dim SQL As String = "select 单号,会员卡号,客户名称,业务员 ,总额,已收,日期,状态,说明 from 销售记录 Where " & SQLStr
         Try
             Dim Item As ListViewItem
