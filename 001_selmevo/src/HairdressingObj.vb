@@ -19,8 +19,7 @@ Public Class HairdressingObj
             For Row = 0 To MyDs.Tables(0).Rows.Count - 1
                 ' Column 0 has no "" guard, so a null code throws and ends the load in the catch
                 ' below.
-                Dim Code As String = Trim(CStr(MyDs.Tables(0).Rows(Row).Item(0)))
-                Dim Item = New ListViewItem(Code, Row)
+                Dim Item = New ListViewItem(Trim(CStr(MyDs.Tables(0).Rows(Row).Item(0))), Row)
                 For Col = 1 To MyDs.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string. The prices (columns 3 and 4)
                     ' are rewritten through CDbl, so "35.50" shows as "35.5"; text of digits

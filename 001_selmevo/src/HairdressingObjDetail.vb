@@ -22,9 +22,7 @@ Public Class HairdressingObjDetail
             ListView1.Items.Clear()
             Dim idx As Integer
             For idx = 0 To ds.Tables(0).Rows.Count - 1
-                Dim Code As String
-                Code = Trim(ds.Tables(0).Rows(idx).Item(0))
-                Dim item = New ListViewItem(Code, idx)
+                Dim item = New ListViewItem(Trim(ds.Tables(0).Rows(idx).Item(0)), idx)
                 Dim j As Integer
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string, which is not numeric, so

@@ -20,12 +20,10 @@ Public Class HairdressingObjList
             Dim i, j As Integer
             '清空ListView
             ListView1.Items.Clear()
-            Dim Code As String
             '遍历数据集中的记录集
             For i = 0 To ds.Tables(0).Rows.Count - 1
-                Code = Trim(CStr(ds.Tables(0).Rows(i).Item(0)))
                 '向第一列添加内容
-                item = New ListViewItem(Code, i)
+                item = New ListViewItem(Trim(CStr(ds.Tables(0).Rows(i).Item(0))), i)
                 '向第二.三.N列添加内容
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     ' Appending "" turns DBNull into an empty string. The numbers (columns 2 to 5)

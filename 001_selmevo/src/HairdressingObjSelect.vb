@@ -72,13 +72,11 @@ Public Class HairdressingObjSelect
     End Sub
 
     Private Sub ButSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButSelect.Click
-        Dim Code As String
         Dim LvIt As ListViewItem
         Dim Total As Double
         Dim i As Integer
         For i = 0 To Me.ListView1.SelectedItems.Count - 1
-            Code = ListView1.SelectedItems(i).SubItems(0).Text
-            LvIt = New ListViewItem(Code, ListView1.SelectedItems(i).Index)
+            LvIt = New ListViewItem(ListView1.SelectedItems(i).SubItems(0).Text, ListView1.SelectedItems(i).Index)
             ' Target columns are code, name, count, unit price, subtotal, charge type; the total
             ' below reads subtotal at 4 and charge type at 5.
             LvIt.SubItems.Add(Trim(ListView1.SelectedItems(i).SubItems(1).Text & ""))

@@ -85,12 +85,10 @@ Public Class HairdressingOrderFind
 
 
             For Row = 0 To mdatSet.Tables(0).Rows.Count - 1
-                Dim OrderNo As String
                 Dim Col As Integer
                 Dim ListItem As ListViewItem
 
-                OrderNo = Trim(mdatSet.Tables(0).Rows(Row).Item(0))
-                ListItem = New ListViewItem(OrderNo, Row)
+                ListItem = New ListViewItem(Trim(mdatSet.Tables(0).Rows(Row).Item(0)), Row)
 
 
                 For Col = 1 To mdatSet.Tables(0).Columns.Count - 1

@@ -22,11 +22,9 @@ Public Class MemberCard
             ListView1.Items.Clear()
             Dim i, j As Integer
             For i = 0 To ds.Tables(0).Rows.Count - 1
-                Dim CardNo As String
                 ' A null card number makes CStr raise, which lands in the catch below. Rows
                 ' already added stay in the list.
-                CardNo = Trim(CStr(ds.Tables(0).Rows(i).Item(0)))
-                Dim it As New ListViewItem(CardNo, i)
+                Dim it As New ListViewItem(Trim(CStr(ds.Tables(0).Rows(i).Item(0))), i)
                 For j = 1 To ds.Tables(0).Columns.Count - 1
                     If IsNumeric(Trim(ds.Tables(0).Rows(i).Item(j) & "")) Then
                         ' Numeric values go through CDbl before display, so a balance of 100.50

@@ -17,8 +17,7 @@ Public Class MemberCardSelect
             For i As Integer = 0 To Ds.Tables(0).Rows.Count - 1
                 ' Without & "", a null card number throws here and ends up in the catch as a
                 ' database message.
-                Dim CardNo As String = Trim(CStr(Ds.Tables(0).Rows(i).Item(0)))
-                Dim Lbi As New ListViewItem(CardNo, i)
+                Dim Lbi As New ListViewItem(Trim(CStr(Ds.Tables(0).Rows(i).Item(0))), i)
                 For j As Integer = 1 To Ds.Tables(0).Columns.Count - 1
                     '尝试将字符串转化成Double型数据
                     If j = 2 And IsNumeric(Trim(CStr(Ds.Tables(0).Rows(i).Item(j) & ""))) Then
